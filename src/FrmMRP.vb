@@ -1,0 +1,6 @@
+''' <summary>
+''' Grid layout and its read-only, filterable columns come from InitializeComponent.
+''' </summary>
+Public Class FrmMRP
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class FrmRecete
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents colOperasyon29 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colTALEPDURUM As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colFİNAL As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents BarButtonItem10 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents TreeListColumn14 As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents TreeListColumn15 As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents TreeListColumn16 As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents TreeListColumn17 As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents BarButtonItem14 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GridColumn30 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents BarSubItem2 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BarButtonItem22 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem28 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem29 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem30 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Bar2 As DevExpress.XtraBars.Bar
+    Friend WithEvents BarButtonItem16 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem31 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem32 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem33 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem34 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem6 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents TreeListColumn18 As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents BarButtonItem18 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents chkOtomatikReceteOlustur As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents colURTRECMIKTAR As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents colOperasyon30 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents BarDockControl3 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarManager2 As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar4 As DevExpress.XtraBars.Bar
+    Friend WithEvents btnKaydet As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnKaydetYeni As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarDockControl1 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl2 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl4 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents btnKopyala As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnYeni As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSil As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnRevizyon As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnYazdir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnListe As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnYeniStokKarti As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnYeniTopluStokKarti As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMamKart As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnOnceki As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSonraki As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnKapat As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem3 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents txtSonKullanici As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtIlkKullanici As DevExpress.XtraEditors.LabelControl
+End Class

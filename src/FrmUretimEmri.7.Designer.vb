@@ -1,0 +1,55 @@
+Partial Class FrmUretimEmri
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents secRecTip As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents TreeListColumn11 As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents txtStkCinsi As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtRefNo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl16 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtEvrakNo2 As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtStkKod As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl17 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtMamDepo As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents Bar2 As DevExpress.XtraBars.Bar
+    Friend WithEvents BarManager2 As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar4 As DevExpress.XtraBars.Bar
+    Friend WithEvents btnBilesenBilgileri As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnTumunuGenislet As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnTumunuDaralt As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnArayaSatirEkle As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSatirEkle As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSatirSil As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDisaVerBilesen As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnOtoGenislikBilesen As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSutunSecimiBilesen As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarDockControl1 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl2 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl3 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl4 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents btnCopy As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem14 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem16 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents txtBirim As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents StandaloneBarDockControl2 As DevExpress.XtraBars.StandaloneBarDockControl
+    Friend WithEvents btnListe As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents txtEmirTipi As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents txtTerminTarihi As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents LabelControl18 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnYazdir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraTabPage2 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents UserIsEmriList1 As userIsEmriList
+    Friend WithEvents btnHesapla As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents TreeListColumn12 As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents secBilesenTipi As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents BarSubItem1 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnBilesenKarti As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnBilesenDetayBilgi As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem19 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnRecete As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RepositoryItemLookUpEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents BarButtonItem20 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem21 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDepo As DevExpress.XtraBars.BarEditItem
+End Class
