@@ -379,7 +379,7 @@ VALUES(@KOD,@ISTKOD)"
             Msg.Hata(ex)
         End Try
     End Sub
-    Private Sub LayoutControlGroup2_CustomButtonClick(sender As Object, e As BaseButtonEventArgs)
+    Private Sub LayoutControlGroup2_CustomButtonClick(sender As Object, e As BaseButtonEventArgs) Handles LayoutControlGroup2.CustomButtonClick
         Try
             Dim frm As New ObredexForms.FrmExport(GridViewOperasyonTanim, "Operasyon Listesi")
             frm.ShowDialog()

@@ -1,0 +1,31 @@
+''' <summary>
+''' Üretim modülünün ana penceresi: her ekran için bir menü girişi.
+''' </summary>
+Public Class FrmAnaMenu
+    Inherits Form
+
+    Dim AnaMenu As New MenuStrip
+
+    Public Sub New()
+        Text = "MivaNia Üretim - " & ObredexCommon.Islemler.SirketName & " / " & ObredexCommon.Islemler.KulAdi
+        Size = New Size(900, 600)
+        Dim Tanimlar As New ToolStripMenuItem("Tanımlar")
+        Tanimlar.DropDownItems.Add("Operasyon Tanımları", Nothing, Sub() Ac(Sub(f As FrmOperasyon) f.Yeni()))
+        Tanimlar.DropDownItems.Add("Operasyon Grup Tanımları", Nothing, Sub() Ac(Sub(f As FrmOperasyonGrupTan) f.Yeni()))
+        Tanimlar.DropDownItems.Add("İstasyon Tanımlama", Nothing, Sub() Ac(Sub(f As FrmTanIstasyon) f.yeni()))
+        Tanimlar.DropDownItems.Add("Operatör Tanımları", Nothing, Sub() Ac(Sub(f As FrmOperatorKart) f.Yeni()))
+        Tanimlar.DropDownItems.Add("Arıza Tanımları", Nothing, Sub() Ac(Of FrmTanimAriza)(Nothing))
+        Tanimlar.DropDownItems.Add("Duruş Tanımları", Nothing, Sub() Ac(Of FrmTanimDurus)(Nothing))
+        AnaMenu.Items.Add(Tanimlar)
+        Controls.Add(AnaMenu)
+        MainMenuStrip = AnaMenu
+    End Sub
+
+    ''' <summary>Ekranı oluşturur, açılışta çağrılması gereken hazırlığı yapar ve gösterir.</summary>
+    Private Sub Ac(Of T As {Form, New})(hazirla As Action(Of T))
+        Dim frm As New T
+        If hazirla IsNot Nothing Then hazirla(frm)
+        frm.Show()
+    End Sub
+
+End Class

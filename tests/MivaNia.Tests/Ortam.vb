@@ -1,0 +1,111 @@
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Testlerin ortamı: programın başlangıcı (Baslangic.OturumAc) ve ana menü, bütün ekranların çalıştığı tek bir arayüz
+''' iş parçacığında kurulur. Açılan mesaj kutuları sıradaki cevapla kapatılır; metinleri Mesajlar'da toplanır.
+''' </summary>
+Public Module Ortam
+
+    Private Arayuz As Form
+    Private AnaMenu As MivaNia.FrmAnaMenu
+    Public ReadOnly Cevaplar As New Queue(Of DialogResult)
+    Public ReadOnly Mesajlar As New List(Of String)
+
+    Private Sub Baslat()
+        If Arayuz IsNot Nothing Then Exit Sub
+        Dim Hazir As New ManualResetEvent(False)
+        Dim Hata As Exception = Nothing
+        Dim Parcacik As New Thread(Sub()
+                                 Try
+                                     Arayuz = New Form
+                                     Dim h = Arayuz.Handle
+                                     Dim Zamanlayici As New Windows.Forms.Timer With {.Interval = 50}
+                                     AddHandler Zamanlayici.Tick, AddressOf MesajKutusunuCevapla
+                                     Zamanlayici.Start()
+                                     MivaNia.Baslangic.OturumAc()
+                                     AnaMenu = New MivaNia.FrmAnaMenu
+                                     AnaMenu.Show()
+                                 Catch ex As Exception
+                                     Hata = ex
+                                 End Try
+                                 Hazir.Set()
+                                 Application.Run()
+                             End Sub)
+        Parcacik.SetApartmentState(ApartmentState.STA)
+        Parcacik.IsBackground = True
+        Parcacik.Start()
+        Hazir.WaitOne()
+        If Hata IsNot Nothing Then Throw New Exception("Başlangıç yapılamadı", Hata)
+    End Sub
+
+    ''' <summary>Verilen işi arayüz iş parçacığında çalıştırır; işin hatası testin hatası olur.</summary>
+    Public Function Calistir(Of T)(isi As Func(Of T)) As T
+        Baslat()
+        Dim Sonuc As T
+        Dim Hata As Exception = Nothing
+        Arayuz.Invoke(New MethodInvoker(Sub()
+                                            Try
+                                                Sonuc = isi()
+                                            Catch ex As Exception
+                                                Hata = ex
+                                            End Try
+                                        End Sub))
+        If Hata IsNot Nothing Then Throw New Exception(Hata.Message, Hata)
+        Return Sonuc
+    End Function
+
+    Public Sub Calistir(isi As Action)
+        Calistir(Function()
+                     isi()
+                     Return True
+                 End Function)
+    End Sub
+
+    ''' <summary>Ana menüden verilen girişe tıklar ve açılan ekranı döner.</summary>
+    Public Function Ac(Of T As Form)(giris As String) As T
+        Return Calistir(Function()
+                            For Each Ust As ToolStripMenuItem In AnaMenu.MainMenuStrip.Items
+                                For Each Oge As ToolStripItem In Ust.DropDownItems
+                                    If Oge.Text = giris Then
+                                        Oge.PerformClick()
+                                        Return Application.OpenForms.OfType(Of T).Last
+                                    End If
+                                Next
+                            Next
+                            Throw New Exception("Menüde yok: " & giris)
+                        End Function)
+    End Function
+
+    ''' <summary>Sıradaki mesaj kutularına verilecek cevapları bekletir.</summary>
+    Public Sub Cevapla(ParamArray cevap As DialogResult())
+        SyncLock Cevaplar
+            For Each c In cevap : Cevaplar.Enqueue(c) : Next
+        End SyncLock
+    End Sub
+
+    Private Sub MesajKutusunuCevapla(sender As Object, e As EventArgs)
+        For Each Kutu In Application.OpenForms.OfType(Of DevExpress.XtraEditors.XtraMessageBoxForm).ToList
+            Mesajlar.Add(String.Join(" ", Kutu.Controls.OfType(Of Label).Select(Function(l) l.Text)))
+            Dim Cevap = DialogResult.OK
+            SyncLock Cevaplar
+                If Cevaplar.Count > 0 Then Cevap = Cevaplar.Dequeue()
+            End SyncLock
+            Kutu.DialogResult = Cevap
+        Next
+    End Sub
+
+    ''' <summary>Şirket veritabanında tek değerli bir sorgu çalıştırır.</summary>
+    Public Function Sorgu(sql As String, ParamArray degerler As Object()) As Object
+        Using Baglan As New SqlClient.SqlConnection(ObredexCommon.Islemler.Command.Connection.ConnectionString)
+            Baglan.Open()
+            Dim Komut As New SqlClient.SqlCommand(sql.Replace("{db}", ObredexCommon.Islemler.SirketName), Baglan)
+            For i = 0 To degerler.Length - 1
+                Komut.Parameters.AddWithValue("@p" & i, degerler(i))
+            Next
+            Return Komut.ExecuteScalar()
+        End Using
+    End Function
+
+End Module
