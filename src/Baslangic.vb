@@ -23,7 +23,7 @@ Public Module Baslangic
     Public Sub OturumAc()
         Dim Ayar = My.Settings
         Dim Baglanti As New SqlConnection("Data Source=" & Ayar.Sunucu & ";Initial Catalog=" & Ayar.SirketName &
-                                          ";User ID=" & Ayar.Kullanici & ";Password=" & Ayar.Sifre & ";Connect Timeout=15")
+                                          ";User ID=" & Ayar.Kullanici & ";Password=" & Ayar.Sifre & ";Persist Security Info=True;Connect Timeout=15")
         Baglanti.Open()
         Islemler.Command = New SqlCommand With {.Connection = Baglanti}
         Islemler.SirketName = Ayar.SirketName

@@ -742,45 +742,45 @@ GO
 CREATE SYNONYM dbo.MAKINEAKT FOR dbo.TMAKINEAKT
 GO
 -- postgresql
-CREATE FUNCTION {db}."TRECETEIZLE"(kod varchar)
-RETURNS TABLE ("ID" varchar, "PARENTID" varchar, "SEVIYE" integer, "SIRA" integer, "USTRECKOD" varchar,
-  "URTRECDETID" integer, "URTRECKOD" varchar, "URTRECKEY" integer, "URTRECPARENT" integer, "URTRECSATIRTIP" integer,
-  "URTRECSTKKOD" varchar, "URTRECSTKCINS" varchar, "URTRECSTKBRM" varchar, "URTRECSTKGRUP" varchar,
-  "URTRECMIKTAR" numeric, "URTRECMIKTAR2" numeric, "URTRECMIKTAR3" numeric,
-  "URTRECEN" numeric, "URTRECBOY" numeric, "URTRECKALINLIK" numeric, "URTRECKALITE" varchar, "URTRECACIKLAMA" varchar,
-  "URTRECOPR" varchar, "URTRECOPRSURE" varchar, "URTRECSETUPSURE" varchar, "URTRECISTASYON" varchar,
-  "URTRECFASONMALIYET" varchar, "URTRECOPRMALIYET" varchar)
+CREATE FUNCTION {db}.TRECETEIZLE(kod varchar)
+RETURNS TABLE (ID varchar, PARENTID varchar, SEVIYE integer, SIRA integer, USTRECKOD varchar,
+  URTRECDETID integer, URTRECKOD varchar, URTRECKEY integer, URTRECPARENT integer, URTRECSATIRTIP integer,
+  URTRECSTKKOD varchar, URTRECSTKCINS varchar, URTRECSTKBRM varchar, URTRECSTKGRUP varchar,
+  URTRECMIKTAR numeric, URTRECMIKTAR2 numeric, URTRECMIKTAR3 numeric,
+  URTRECEN numeric, URTRECBOY numeric, URTRECKALINLIK numeric, URTRECKALITE varchar, URTRECACIKLAMA varchar,
+  URTRECOPR varchar, URTRECOPRSURE varchar, URTRECSETUPSURE varchar, URTRECISTASYON varchar,
+  URTRECFASONMALIYET varchar, URTRECOPRMALIYET varchar)
 LANGUAGE sql STABLE AS $$
 WITH RECURSIVE D AS (
-  SELECT d.*, upper(rtrim(d."URTRECKOD"::text)) AS rk, upper(rtrim(d."URTRECSTKKOD"::text)) AS sk
-  FROM {db}."TURTRECDETAY" d
+  SELECT d.*, upper(rtrim(d.URTRECKOD::text)) AS rk, upper(rtrim(d.URTRECSTKKOD::text)) AS sk
+  FROM {db}.TURTRECDETAY d
 ), AGAC AS (
-  SELECT r."URTRECDETID" AS detid, ARRAY[r."URTRECDETID"] AS yol_det,
-    ARRAY[row_number() OVER (ORDER BY r."URTRECPARENT", r."URTRECDETID")::integer] AS yol,
-    r."URTRECKOD"::text AS ustkod
+  SELECT r.URTRECDETID AS detid, ARRAY[r.URTRECDETID] AS yol_det,
+    ARRAY[row_number() OVER (ORDER BY r.URTRECPARENT, r.URTRECDETID)::integer] AS yol,
+    r.URTRECKOD::text AS ustkod
   FROM D r
   WHERE r.rk = upper(rtrim(kod))
-    AND NOT EXISTS (SELECT 1 FROM D p WHERE p.rk = r.rk AND p."URTRECPARENT" = r."URTRECKEY" AND p."URTRECDETID" <> r."URTRECDETID")
+    AND NOT EXISTS (SELECT 1 FROM D p WHERE p.rk = r.rk AND p.URTRECPARENT = r.URTRECKEY AND p.URTRECDETID <> r.URTRECDETID)
   UNION ALL
-  SELECT c."URTRECDETID", t.yol_det || c."URTRECDETID",
-    t.yol || row_number() OVER (PARTITION BY t.yol ORDER BY c."URTRECPARENT", c."URTRECDETID")::integer,
-    u."URTRECSTKKOD"::text
+  SELECT c.URTRECDETID, t.yol_det || c.URTRECDETID,
+    t.yol || row_number() OVER (PARTITION BY t.yol ORDER BY c.URTRECPARENT, c.URTRECDETID)::integer,
+    u.URTRECSTKKOD::text
   FROM AGAC t
-  JOIN D u ON u."URTRECDETID" = t.detid
-  JOIN D c ON (c.rk = u.rk AND c."URTRECKEY" = u."URTRECPARENT" AND c."URTRECDETID" <> u."URTRECDETID")
-           OR (u."URTRECSATIRTIP" = 2 AND u.sk <> u.rk AND c.rk = u.sk AND c."URTRECKEY" = 0 AND c."URTRECPARENT" <> 0)
-  WHERE NOT c."URTRECDETID" = ANY (t.yol_det)
+  JOIN D u ON u.URTRECDETID = t.detid
+  JOIN D c ON (c.rk = u.rk AND c.URTRECKEY = u.URTRECPARENT AND c.URTRECDETID <> u.URTRECDETID)
+           OR (u.URTRECSATIRTIP = 2 AND u.sk <> u.rk AND c.rk = u.sk AND c.URTRECKEY = 0 AND c.URTRECPARENT <> 0)
+  WHERE NOT c.URTRECDETID = ANY (t.yol_det)
 )
 SELECT array_to_string(a.yol, '.')::varchar,
   CASE WHEN array_length(a.yol, 1) > 1 THEN array_to_string(a.yol[1:array_length(a.yol, 1) - 1], '.') END::varchar,
   array_length(a.yol, 1)::integer, (row_number() OVER (ORDER BY a.yol))::integer, a.ustkod::varchar,
-  d."URTRECDETID"::integer, d."URTRECKOD"::varchar, d."URTRECKEY"::integer, d."URTRECPARENT"::integer, d."URTRECSATIRTIP"::integer,
-  d."URTRECSTKKOD"::varchar, d."URTRECSTKCINS"::varchar, d."URTRECSTKBRM"::varchar, d."URTRECSTKGRUP"::varchar,
-  d."URTRECMIKTAR"::numeric, d."URTRECMIKTAR2"::numeric, d."URTRECMIKTAR3"::numeric,
-  d."URTRECEN"::numeric, d."URTRECBOY"::numeric, d."URTRECKALINLIK"::numeric, d."URTRECKALITE"::varchar, d."URTRECACIKLAMA"::varchar,
-  d."URTRECOPR"::varchar, d."URTRECOPRSURE"::varchar, d."URTRECSETUPSURE"::varchar, d."URTRECISTASYON"::varchar,
-  d."URTRECFASONMALIYET"::varchar, d."URTRECOPRMALIYET"::varchar
-FROM AGAC a JOIN D d ON d."URTRECDETID" = a.detid
+  d.URTRECDETID::integer, d.URTRECKOD::varchar, d.URTRECKEY::integer, d.URTRECPARENT::integer, d.URTRECSATIRTIP::integer,
+  d.URTRECSTKKOD::varchar, d.URTRECSTKCINS::varchar, d.URTRECSTKBRM::varchar, d.URTRECSTKGRUP::varchar,
+  d.URTRECMIKTAR::numeric, d.URTRECMIKTAR2::numeric, d.URTRECMIKTAR3::numeric,
+  d.URTRECEN::numeric, d.URTRECBOY::numeric, d.URTRECKALINLIK::numeric, d.URTRECKALITE::varchar, d.URTRECACIKLAMA::varchar,
+  d.URTRECOPR::varchar, d.URTRECOPRSURE::varchar, d.URTRECSETUPSURE::varchar, d.URTRECISTASYON::varchar,
+  d.URTRECFASONMALIYET::varchar, d.URTRECOPRMALIYET::varchar
+FROM AGAC a JOIN D d ON d.URTRECDETID = a.detid
 $$;
 GO
 INSERT INTO dbo.DEPO (DEPKOD, DEPADI) VALUES ('MERKEZ', 'Merkez Depo')

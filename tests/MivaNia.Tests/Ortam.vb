@@ -4,7 +4,8 @@ Imports System.Threading
 
 ''' <summary>
 ''' Testlerin ortamı: programın başlangıcı (Baslangic.OturumAc) ve ana menü, bütün ekranların çalıştığı tek bir arayüz
-''' iş parçacığında kurulur. Açılan mesaj kutuları sıradaki cevapla kapatılır; metinleri Mesajlar'da toplanır.
+''' iş parçacığında kurulur. Açılan mesaj kutuları sıradaki cevapla (yoksa varsayılan düğmeyle) kapatılır; metinleri
+''' Mesajlar'da toplanır. Bekletilen diyalog işleri, o türde bir pencere açılınca yapılır.
 ''' </summary>
 Public Module Ortam
 
@@ -12,32 +13,33 @@ Public Module Ortam
     Private AnaMenu As MivaNia.FrmAnaMenu
     Public ReadOnly Cevaplar As New Queue(Of DialogResult)
     Public ReadOnly Mesajlar As New List(Of String)
+    Private ReadOnly Diyaloglar As New List(Of KeyValuePair(Of Type, Action(Of Form)))
 
     Private Sub Baslat()
         If Arayuz IsNot Nothing Then Exit Sub
         Dim Hazir As New ManualResetEvent(False)
         Dim Hata As Exception = Nothing
         Dim Parcacik As New Thread(Sub()
-                                 Try
-                                     Arayuz = New Form
-                                     Dim h = Arayuz.Handle
-                                     Dim Zamanlayici As New Windows.Forms.Timer With {.Interval = 50}
-                                     AddHandler Zamanlayici.Tick, AddressOf MesajKutusunuCevapla
-                                     Zamanlayici.Start()
-                                     MivaNia.Baslangic.OturumAc()
-                                     AnaMenu = New MivaNia.FrmAnaMenu
-                                     AnaMenu.Show()
-                                 Catch ex As Exception
-                                     Hata = ex
-                                 End Try
-                                 Hazir.Set()
-                                 Application.Run()
-                             End Sub)
+                                       Try
+                                           Arayuz = New Form
+                                           Dim h = Arayuz.Handle
+                                           Dim Zamanlayici As New Windows.Forms.Timer With {.Interval = 50}
+                                           AddHandler Zamanlayici.Tick, AddressOf DiyaloglariCevapla
+                                           Zamanlayici.Start()
+                                           MivaNia.Baslangic.OturumAc()
+                                           AnaMenu = New MivaNia.FrmAnaMenu
+                                           AnaMenu.Show()
+                                       Catch ex As Exception
+                                           Hata = ex
+                                       End Try
+                                       Hazir.Set()
+                                       Application.Run()
+                                   End Sub)
         Parcacik.SetApartmentState(ApartmentState.STA)
         Parcacik.IsBackground = True
         Parcacik.Start()
         Hazir.WaitOne()
-        If Hata IsNot Nothing Then Throw New Exception("Başlangıç yapılamadı", Hata)
+        If Hata IsNot Nothing Then Throw New Exception("Başlangıç yapılamadı: " & Hata.Message, Hata)
     End Sub
 
     ''' <summary>Verilen işi arayüz iş parçacığında çalıştırır; işin hatası testin hatası olur.</summary>
@@ -85,19 +87,45 @@ Public Module Ortam
         End SyncLock
     End Sub
 
-    Private Sub MesajKutusunuCevapla(sender As Object, e As EventArgs)
-        For Each Kutu In Application.OpenForms.OfType(Of DevExpress.XtraEditors.XtraMessageBoxForm).ToList
-            Mesajlar.Add(String.Join(" ", Kutu.Controls.OfType(Of Label).Select(Function(l) l.Text)))
-            Dim Cevap = DialogResult.OK
+    ''' <summary>Verilen türde bir pencere açıldığında (modal olsa da) onunla yapılacak işi bekletir.</summary>
+    Public Sub DiyalogdaYap(Of T As Form)(isi As Action(Of T))
+        SyncLock Diyaloglar
+            Diyaloglar.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) isi(DirectCast(f, T))))
+        End SyncLock
+    End Sub
+
+    Private Sub DiyaloglariCevapla(sender As Object, e As EventArgs)
+        Dim Acik = Application.OpenForms.OfType(Of Form).Where(Function(f) f.Visible).ToList
+        For Each Kutu In Acik.OfType(Of DevExpress.XtraEditors.XtraMessageBoxForm)
+            Mesajlar.Add(Kutu.Message)
+            Dim Cevap = Kutu.AcceptButton.DialogResult
             SyncLock Cevaplar
                 If Cevaplar.Count > 0 Then Cevap = Cevaplar.Dequeue()
             End SyncLock
-            Kutu.DialogResult = Cevap
+            Kutu.PerformClick(Cevap)
         Next
+        Dim Bekleyen As KeyValuePair(Of Type, Action(Of Form)) = Nothing
+        Dim Pencere As Form = Nothing
+        SyncLock Diyaloglar
+            For Each d In Diyaloglar
+                Pencere = Acik.LastOrDefault(Function(f) d.Key.IsInstanceOfType(f))
+                If Pencere IsNot Nothing Then Bekleyen = d : Exit For
+            Next
+            If Pencere IsNot Nothing Then Diyaloglar.Remove(Bekleyen)
+        End SyncLock
+        If Pencere IsNot Nothing Then Bekleyen.Value.Invoke(Pencere)
     End Sub
 
-    ''' <summary>Şirket veritabanında tek değerli bir sorgu çalıştırır.</summary>
+    ''' <summary>Şirket veritabanına etkin, birinci tipte bir istasyon ekler ve kodunu döner.</summary>
+    Public Function IstasyonEkle() As String
+        Dim Kod = "IST" & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+        Sorgu("INSERT INTO {db}..TMAKINE (MAKKOD, MAKADI, MAKDURUM, MAKTIPI) VALUES (@p0, @p1, 'Aktif', 1)", Kod, Kod & " Adı")
+        Return Kod
+    End Function
+
+    ''' <summary>Şirket veritabanında tek değerli bir sorgu çalıştırır ({db} şirketin adıdır).</summary>
     Public Function Sorgu(sql As String, ParamArray degerler As Object()) As Object
+        Baslat()
         Using Baglan As New SqlClient.SqlConnection(ObredexCommon.Islemler.Command.Connection.ConnectionString)
             Baglan.Open()
             Dim Komut As New SqlClient.SqlCommand(sql.Replace("{db}", ObredexCommon.Islemler.SirketName), Baglan)

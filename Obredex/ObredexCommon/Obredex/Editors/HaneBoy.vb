@@ -1,0 +1,20 @@
+Imports DevExpress.Utils
+
+Namespace ObredexCommon.Obredex.Editors
+
+    ''' <summary>Sayı alanlarına Islemler.HaneBoy biçimlerini uygular.</summary>
+    Public NotInheritable Class HaneBoy
+        Private Sub New()
+        End Sub
+
+        Public Shared Sub CalcEdit(editor As DevExpress.XtraEditors.CalcEdit, bicim As String)
+            With editor.Properties
+                .DisplayFormat.FormatType = FormatType.Numeric
+                .DisplayFormat.FormatString = bicim
+                .EditFormat.FormatType = FormatType.Numeric
+                .EditFormat.FormatString = bicim
+            End With
+        End Sub
+    End Class
+
+End Namespace

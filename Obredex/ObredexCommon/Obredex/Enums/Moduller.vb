@@ -1,0 +1,8 @@
+Namespace ObredexCommon.Obredex.Enums
+
+    ''' <summary>Modüller; sayısal değerleri veritabanına yazılır.</summary>
+    Public Enum Moduller
+        Uretim = 7
+    End Enum
+
+End Namespace

@@ -1,0 +1,26 @@
+Imports DevExpress.XtraGrid.Views.Grid
+
+Namespace ObredexCommon.Obredex.Views
+
+    ''' <summary>Izgaralara hazır ayarlar uygular.</summary>
+    Public Class Grid
+        Dim View As GridView
+
+        Public Sub New(view As GridView)
+            Me.View = view
+        End Sub
+
+        ''' <summary>Veri girişi ızgarası: düzenlenebilir, satır numaralı gösterge.</summary>
+        Public Sub VeriListeAyar(gostergeGenisligi As Integer)
+            View.OptionsBehavior.Editable = True
+            View.OptionsView.ShowIndicator = True
+            View.IndicatorWidth = gostergeGenisligi
+            AddHandler View.CustomDrawRowIndicator, AddressOf SatirNumarasi
+        End Sub
+
+        Private Sub SatirNumarasi(sender As Object, e As RowIndicatorCustomDrawEventArgs)
+            If e.Info.IsRowIndicator AndAlso e.RowHandle >= 0 Then e.Info.DisplayText = (e.RowHandle + 1).ToString
+        End Sub
+    End Class
+
+End Namespace
