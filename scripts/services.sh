@@ -19,9 +19,13 @@ fi
 
 PGBIN=/usr/lib/postgresql/15/bin
 AS=()
-if [ "$(id -u)" = 0 ]; then AS=(runuser -u postgres --); fi
 mkdir -p "$TOP/.pgdata" "$PGSOCK"
-[ "$(id -u)" = 0 ] && chown postgres "$TOP/.pgdata" "$PGSOCK"
+if [ "$(id -u)" = 0 ]; then
+  # PostgreSQL refuses to run as root: the cluster belongs to the postgres user, who must be able to reach the folder.
+  AS=(runuser -u postgres --)
+  chown postgres "$TOP/.pgdata" "$PGSOCK"
+  d="$TOP"; while [ "$d" != / ]; do "${AS[@]}" test -x "$d" || chmod o+x "$d"; d=$(dirname "$d"); done
+fi
 if [ ! -f "$TOP/.pgdata/PG_VERSION" ]; then
   "${AS[@]}" "$PGBIN/initdb" -D "$TOP/.pgdata" -U postgres -A trust -E UTF8 --locale=C.UTF-8 >/dev/null
 fi

@@ -279,6 +279,7 @@ VALUES(@KOD,@ISTKOD)"
                 If e.Item.Name.ToString.Trim = BarButtonItem1.Name Then ''KAYDET KISMINDAN İSE KAYDET && YENİ KISMINDA İSE FALSE
                     Msg.Mesaj(Msg.Saved, False)
                     txtoprkod.Properties.ReadOnly = True
+                    BarButtonItem4.Enabled = True
                 Else
                     txtopradi.Text = ""
                     txtoprkod.Text = ""
@@ -461,6 +462,7 @@ VALUES(@KOD,@ISTKOD)"
 
             bekle = False
             txtoprkod.Properties.ReadOnly = True
+            BarButtonItem4.Enabled = True
 
             txtoprkod.Focus()
         Catch ex As Exception

@@ -1,6 +1,6 @@
 ' Stand-in for DevExpress (DevExpress.XtraLayout, DevExpress.XtraTab): a LayoutControl shows the controls its items
 ' hold at their own bounds, each with its item text as a label; a tabbed group shows the controls of its selected
-' page and a strip to switch pages. XtraTabControl is a TabControl.
+' page and a strip to switch pages (with the pages' header buttons). XtraTabControl is a TabControl.
 Imports System.ComponentModel
 Imports System.Collections.ObjectModel
 Imports DevExpress.Utils
@@ -78,6 +78,12 @@ Namespace DevExpress.XtraLayout
                                                  .Name = page.Name, .Tag = page}
                 AddHandler tab.Click, Sub() tabs.SelectedTabPage = p
                 strip.Controls.Add(tab)
+                For Each hb In page.CustomHeaderButtons.OfType(Of DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton)().Where(Function(b) b.Visible)
+                    Dim pressed = hb
+                    Dim btn As New Button With {.Text = hb.Caption, .AutoSize = True, .Enabled = hb.Enabled, .TabStop = False}
+                    AddHandler btn.Click, Sub() p.PerformClick(pressed)
+                    strip.Controls.Add(btn)
+                Next
             Next
             Controls.Add(strip)
             _made.Add(strip)
