@@ -133,6 +133,11 @@ Namespace DevExpress.XtraEditors
             End If
         End Sub
 
+        ''' <summary>Presses a key in the editor as the user would: raises KeyDown.</summary>
+        Public Sub PerformKeyDown(key As Keys)
+            InnerKeyDown(Inner, New KeyEventArgs(key))
+        End Sub
+
         Protected Overrides Sub OnGotFocus(e As EventArgs)
             MyBase.OnGotFocus(e)
             If Inner.CanFocus Then Inner.Focus()

@@ -97,6 +97,13 @@ Namespace DevExpress.XtraGrid
             _mainView?.RaiseDoubleClick()
         End Sub
 
+        ''' <summary>Presses a key on the grid as the user would: raises KeyDown here and on the main view.</summary>
+        Public Sub PerformKeyDown(key As Keys)
+            Dim e As New KeyEventArgs(key)
+            OnKeyDown(e)
+            View?.RaiseKeyDown(e)
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             Initializing = True
         End Sub
