@@ -4,17 +4,6 @@ Imports MivaNia
 ''' <summary>İstasyon tanımlama ve istasyon listesi: ana menüden açılan ekran ve seçici, veritabanı üzerinden.</summary>
 Public Class IstasyonTestleri
 
-    Private Shared Function Satir(view As GridView, alan As String, deger As String) As Integer
-        For i = 0 To view.DataRowCount - 1
-            If view.GetRowCellValue(i, alan).ToString.Trim = deger Then Return i
-        Next
-        Throw New Exception(deger & " listede yok")
-    End Function
-
-    Private Shared Function Benzersiz(onEk As String) As String
-        Return onEk & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
-    End Function
-
     Private Shared Function OperatorEkle() As String
         Dim Kod = Benzersiz("O")
         Sorgu("INSERT INTO {db}..TOPERATOR (OPRKOD, OPRADISOYADI, OPRSIFRE, OPRDURUM) VALUES (@p0, 'Veli Çelik', '', 1)", Kod)

@@ -4,17 +4,6 @@ Imports MivaNia
 ''' <summary>Operasyon ve operasyon grup tanımları: ana menüden açılan ekranlar, veritabanı üzerinden.</summary>
 Public Class OperasyonTestleri
 
-    Private Shared Function Satir(view As GridView, alan As String, deger As String) As Integer
-        For i = 0 To view.DataRowCount - 1
-            If view.GetRowCellValue(i, alan).ToString.Trim = deger Then Return i
-        Next
-        Throw New Exception(deger & " listede yok")
-    End Function
-
-    Private Shared Function Benzersiz(onEk As String) As String
-        Return onEk & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
-    End Function
-
     Private Shared Function OperasyonEkle(Optional istasyon As String = "") As String
         Dim Kod = Benzersiz("OP")
         Sorgu("INSERT INTO {db}..TURTROTA (URTROTAKOD, URTROTAACIKLAMA, URTROTAISLCINS, URTROTADEPO) VALUES (@p0, @p1, 'Talaşlı', 'MERKEZ')", Kod, Kod & " ADI")

@@ -116,9 +116,22 @@ Public Module Ortam
         If Pencere IsNot Nothing Then Bekleyen.Value.Invoke(Pencere)
     End Sub
 
+    ''' <summary>Verilen ön ekle benzersiz bir kod üretir.</summary>
+    Public Function Benzersiz(onEk As String) As String
+        Return onEk & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+    End Function
+
+    ''' <summary>Izgarada alanı verilen değeri taşıyan satırın tutamacını döner.</summary>
+    Public Function Satir(view As DevExpress.XtraGrid.Views.Grid.GridView, alan As String, deger As String) As Integer
+        For i = 0 To view.DataRowCount - 1
+            If view.GetRowCellValue(i, alan).ToString.Trim = deger Then Return i
+        Next
+        Throw New Exception(deger & " listede yok")
+    End Function
+
     ''' <summary>Şirket veritabanına etkin, birinci tipte bir istasyon ekler ve kodunu döner.</summary>
     Public Function IstasyonEkle() As String
-        Dim Kod = "IST" & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+        Dim Kod = Benzersiz("IST")
         Sorgu("INSERT INTO {db}..TMAKINE (MAKKOD, MAKADI, MAKDURUM, MAKTIPI) VALUES (@p0, @p1, 'Aktif', 1)", Kod, Kod & " Adı")
         Return Kod
     End Function

@@ -4,17 +4,6 @@ Imports MivaNia
 ''' <summary>Arıza, duruş ve operatör tanımları: ana menüden açılan ekranlar, veritabanı üzerinden.</summary>
 Public Class TanimTestleri
 
-    Private Shared Function Satir(view As GridView, alan As String, deger As String) As Integer
-        For i = 0 To view.DataRowCount - 1
-            If view.GetRowCellValue(i, alan).ToString.Trim = deger Then Return i
-        Next
-        Throw New Exception(deger & " listede yok")
-    End Function
-
-    Private Shared Function Benzersiz(onEk As String) As String
-        Return onEk & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
-    End Function
-
     <Fact>
     Public Sub Ariza_IstasyonlariylaKaydedilirVeCiftTiklamaylaAcilir()
         Dim Istasyon = IstasyonEkle()
