@@ -16,6 +16,9 @@ Public Class FrmAnaMenu
         Tanimlar.DropDownItems.Add("Operatör Tanımları", Nothing, Sub() Ac(Sub(f As FrmOperatorKart) f.Yeni()))
         Tanimlar.DropDownItems.Add("Arıza Tanımları", Nothing, Sub() Ac(Of FrmTanimAriza)(Nothing))
         Tanimlar.DropDownItems.Add("Duruş Tanımları", Nothing, Sub() Ac(Of FrmTanimDurus)(Nothing))
+        Dim Uretim As New ToolStripMenuItem("Üretim")
+        Uretim.DropDownItems.Add("MRP Kayıtları", Nothing, Sub() Ac(Of FrmMrpKayitlari)(Nothing))
+        AnaMenu.Items.Add(Uretim)
         AnaMenu.Items.Add(Tanimlar)
         Controls.Add(AnaMenu)
         MainMenuStrip = AnaMenu

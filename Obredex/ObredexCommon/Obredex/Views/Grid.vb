@@ -18,6 +18,15 @@ Namespace ObredexCommon.Obredex.Views
             AddHandler View.CustomDrawRowIndicator, AddressOf SatirNumarasi
         End Sub
 
+        ''' <summary>Liste ızgarası: salt okunur, satır numaralı gösterge; istenirse filtre satırı.</summary>
+        Public Sub ListeAyar(gostergeGenisligi As Integer, Optional filtreSatiri As Boolean = False)
+            View.OptionsBehavior.Editable = False
+            View.OptionsView.ShowIndicator = True
+            View.OptionsView.ShowAutoFilterRow = filtreSatiri
+            View.IndicatorWidth = gostergeGenisligi
+            AddHandler View.CustomDrawRowIndicator, AddressOf SatirNumarasi
+        End Sub
+
         Private Sub SatirNumarasi(sender As Object, e As RowIndicatorCustomDrawEventArgs)
             If e.Info.IsRowIndicator AndAlso e.RowHandle >= 0 Then e.Info.DisplayText = (e.RowHandle + 1).ToString
         End Sub
