@@ -15,10 +15,20 @@ Namespace ObredexForms
         Public WithEvents btnGozat As New SimpleButton
         Public WithEvents btnKaydet As New SimpleButton
         Dim View As GridView
+        Dim Agac As DevExpress.XtraTreeList.TreeList
         Dim Msg As New Messages
 
         Public Sub New(view As GridView, baslik As String)
+            Me.New(baslik)
             Me.View = view
+        End Sub
+
+        Public Sub New(agac As DevExpress.XtraTreeList.TreeList, baslik As String)
+            Me.New(baslik)
+            Me.Agac = agac
+        End Sub
+
+        Private Sub New(baslik As String)
             Text = "Dışa Aktar - " & baslik
             ClientSize = New Size(520, 80)
             StartPosition = FormStartPosition.CenterParent
@@ -46,7 +56,7 @@ Namespace ObredexForms
                 Exit Sub
             End If
             Try
-                View.ExportToXlsx(txtDosya.Text.Trim)
+                If Agac IsNot Nothing Then Agac.ExportToXlsx(txtDosya.Text.Trim) Else View.ExportToXlsx(txtDosya.Text.Trim)
                 DialogResult = DialogResult.OK
                 Close()
             Catch ex As Exception

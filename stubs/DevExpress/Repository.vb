@@ -282,7 +282,35 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemCheckEdit
         Inherits RepositoryItem
+        Private _caption As String = ""
         Public Property NullStyle As StyleIndeterminate
+
+        Public Property Caption As String
+            Get
+                Return _caption
+            End Get
+            Set(value As String)
+                _caption = If(value, "")
+                Changed()
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>Checked items of Items, stored as their values joined by SeparatorChar.</summary>
+    Public Class RepositoryItemCheckedComboBoxEdit
+        Inherits RepositoryItemButtonEdit
+        Public ReadOnly Property Items As New CheckedListBoxItemCollection
+        Public Property IncrementalSearch As Boolean
+        Public Property ItemAutoHeight As Boolean
+        Public Property SelectAllItemCaption As String = ""
+        Public Property SeparatorChar As Char = ","c
+
+        ''' <summary>The descriptions of the stored values, in their order.</summary>
+        Friend Function DisplayText(value As Object) As String
+            If value Is Nothing OrElse value Is DBNull.Value Then Return ""
+            Return String.Join(SeparatorChar & " ", value.ToString().Split(SeparatorChar).Where(Function(v) v.Trim() <> "").
+                Select(Function(v) If(Items.FirstOrDefault(Function(i) SameValue(i.Value, v))?.Description, v.Trim())))
+        End Function
     End Class
 
     Public Class RepositoryItemRadioGroup
@@ -509,6 +537,19 @@ Namespace DevExpress.XtraEditors.Controls
             For Each c In columns
                 Add(c)
             Next
+        End Sub
+    End Class
+
+    Public Class CheckedListBoxItem
+        Public Property Value As Object
+        Public Property Description As String
+    End Class
+
+    Public Class CheckedListBoxItemCollection
+        Inherits Collection(Of CheckedListBoxItem)
+
+        Public Overloads Sub Add(value As Object, description As String)
+            Add(New CheckedListBoxItem With {.Value = value, .Description = description})
         End Sub
     End Class
 

@@ -77,6 +77,7 @@ Namespace DevExpress.Utils
         Public Property ForeColor As Color
         Public Property BorderColor As Color
         Public Property Font As Font
+        Public Property FontStyleDelta As FontStyle
         Public ReadOnly Property Options As New AppearanceOptions
         Public ReadOnly Property TextOptions As New TextOptions
     End Class

@@ -335,6 +335,7 @@ Namespace DevExpress.XtraBars
         Public Property Form As Control
         Public Property MaxItemId As Integer
         Public Property MainMenu As Bar
+        Public Property AllowCustomization As Boolean = True
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub

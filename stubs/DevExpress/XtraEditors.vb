@@ -650,6 +650,124 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
+    ''' <summary>A check box with Properties.Caption; EditValue is the Boolean of Checked.</summary>
+    Public Class CheckEdit
+        Inherits BaseEdit
+        Private _shown As Boolean
+
+        Public Event CheckedChanged As EventHandler
+
+        Public Sub New()
+            EditValue = False
+            AddHandler DirectCast(Inner, CheckBox).CheckedChanged, Sub() If Not Showing Then Checked = DirectCast(Inner, CheckBox).Checked
+        End Sub
+
+        Protected Overrides Function CreateProperties() As RepositoryItem
+            Return New RepositoryItemCheckEdit
+        End Function
+
+        Protected Overrides Function CreateInner() As Control
+            Return New CheckBox
+        End Function
+
+        Public Shadows ReadOnly Property Properties As RepositoryItemCheckEdit
+            Get
+                Return DirectCast(Props, RepositoryItemCheckEdit)
+            End Get
+        End Property
+
+        Public Property Checked As Boolean
+            Get
+                Return Equals(EditValue, True)
+            End Get
+            Set(value As Boolean)
+                EditValue = value
+            End Set
+        End Property
+
+        Protected Overrides Sub OnInnerEdited()
+        End Sub
+
+        Protected Overrides Sub ShowValue()
+            DirectCast(Inner, CheckBox).Checked = Checked
+            If Checked = _shown Then Return
+            _shown = Checked
+            RaiseEvent CheckedChanged(Me, EventArgs.Empty)
+        End Sub
+
+        Friend Overrides Sub ApplyProperties()
+            Showing = True
+            Try
+                Inner.Text = Properties.Caption
+                Inner.Enabled = Not Properties.ReadOnly
+            Finally
+                Showing = False
+            End Try
+        End Sub
+    End Class
+
+    ''' <summary>Two panels with a splitter between them: side by side, or Panel1 above Panel2 when Horizontal is False.</summary>
+    Public Class SplitContainerControl
+        Inherits Control
+        Implements ISupportInitialize
+        Private ReadOnly _splitter As New Splitter
+        Private _horizontal As Boolean = True
+
+        Public Sub New()
+            Controls.Add(Panel2)
+            Controls.Add(_splitter)
+            Controls.Add(Panel1)
+            Panel2.Dock = DockStyle.Fill
+            Yerlesim()
+        End Sub
+
+        Public ReadOnly Property Panel1 As New SplitGroupPanel
+        Public ReadOnly Property Panel2 As New SplitGroupPanel
+
+        Public Property Horizontal As Boolean
+            Get
+                Return _horizontal
+            End Get
+            Set(value As Boolean)
+                _horizontal = value
+                Yerlesim()
+            End Set
+        End Property
+
+        Public Property SplitterPosition As Integer
+            Get
+                Return If(_horizontal, Panel1.Width, Panel1.Height)
+            End Get
+            Set(value As Integer)
+                If _horizontal Then Panel1.Width = value Else Panel1.Height = value
+            End Set
+        End Property
+
+        Private Sub Yerlesim()
+            Dim konum = SplitterPosition
+            Panel1.Dock = If(_horizontal, DockStyle.Left, DockStyle.Top)
+            _splitter.Dock = Panel1.Dock
+            SplitterPosition = konum
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class SplitGroupPanel
+        Inherits Panel
+        Implements ISupportInitialize
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
     Public Class LabelControl
         Inherits Label
 
@@ -667,6 +785,7 @@ Namespace DevExpress.XtraEditors
     Public Class SimpleButton
         Inherits Button
         Public ReadOnly Property ImageOptions As New SimpleButtonImageOptions
+        Public ReadOnly Property Appearance As New AppearanceObject
     End Class
 
     Public Class ListBoxControl

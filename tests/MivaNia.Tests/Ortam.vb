@@ -65,6 +65,15 @@ Public Module Ortam
                  End Function)
     End Sub
 
+    ''' <summary>Koşul arayüz iş parçacığında doğru olana dek (en çok 30 saniye) bekler; bu arada arayüz işlerini sürdürür.</summary>
+    Public Sub Bekle(kosul As Func(Of Boolean))
+        Dim Son = Date.Now.AddSeconds(30)
+        Do Until Calistir(kosul)
+            If Date.Now > Son Then Throw New TimeoutException("Beklenen durum gelmedi")
+            Thread.Sleep(50)
+        Loop
+    End Sub
+
     ''' <summary>Ana menüden verilen girişe tıklar ve açılan ekranı döner.</summary>
     Public Function Ac(Of T As Form)(giris As String) As T
         Return Calistir(Function()

@@ -7,6 +7,17 @@ Namespace ObredexCommon.Obredex.Editors
         Private Sub New()
         End Sub
 
+        ''' <summary>Sütunun yanında düğme istenip istenmediği (burada sütunlar düğmesizdir).</summary>
+        Public Enum ButtonType
+            None
+            Small
+        End Enum
+
+        Public Shared Sub Column(sutun As DevExpress.XtraTreeList.Columns.TreeListColumn, bicim As String, Optional dugme As ButtonType = ButtonType.None)
+            sutun.Format.FormatType = FormatType.Numeric
+            sutun.Format.FormatString = bicim
+        End Sub
+
         Public Shared Sub CalcEdit(editor As DevExpress.XtraEditors.CalcEdit, bicim As String)
             With editor.Properties
                 .DisplayFormat.FormatType = FormatType.Numeric

@@ -5,9 +5,14 @@ Namespace ObredexCommon.Obredex.Views
     ''' <summary>Izgaralara hazır ayarlar uygular.</summary>
     Public Class Grid
         Dim View As GridView
+        Dim Agac As DevExpress.XtraTreeList.TreeList
 
         Public Sub New(view As GridView)
             Me.View = view
+        End Sub
+
+        Public Sub New(agac As DevExpress.XtraTreeList.TreeList)
+            Me.Agac = agac
         End Sub
 
         ''' <summary>Veri girişi ızgarası: düzenlenebilir, satır numaralı gösterge.</summary>
@@ -20,6 +25,11 @@ Namespace ObredexCommon.Obredex.Views
 
         ''' <summary>Liste ızgarası: salt okunur, satır numaralı gösterge; istenirse filtre satırı.</summary>
         Public Sub ListeAyar(gostergeGenisligi As Integer, Optional filtreSatiri As Boolean = False)
+            If Agac IsNot Nothing Then
+                Agac.OptionsBehavior.Editable = False
+                Agac.OptionsView.ShowAutoFilterRow = filtreSatiri
+                Exit Sub
+            End If
             View.OptionsBehavior.Editable = False
             View.OptionsView.ShowIndicator = True
             View.OptionsView.ShowAutoFilterRow = filtreSatiri
