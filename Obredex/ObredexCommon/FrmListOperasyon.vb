@@ -1,3 +1,4 @@
+' Üreticinin kitaplığından bu modülün çağırdığı parça yerine yazılmış çalışan karşılık; kitaplığın kendisi elde edilemiyor.
 Namespace ObredexCommon
 
     ''' <summary>Operasyon seçimi: TURTROTA tablosunu listeler, seçilen operasyon Result'a eklenir.</summary>

@@ -1,3 +1,4 @@
+' Üreticinin kitaplığından bu modülün çağırdığı parça yerine yazılmış çalışan karşılık; kitaplığın kendisi elde edilemiyor.
 Imports System.Globalization
 
 Namespace ObredexCommon.Obredex

@@ -1,3 +1,4 @@
+' Üreticinin kitaplığından bu modülün çağırdığı parça yerine yazılmış çalışan karşılık; kitaplığın kendisi elde edilemiyor.
 Namespace ObredexCommon.Obredex.Enums
 
     ''' <summary>Modüller; sayısal değerleri veritabanına yazılır.</summary>
