@@ -100,7 +100,6 @@ Namespace DevExpress.Utils.Drawing
     Public Class IndicatorObjectInfoArgs
         Public Property IsRowIndicator As Boolean = True
         Public Property DisplayText As String = ""
-        Public Property ImageIndex As Integer = -1
     End Class
 
 End Namespace

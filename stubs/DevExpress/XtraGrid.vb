@@ -180,8 +180,6 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property Name As String = ""
         Public ReadOnly Property OptionsColumn As New OptionsColumn
         Public ReadOnly Property Summary As New GridColumnSummaryItemCollection
-        Public ReadOnly Property AppearanceCell As New AppearanceObject
-        Public ReadOnly Property AppearanceHeader As New AppearanceObject
         Public ReadOnly Property DisplayFormat As New FormatInfo
 
         Public Property Caption As String
@@ -558,12 +556,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Get
         End Property
 
-        Public ReadOnly Property RowCount As Integer
-            Get
-                Return _list.Count
-            End Get
-        End Property
-
         Public Function IsDataRow(rowHandle As Integer) As Boolean
             Return rowHandle >= 0 AndAlso rowHandle < _list.Count
         End Function
@@ -757,14 +749,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 If g.DataSource IsNot Nothing AndAlso g.BindingContext IsNot Nothing Then g.BindingContext(g.DataSource).EndCurrentEdit()
             Catch
             End Try
-        End Sub
-
-        Public Sub PostEditor()
-            CloseEditor()
-        End Sub
-
-        Public Sub UpdateCurrentRow()
-            CloseEditor()
         End Sub
 
         Public Sub ClearColumnsFilter()

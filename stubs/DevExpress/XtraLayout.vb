@@ -277,28 +277,8 @@ Namespace DevExpress.XtraTab
 
     Public Class XtraTabPage
         Inherits TabPage
-        Private _owner As TabControl
-        Private _index As Integer
 
         Public ReadOnly Property ImageOptions As New XtraTabPageImageOptions
-
-        ''' <summary>False takes the page out of its tab control; True puts it back at its place.</summary>
-        Public Property PageVisible As Boolean
-            Get
-                Return _owner Is Nothing
-            End Get
-            Set(value As Boolean)
-                If value = PageVisible Then Return
-                If value Then
-                    _owner.TabPages.Insert(Math.Min(_index, _owner.TabPages.Count), Me)
-                    _owner = Nothing
-                ElseIf TypeOf Parent Is TabControl Then
-                    _owner = DirectCast(Parent, TabControl)
-                    _index = _owner.TabPages.IndexOf(Me)
-                    _owner.TabPages.Remove(Me)
-                End If
-            End Set
-        End Property
     End Class
 
 End Namespace

@@ -117,16 +117,6 @@ Namespace DevExpress.XtraTreeList
             End Set
         End Property
 
-        Public Property FocusedNode As TreeListNode
-            Get
-                Return _focused
-            End Get
-            Set(value As TreeListNode)
-                _focused = value
-                OdagiGoster()
-            End Set
-        End Property
-
         ''' <summary>There is no filter row or find panel here, so there is no filter to clear.</summary>
         Public Sub ClearColumnsFilter()
         End Sub
