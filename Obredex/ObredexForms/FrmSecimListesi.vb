@@ -21,6 +21,8 @@ Namespace ObredexForms
         Public WithEvents btnSec As New DevExpress.XtraEditors.SimpleButton
         Dim Sorgu As String
         Dim Msg As New Messages
+        ''' <summary>Sorgunun parametreleri (açılıştan önce eklenir).</summary>
+        Protected ReadOnly Parametreler As New List(Of SqlParameter)
 
         ''' <param name="sutunlar">Sırayla alan adı ve başlığı.</param>
         Protected Sub New(baslik As String, sorgu As String, ParamArray sutunlar As String())
@@ -29,14 +31,7 @@ Namespace ObredexForms
             Size = New Size(640, 480)
             StartPosition = FormStartPosition.CenterParent
             KeyPreview = True
-            For i = 0 To sutunlar.Length - 2 Step 2
-                GridView1.Columns.Add(New GridColumn With {.FieldName = sutunlar(i), .Caption = sutunlar(i + 1), .Visible = True, .VisibleIndex = i \ 2})
-            Next
-            GridView1.OptionsBehavior.Editable = False
-            GridView1.GridControl = GridControl1
-            GridControl1.MainView = GridView1
-            GridControl1.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {GridView1})
-            GridControl1.Dock = DockStyle.Fill
+            Izgara(GridControl1, GridView1, sutunlar)
             btnSec.Text = "Seç"
             btnSec.Dock = DockStyle.Right
             Dim Alt As New Panel With {.Dock = DockStyle.Bottom, .Height = 36, .Padding = New Padding(4)}
@@ -45,12 +40,26 @@ Namespace ObredexForms
             Controls.Add(Alt)
         End Sub
 
+        ''' <summary>Izgarayı görünümüyle birleştirir, salt okunur sütunlarını (alan adı, başlık sırasıyla) ekler.</summary>
+        Friend Shared Sub Izgara(grid As GridControl, view As GridView, ParamArray sutunlar As String())
+            For i = 0 To sutunlar.Length - 2 Step 2
+                view.Columns.Add(New GridColumn With {.FieldName = sutunlar(i), .Caption = sutunlar(i + 1), .Visible = True, .VisibleIndex = i \ 2})
+            Next
+            view.OptionsBehavior.Editable = False
+            view.GridControl = grid
+            grid.MainView = view
+            grid.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {view})
+            grid.Dock = DockStyle.Fill
+        End Sub
+
         ''' <summary>Seçilen satırı sonuç listesine ekler.</summary>
         Protected MustOverride Sub Secildi(satir As DataRow)
 
         Private Sub FrmSecimListesi_Load(sender As Object, e As EventArgs) Handles Me.Load
             Try
-                GridControl1.DataSource = DataFill.Datatable(New SqlCommand(Sorgu, Islemler.Command.Connection))
+                Dim Komut As New SqlCommand(Sorgu, Islemler.Command.Connection)
+                Komut.Parameters.AddRange(Parametreler.ToArray)
+                GridControl1.DataSource = DataFill.Datatable(Komut)
             Catch ex As Exception
                 Msg.Hata(ex)
             End Try
