@@ -19,6 +19,11 @@ Namespace ObredexCommon.Obredex.Editors
             sutun.Format.FormatString = bicim
         End Sub
 
+        Public Shared Sub Column(sutun As DevExpress.XtraGrid.Columns.GridColumn, bicim As String, Optional dugme As ButtonType = ButtonType.None)
+            sutun.DisplayFormat.FormatType = FormatType.Numeric
+            sutun.DisplayFormat.FormatString = bicim
+        End Sub
+
         Public Shared Sub CalcEdit(editor As DevExpress.XtraEditors.CalcEdit, bicim As String)
             With editor.Properties
                 .DisplayFormat.FormatType = FormatType.Numeric

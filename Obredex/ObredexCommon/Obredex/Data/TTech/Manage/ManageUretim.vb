@@ -1,9 +1,10 @@
+' Üreticinin kitaplığından bu modülün çağırdığı parça yerine yazılmış çalışan karşılık; kitaplığın kendisi elde edilemiyor.
 Imports System.Data.SqlClient
 Imports ObredexCommon.Obredex.Data.TTech.Models.ModelUretimGrup
 Imports ObredexCommon.Obredex.Data.TTech.Models.ModelUretimGrup.URTISHAR
 Imports ObredexCommon.Obredex.Enums
 
-Namespace YObredex.Data.TTech.Manage
+Namespace ObredexCommon.Obredex.Data.TTech.Manage
     Public Class ManageUretim
         Inherits ObredexCommon.Obredex.Data.TTech.Models.ModelUretimGrup
 
@@ -65,7 +66,7 @@ Namespace YObredex.Data.TTech.Manage
             End Try
         End Function
 
-        Public Function IsEmriKapama(ByVal IsEmri As List(Of URTISFIS)) As List(Of IResultUretim)
+        Public Function IsEmriKapama(ByVal IsEmri As List(Of TURTISFIS)) As List(Of IResultUretim)
             Try
                 Dim lst As List(Of IResultUretim) = New List(Of IResultUretim)
                 Dim HareketInsert As List(Of IResultUretimHar) = New List(Of IResultUretimHar)
@@ -113,7 +114,7 @@ VALUES('" & Con.DateToSting(itm.URTISTAR) & "','" & SqlMetin(itm.URTISNO) & "','
                     End If
 
                     For i = 0 To itm.ISHAREKET.Count - 1
-                        Dim Hareket As URTISHAR = itm.ISHAREKET(i)
+                        Dim Hareket As TURTISHAR = itm.ISHAREKET(i)
                         If Hareket.URTISHARSTKKOD <> "" Then
                             Dim OpMiktar As Decimal = AcikIsEmriMiktari(Hareket.URTISHAROPRTAKIPNO)
                             If OpMiktar <= 0 Then
@@ -153,7 +154,7 @@ VALUES('" & Con.DateToSting(itm.URTISTAR) & "','" & SqlMetin(itm.URTISNO) & "','
                             Command.CommandText = "SELECT TOP 1 URTISHARID FROM " & ObredexCommon.Islemler.SirketName & "..URTISHAR WITH(NOLOCK) WHERE URTISHARISEMRNO = '" & SqlMetin(Hareket.URTISHARISEMRNO) & "' ORDER BY URTISHARID ASC"
                             UstIsEmriEvrNoId = Command.ExecuteScalar
 
-                            If UstTakipNoId = UstIsEmriEvrNoId Then
+                            If UstTakipNoId = UstIsEmriEvrNoId And Not itm.STOKTUKETIMIKAPALI Then
                                 Command.CommandText = "WITH UstRecete AS (
                                 SELECT 
                                     T1.URTEMRHARSTKKOD,
@@ -196,7 +197,7 @@ VALUES('" & Con.DateToSting(itm.URTISTAR) & "','" & SqlMetin(itm.URTISNO) & "','
 
                                 For j = 0 To UDT.Rows.Count - 1
                                     RecCalisdimi = RecCalisdimi + 1
-                                    Dim URTRECSTKKOD As String = UDT(j).Item("URTRECSTKKOD").ToString.Trim
+                                    Dim URTRECSTKKOD As String = UDT.Rows(j).Item("URTRECSTKKOD").ToString.Trim
                                     Dim RecBakiye As Decimal = DepoBakiyeGetir(Command, URTRECSTKKOD, DepoKodu)
                                     If RecBakiye > 0 Then
                                         For Each ItmHar In UEmrHarList
@@ -208,9 +209,9 @@ VALUES('" & Con.DateToSting(itm.URTISTAR) & "','" & SqlMetin(itm.URTISNO) & "','
                                         RecBakiye = 0
                                     End If
 
-                                    Dim URTRECSTKBRM As String = UDT(j).Item("URTRECSTKBRM").ToString.Trim
-                                    Dim URTRECSTKCINS As String = UDT(j).Item("URTRECSTKCINS").ToString.Trim
-                                    Dim URTRECMIKTAR As Decimal = CDec(UDT(j).Item("URTRECMIKTAR")) * Hareket.URTISHARMIKTAR
+                                    Dim URTRECSTKBRM As String = UDT.Rows(j).Item("URTRECSTKBRM").ToString.Trim
+                                    Dim URTRECSTKCINS As String = UDT.Rows(j).Item("URTRECSTKCINS").ToString.Trim
+                                    Dim URTRECMIKTAR As Decimal = CDec(UDT.Rows(j).Item("URTRECMIKTAR")) * Hareket.URTISHARMIKTAR
 
                                     If URTRECMIKTAR > RecBakiye Then
                                         Throw New Exception(DepoKodu & " Kodlu Depoda " & URTRECSTKKOD & " Kodlu Stok Bakiyesi " & Hareket.URTISHAROPRTAKIPNO & " Takip Numaralı Operasyonu Kapatmak İçin Yetersiz ...")
@@ -232,7 +233,7 @@ VALUES('" & Con.DateToSting(itm.URTISTAR) & "','" & SqlMetin(itm.URTISNO) & "','
                                 Next
                             End If
 
-                            If RecCalisdimi = 0 Then
+                            If RecCalisdimi = 0 And Not itm.STOKTUKETIMIKAPALI Then
                                 Dim StkBakiye As Decimal = DepoBakiyeGetir(Command, Hareket.URTISHARSTKKOD, DepoKodu)
                                 If StkBakiye > 0 Then
                                     For Each ItmHar In UEmrHarList
@@ -293,20 +294,22 @@ VALUES('" & Con.DateToSting(itm.URTISTAR) & "','" & SqlMetin(itm.URTISNO) & "','
                         MAKAKTOPRKOD,MAKAKTPCNAME)
                         VALUES('" & Con.DateToSting(BastakiMakAkt, True) & "','" & SqlMetin(Hareket.URTISHARISTASYON) & "','" & 1 & "',
                         '136200','Operasyon Başladı','','" & Hareket.URTISHAROPRID & "',
-                        '" & SqlMetin(Hareket.URTISHAROPERATORKOD) & "','" & SqlMetin(My.Computer.Name.ToString.Trim) & "')"
+                        '" & SqlMetin(Hareket.URTISHAROPERATORKOD) & "','" & SqlMetin(Environment.MachineName.ToString.Trim) & "')"
                         Command.ExecuteNonQuery()
 
-                        If Not Hareket.ISHARDURUSAR Is Nothing Then
-                            For j = 0 To Hareket.ISHARDURUSAR.Count - 1
+                        For Each DurusListesi In {Hareket.ISHARDURUSLAR, Hareket.ISHARARIZALAR}
+                        If Not DurusListesi Is Nothing Then
+                            For j = 0 To DurusListesi.Count - 1
                                 Command.CommandText = "INSERT INTO " & ObredexCommon.Islemler.SirketName & "..MAKINEAKT(MAKAKTTAR,MAKAKTKOD,MAKAKTDURUM,
                                 MAKAKTISLKOD,MAKAKTISLACIK,MAKAKTNEDEN,MAKAKTOPRID,
                                 MAKAKTOPRKOD,MAKAKTPCNAME)
-                                VALUES('" & Con.DateToSting(Hareket.ISHARDURUSAR(j).MAKAKTTAR) & "','" & SqlMetin(Hareket.ISHARDURUSAR(j).MAKAKTKOD) & "','" & Hareket.ISHARDURUSAR(j).MAKAKTDURUM & "',
-                                '" & SqlMetin(Hareket.ISHARDURUSAR(j).MAKAKTISLKOD) & "','" & SqlMetin(Hareket.ISHARDURUSAR(j).MAKAKTISLACIK) & "','" & SqlMetin(Hareket.ISHARDURUSAR(j).MAKAKTNEDEN) & "',
-                                '" & Hareket.ISHARDURUSAR(j).MAKAKTOPRID & "','" & SqlMetin(Hareket.ISHARDURUSAR(j).MAKAKTOPRKOD) & "','" & SqlMetin(Hareket.ISHARDURUSAR(j).MAKAKTPCNAME) & "')"
+                                VALUES('" & Con.DateToSting(DurusListesi(j).MAKAKTTAR, True) & "','" & SqlMetin(DurusListesi(j).MAKAKTKOD) & "','" & DurusListesi(j).MAKAKTDURUM & "',
+                                '" & SqlMetin(DurusListesi(j).MAKAKTISLKOD) & "','" & SqlMetin(DurusListesi(j).MAKAKTISLACIK) & "','" & SqlMetin(DurusListesi(j).MAKAKTNEDEN) & "',
+                                '" & DurusListesi(j).MAKAKTOPRID & "','" & SqlMetin(DurusListesi(j).MAKAKTOPRKOD) & "','" & SqlMetin(DurusListesi(j).MAKAKTPCNAME) & "')"
                                 Command.ExecuteNonQuery()
                             Next
                         End If
+                        Next
 
                         Dim SonkiMakAkt As DateTime = Hareket.URTISHARBITTAR
                         Command.CommandText = "INSERT INTO " & ObredexCommon.Islemler.SirketName & "..MAKINEAKT(MAKAKTTAR,MAKAKTKOD,MAKAKTDURUM,
@@ -314,7 +317,7 @@ VALUES('" & Con.DateToSting(itm.URTISTAR) & "','" & SqlMetin(itm.URTISNO) & "','
                         MAKAKTOPRKOD,MAKAKTPCNAME)
                         VALUES('" & Con.DateToSting(SonkiMakAkt, True) & "','" & SqlMetin(Hareket.URTISHARISTASYON) & "','" & 0 & "',
                         '136200','Operasyon Tamamlandı','','" & Hareket.URTISHAROPRID & "',
-                        '" & SqlMetin(Hareket.URTISHAROPERATORKOD) & "','" & SqlMetin(My.Computer.Name.ToString.Trim) & "')"
+                        '" & SqlMetin(Hareket.URTISHAROPERATORKOD) & "','" & SqlMetin(Environment.MachineName.ToString.Trim) & "')"
 
                         Command.ExecuteNonQuery()
 
@@ -420,5 +423,168 @@ WHERE URTEMRHARUSTKOD='" & SqlMetin(stkkod) & "' AND URTEMRHARSTKKOD<>'" & SqlMe
                 Throw ex
             End Try
         End Function
+
+        ''' <summary>Üretim günlüğüne (TURTLOG) bir satır yazar: konu, kayıt kodu, üretim emri, kullanıcı, açıklamalar, takip no.</summary>
+        Public Sub InsertUrtLog(ByVal Tarih As DateTime, ByVal Konu As UrtLogKonu, Optional ByVal KayitKod As String = "", Optional ByVal KayitKod2 As String = "",
+                                Optional ByVal RefNo As Integer = 0, Optional ByVal IslemRefNo As Integer = 0, Optional ByVal LogKulKod As String = "",
+                                Optional ByVal Aciklama1 As String = "", Optional ByVal Aciklama2 As String = "", Optional ByVal Aciklama3 As String = "",
+                                Optional ByVal Aciklama4 As String = "", Optional ByVal Aciklama5 As String = "", Optional ByVal Miktar1 As Decimal = 0,
+                                Optional ByVal Miktar2 As Decimal = 0, Optional ByVal Miktar3 As Decimal = 0, Optional ByVal Miktar4 As Decimal = 0,
+                                Optional ByVal Miktar5 As Decimal = 0, Optional ByVal TakipNo As String = "", Optional ByVal TakipNo2 As String = "")
+            Dim Sorgu As New SqlCommand("INSERT INTO " & SirketName & "..TURTLOG (LOGTAR, LOGKONU, LOGREFNO, LOGKYTKOD, LOGKULKOD, LOGTAKIPNO, LOGACIK1, LOGACIK2, LOGACIK3, LOGACIK4, LOGACIK5)
+VALUES (@TAR, @KONU, @REFNO, @KYTKOD, @KULKOD, @TAKIPNO, @ACIK1, @ACIK2, @ACIK3, @ACIK4, @ACIK5)", Command.Connection, Command.Transaction)
+            With Sorgu.Parameters
+                .AddWithValue("@TAR", Tarih)
+                .AddWithValue("@KONU", CInt(Konu))
+                .AddWithValue("@REFNO", RefNo)
+                .AddWithValue("@KYTKOD", If(KayitKod, ""))
+                .AddWithValue("@KULKOD", If(String.IsNullOrEmpty(LogKulKod), KulKod, LogKulKod))
+                .AddWithValue("@TAKIPNO", If(String.IsNullOrEmpty(TakipNo), If(TakipNo2, ""), TakipNo))
+                .AddWithValue("@ACIK1", If(Aciklama1, ""))
+                .AddWithValue("@ACIK2", If(Aciklama2, ""))
+                .AddWithValue("@ACIK3", If(Aciklama3, ""))
+                .AddWithValue("@ACIK4", If(Aciklama4, ""))
+                .AddWithValue("@ACIK5", If(Aciklama5, ""))
+            End With
+            Sorgu.ExecuteNonQuery()
+        End Sub
+
+        ''' <summary>
+        ''' Bir operasyon kapamasını geri alır: fişin o operasyona ait satırlarını, başlangıç-bitiş arasındaki
+        ''' makine hareketlerini ve kapamanın stok fişi satırlarını siler. Düzeltmede fiş başlığı kalır
+        ''' (IsEmriKapama onu günceller); değilse satırı kalmayan fiş de silinir.
+        ''' </summary>
+        Public Sub OperasyonGeriAl(ByVal FisId As Integer, ByVal OprId As Integer, ByVal BasTar As String, ByVal BitTar As String, Optional ByVal Duzeltme As Boolean = False)
+            Dim Sorgu As New SqlCommand("", Command.Connection, Command.Transaction)
+            Sorgu.Parameters.AddWithValue("@FISID", FisId)
+            Sorgu.Parameters.AddWithValue("@OPRID", OprId)
+            Sorgu.Parameters.AddWithValue("@BASTAR", TarihCoz(BasTar))
+            Sorgu.Parameters.AddWithValue("@BITTAR", TarihCoz(BitTar))
+            Sorgu.Parameters.AddWithValue("@KAYNAK", CInt(Moduller.Uretim))
+            Sorgu.CommandText = "SELECT T1.URTISHAROPRTAKIPNO, ISNULL(T2.URTISNO,'') AS URTISNO, T2.URTISTAR FROM " & SirketName & "..TURTISHAR T1 WITH(NOLOCK)
+INNER JOIN " & SirketName & "..TURTISFIS T2 WITH(NOLOCK) ON T1.URTISHARFISID=T2.URTISID WHERE T1.URTISHARFISID=@FISID AND T1.URTISHAROPRID=@OPRID"
+            Dim Satirlar As New DataTable
+            Using Adaptor As New SqlDataAdapter(Sorgu)
+                Adaptor.Fill(Satirlar)
+            End Using
+            For Each Satir As DataRow In Satirlar.Rows
+                Dim Stok As New SqlCommand("DELETE FROM " & SirketName & "..STKHAR WHERE STKHARACIKLAMA=@ACIKLAMA AND STKHARREFNO IN (SELECT STKFISREFNO FROM " & SirketName & "..STKFIS
+WHERE STKFISKAYNAK=@KAYNAK AND STKFISTAR=@TAR AND ISNULL(STKFISEVRAKNO2,'')=@EVRAKNO)", Command.Connection, Command.Transaction)
+                Stok.Parameters.AddWithValue("@ACIKLAMA", Satir("URTISHAROPRTAKIPNO").ToString.Trim & " Takip Numaralı Operasyon İçin Oluşturulmuştur.")
+                Stok.Parameters.AddWithValue("@KAYNAK", CInt(Moduller.Uretim))
+                Stok.Parameters.AddWithValue("@TAR", Satir("URTISTAR"))
+                Stok.Parameters.AddWithValue("@EVRAKNO", Satir("URTISNO").ToString.Trim)
+                Stok.ExecuteNonQuery()
+            Next
+            Sorgu.CommandText = "DELETE FROM " & SirketName & "..STKFIS WHERE STKFISKAYNAK=@KAYNAK AND NOT EXISTS (SELECT 1 FROM " & SirketName & "..STKHAR WHERE STKHARREFNO=STKFISREFNO)
+AND STKFISEVRAKNO2 IN (SELECT URTISNO FROM " & SirketName & "..TURTISFIS WHERE URTISID=@FISID)"
+            Sorgu.ExecuteNonQuery()
+            Sorgu.CommandText = "DELETE FROM " & SirketName & "..TMAKINEAKT WHERE MAKAKTOPRID=@OPRID AND MAKAKTTAR>=@BASTAR AND MAKAKTTAR<=@BITTAR"
+            Sorgu.ExecuteNonQuery()
+            Sorgu.CommandText = "DELETE FROM " & SirketName & "..TURTISHAR WHERE URTISHARFISID=@FISID AND URTISHAROPRID=@OPRID"
+            Sorgu.ExecuteNonQuery()
+            If Not Duzeltme Then
+                Sorgu.CommandText = "DELETE FROM " & SirketName & "..TURTISFIS WHERE URTISID=@FISID AND NOT EXISTS (SELECT 1 FROM " & SirketName & "..TURTISHAR WHERE URTISHARFISID=@FISID)"
+                Sorgu.ExecuteNonQuery()
+            End If
+        End Sub
+
+        Private Shared Function TarihCoz(ByVal Deger As String) As DateTime
+            Dim Sonuc As DateTime
+            If DateTime.TryParse(Deger, Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.None, Sonuc) Then Return Sonuc
+            Return DateTime.Parse(Deger, Globalization.CultureInfo.InvariantCulture)
+        End Function
+
+        ''' <summary>
+        ''' İstasyonun iki an arasındaki çalışma süresi (saat): her gün mesai aralıkları (TMAKINEMESAI) ile
+        ''' kesişen süreden molalar (TMAKINEMOLA) düşülür. Mesai tanımlı değilse aradaki süre tamamen sayılır.
+        ''' </summary>
+        Public Function IstasyonCalismaSuresiHesapla(ByVal MakKod As String, ByVal Baslangic As DateTime, ByVal Bitis As DateTime) As Decimal
+            If Bitis <= Baslangic Then Return 0D
+            Dim Mesailer = Araliklar("SELECT MAKMESBASSAAT, MAKMESBITSAAT FROM " & SirketName & "..TMAKINEMESAI WITH(NOLOCK) WHERE MAKMESMAKKOD=@MAKKOD", MakKod)
+            Dim Molalar = Araliklar("SELECT MAKMOLABASSAAT, MAKMOLABITSAAT FROM " & SirketName & "..TMAKINEMOLA WITH(NOLOCK) WHERE MAKMOLAMAKKOD=@MAKKOD", MakKod)
+            If Mesailer.Count = 0 Then Return CDec((Bitis - Baslangic).TotalHours)
+            Dim Dakika As Double = 0
+            Dim Gun = Baslangic.Date.AddDays(-1)
+            While Gun <= Bitis.Date
+                For Each Mesai In Mesailer
+                    Dim MBas = Gun + Mesai.Item1, MBit = Gun + Mesai.Item2
+                    If MBit <= MBas Then MBit = MBit.AddDays(1)
+                    Dim Bas = If(MBas > Baslangic, MBas, Baslangic), Bit = If(MBit < Bitis, MBit, Bitis)
+                    If Bit <= Bas Then Continue For
+                    Dakika += (Bit - Bas).TotalMinutes
+                    For Each Mola In Molalar
+                        For Each Kayma In {0, 1}
+                            Dim OBas = Gun.AddDays(Kayma) + Mola.Item1, OBit = Gun.AddDays(Kayma) + Mola.Item2
+                            If OBit <= OBas Then OBit = OBit.AddDays(1)
+                            Dim KBas = If(OBas > Bas, OBas, Bas), KBit = If(OBit < Bit, OBit, Bit)
+                            If KBit > KBas Then Dakika -= (KBit - KBas).TotalMinutes
+                        Next
+                    Next
+                Next
+                Gun = Gun.AddDays(1)
+            End While
+            Return CDec(Math.Round(Math.Max(Dakika, 0) / 60, 4))
+        End Function
+
+        ''' <summary>"SS:dd" metinli başlangıç/bitiş saatlerini okur.</summary>
+        Private Function Araliklar(ByVal Metin As String, ByVal MakKod As String) As List(Of Tuple(Of TimeSpan, TimeSpan))
+            Dim Liste As New List(Of Tuple(Of TimeSpan, TimeSpan))
+            Dim Sorgu As New SqlCommand(Metin, Command.Connection, Command.Transaction)
+            Sorgu.Parameters.AddWithValue("@MAKKOD", If(MakKod, ""))
+            Dim Tablo As New DataTable
+            Using Adaptor As New SqlDataAdapter(Sorgu)
+                Adaptor.Fill(Tablo)
+            End Using
+            For Each Satir As DataRow In Tablo.Rows
+                Dim Bas, Bit As TimeSpan
+                If TimeSpan.TryParse(Satir(0).ToString.Trim, Bas) AndAlso TimeSpan.TryParse(Satir(1).ToString.Trim, Bit) Then Liste.Add(Tuple.Create(Bas, Bit))
+            Next
+            Return Liste
+        End Function
+
+        ''' <summary>Stoğun verilen depolardaki net bakiyesi (giriş - çıkış); Depolar "'A','B'" biçiminde bir listedir.</summary>
+        Public Function NetBakiyeGetir(ByVal komut As SqlCommand, ByVal StkKod As String, ByVal Depolar As String) As Decimal
+            Dim Kodlar = (If(Depolar, "")).Split(","c).Select(Function(d) d.Trim.Trim("'"c)).Where(Function(d) d <> "").ToList
+            If Kodlar.Count = 0 Then Return 0D
+            Dim Sorgu As New SqlCommand("", komut.Connection, komut.Transaction)
+            Sorgu.Parameters.AddWithValue("@STKKOD", If(StkKod, ""))
+            Dim Adlar As New List(Of String)
+            For i = 0 To Kodlar.Count - 1
+                Adlar.Add("@DEPO" & i)
+                Sorgu.Parameters.AddWithValue("@DEPO" & i, Kodlar(i))
+            Next
+            Sorgu.CommandText = "SELECT ISNULL(SUM(CASE WHEN STKHARGCFLAG=1 THEN STKHARMIKTAR WHEN STKHARGCFLAG=2 THEN -STKHARMIKTAR ELSE 0 END),0) FROM " & SirketName & "..STKHAR WITH(NOLOCK)
+WHERE STKHARSTKKOD=@STKKOD AND STKHAROZELFIS=0 AND STKHARANADEPO IN (" & String.Join(",", Adlar) & ")"
+            Return CDec(Sorgu.ExecuteScalar())
+        End Function
+
+        ''' <summary>Takip numaralı operasyonun malzeme listesi: operasyonu tanımlı bileşenlerden yalnız o operasyonunkiler.</summary>
+        Public Function UretimEmriReceteBilesenGetir(ByVal stkkod As String, ByVal urtEmrId As Integer, ByVal miktar As Decimal, ByVal komut As SqlCommand, ByVal OprTakipNo As String) As DataTable
+            Dim Tablo = UretimEmriReceteBilesenGetir(stkkod, urtEmrId, miktar, komut)
+            Dim Sorgu As New SqlCommand("SELECT TOP 1 ISNULL(URTISHAROPERASYON,'') FROM " & SirketName & "..TURTISHAR WITH(NOLOCK) WHERE URTISHAROPRTAKIPNO=@TAKIPNO", komut.Connection, komut.Transaction)
+            Sorgu.Parameters.AddWithValue("@TAKIPNO", If(OprTakipNo, ""))
+            Dim Operasyon = If(Sorgu.ExecuteScalar(), "").ToString.Trim
+            If Operasyon = "" Then Return Tablo
+            Sorgu.CommandText = "SELECT URTEMRHARSTKKOD, ISNULL(URTEMRHAROPERASYON,'') FROM " & SirketName & "..TURTEMRHAR WITH(NOLOCK) WHERE URTEMRHARFISID=@EMRID AND URTEMRHARUSTKOD=@STKKOD"
+            Sorgu.Parameters.AddWithValue("@EMRID", urtEmrId)
+            Sorgu.Parameters.AddWithValue("@STKKOD", If(stkkod, ""))
+            Dim Oprlar As New DataTable
+            Using Adaptor As New SqlDataAdapter(Sorgu)
+                Adaptor.Fill(Oprlar)
+            End Using
+            For Each Satir In Tablo.Select()
+                For Each Bilesen In Oprlar.Select()
+                    Dim Liste = Bilesen(1).ToString.Split(";"c).Select(Function(o) o.Trim).Where(Function(o) o <> "").ToList
+                    If Bilesen(0).ToString.Trim = Satir("URTRECSTKKOD").ToString.Trim AndAlso Liste.Count > 0 AndAlso Not Liste.Contains(Operasyon) Then
+                        Satir.Delete()
+                        Exit For
+                    End If
+                Next
+            Next
+            Tablo.AcceptChanges()
+            Return Tablo
+        End Function
     End Class
+
 End Namespace
