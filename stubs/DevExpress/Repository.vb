@@ -59,6 +59,7 @@ Namespace DevExpress.XtraEditors.Repository
         Public ReadOnly Property MaskSettings As New MaskSettings
         Public Property UseMaskAsDisplayFormat As Boolean
         Public Property NullValuePrompt As String = ""
+        Public Property BeepOnError As Boolean
 
         Public Property MaxLength As Integer
             Get
@@ -103,6 +104,8 @@ Namespace DevExpress.XtraEditors.Repository
         End Sub
 
         Public ReadOnly Property Buttons As EditorButtonCollection
+        Public Property AllowNullInput As DefaultBoolean
+        Public Property ValidateOnEnterKey As Boolean
 
         Public Property TextEditStyle As TextEditStyles
             Get
@@ -132,8 +135,9 @@ Namespace DevExpress.XtraEditors.Repository
         Private _displayMember As String = ""
 
         Public ReadOnly Property Columns As New LookUpColumnInfoCollection
-        Public Property AllowNullInput As DefaultBoolean
         Public Property AcceptEditorTextAsNewValue As DefaultBoolean
+        Public Property PopupSizeable As Boolean = True
+        Public Property SuppressMouseEventOnOuterMouseClick As Boolean
 
         Public Property DataSource As Object
             Get
@@ -261,6 +265,7 @@ Namespace DevExpress.XtraEditors.Repository
         Public ReadOnly Property Items As ComboBoxItemCollection
         Public Property Sorted As Boolean
         Public Property DropDownRows As Integer = 7
+        Public Property PopupSizeable As Boolean
     End Class
 
     Public Class RepositoryItemCalcEdit
@@ -278,12 +283,53 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemDateEdit
         Inherits RepositoryItemButtonEdit
         Public ReadOnly Property CalendarTimeProperties As New RepositoryItemTimeEdit
+        Public Property CalendarTimeEditing As DefaultBoolean
+    End Class
+
+    Public Class RepositoryItemSpinEdit
+        Inherits RepositoryItemButtonEdit
+        Private _min As Decimal
+        Private _max As Decimal
+
+        Public Property EditValueChangedFiringMode As EditValueChangedFiringMode
+        Public Property Increment As Decimal = 1D
+
+        Public Property MinValue As Decimal
+            Get
+                Return _min
+            End Get
+            Set(value As Decimal)
+                _min = value
+                Changed()
+            End Set
+        End Property
+
+        Public Property MaxValue As Decimal
+            Get
+                Return _max
+            End Get
+            Set(value As Decimal)
+                _max = value
+                Changed()
+            End Set
+        End Property
+    End Class
+
+    Public Class RepositoryItemMemoEdit
+        Inherits RepositoryItemTextEdit
+    End Class
+
+    ''' <summary>A label that shows its value as text (HTML tags are not rendered).</summary>
+    Public Class RepositoryItemHypertextLabel
+        Inherits RepositoryItem
     End Class
 
     Public Class RepositoryItemCheckEdit
         Inherits RepositoryItem
         Private _caption As String = ""
         Public Property NullStyle As StyleIndeterminate
+        Public Property GlyphAlignment As HorzAlignment
+        Public Property ContentAlignment As HorzAlignment
 
         Public Property Caption As String
             Get
@@ -304,12 +350,23 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property ItemAutoHeight As Boolean
         Public Property SelectAllItemCaption As String = ""
         Public Property SeparatorChar As Char = ","c
+        Public Property UseAdvancedMode As DefaultBoolean
+        ''' <summary>With a DataSource, the items are its rows (ValueMember, DisplayMember) instead of Items.</summary>
+        Public Property DataSource As Object
+        Public Property ValueMember As String = ""
+        Public Property DisplayMember As String = ""
 
         ''' <summary>The descriptions of the stored values, in their order.</summary>
         Friend Function DisplayText(value As Object) As String
             If value Is Nothing OrElse value Is DBNull.Value Then Return ""
             Return String.Join(SeparatorChar & " ", value.ToString().Split(SeparatorChar).Where(Function(v) v.Trim() <> "").
-                Select(Function(v) If(Items.FirstOrDefault(Function(i) SameValue(i.Value, v))?.Description, v.Trim())))
+                Select(Function(v) If(Secenekler().FirstOrDefault(Function(i) SameValue(i.Value, v))?.Description, v.Trim())))
+        End Function
+
+        Friend Function Secenekler() As List(Of CheckedListBoxItem)
+            If DataSource Is Nothing Then Return Items.ToList()
+            Return ListOf(DataSource).Cast(Of Object)().Select(Function(r) New CheckedListBoxItem With {.Value = FieldOf(r, ValueMember),
+                .Description = Convert.ToString(FieldOf(r, If(DisplayMember = "", ValueMember, DisplayMember)))}).ToList()
         End Function
     End Class
 
@@ -377,6 +434,12 @@ Namespace DevExpress.XtraEditors.Controls
         Search
         Clear
         Separator
+        Zoom
+    End Enum
+
+    Public Enum EditValueChangedFiringMode
+        [Default]
+        Buffered
     End Enum
 
     Public Enum BorderStyles
@@ -550,6 +613,10 @@ Namespace DevExpress.XtraEditors.Controls
 
         Public Overloads Sub Add(value As Object, description As String)
             Add(New CheckedListBoxItem With {.Value = value, .Description = description})
+        End Sub
+
+        Public Overloads Sub Add(value As Object)
+            If TypeOf value Is CheckedListBoxItem Then Add(DirectCast(value, CheckedListBoxItem)) Else Add(value, Convert.ToString(value))
         End Sub
     End Class
 

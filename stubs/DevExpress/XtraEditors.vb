@@ -67,6 +67,16 @@ Namespace DevExpress.XtraEditors
         Public Property EnterMoveNextControl As Boolean
         Public Property StyleController As Object
         Public Property MenuManager As Object
+        Public Property ToolTip As String = ""
+
+        Public Property [ReadOnly] As Boolean
+            Get
+                Return Props.ReadOnly
+            End Get
+            Set(value As Boolean)
+                Props.ReadOnly = value
+            End Set
+        End Property
 
         Public Property EditValue As Object
             Get
@@ -182,6 +192,10 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
 
+        Public Sub SelectAll()
+            TryCast(Inner, TextBox)?.SelectAll()
+        End Sub
+
         Friend Overrides Sub ApplyProperties()
             Dim box = TryCast(Inner, TextBox)
             If box Is Nothing Then Return
@@ -273,10 +287,24 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A lookup: a drop-down list of Properties.DataSource rows by DisplayMember; EditValue is the row's ValueMember.</summary>
     Public Class LookUpEdit
         Inherits ButtonEdit
+        Private _opening As Boolean
+
+        ''' <summary>Raised before the list opens; the handler may fill Properties.DataSource or cancel.</summary>
+        Public Event QueryPopUp(sender As Object, e As CancelEventArgs)
 
         Public Sub New()
             AddHandler Combo.SelectedIndexChanged, AddressOf Picked
+            AddHandler Combo.DropDown, Sub()
+                                           If _opening OrElse Not QueryPopUpCancelled() Then Return
+                                           BeginInvoke(Sub() Combo.DroppedDown = False)
+                                       End Sub
         End Sub
+
+        Private Function QueryPopUpCancelled() As Boolean
+            Dim e As New CancelEventArgs
+            RaiseEvent QueryPopUp(Me, e)
+            Return e.Cancel
+        End Function
 
         Protected Overrides Function CreateProperties() As RepositoryItem
             Return New RepositoryItemLookUpEdit
@@ -344,7 +372,13 @@ Namespace DevExpress.XtraEditors
         End Function
 
         Protected Overrides Function OpenPopup() As Boolean
-            Combo.DroppedDown = True
+            If QueryPopUpCancelled() Then Return True
+            _opening = True
+            Try
+                Combo.DroppedDown = True
+            Finally
+                _opening = False
+            End Try
             Return True
         End Function
     End Class
@@ -499,6 +533,163 @@ Namespace DevExpress.XtraEditors
             Return button.Kind <> ButtonPredefines.Combo
         End Function
     End Class
+
+    ''' <summary>A number editor with up/down buttons: EditValue is a Decimal kept within MinValue..MaxValue (when set).</summary>
+    Public Class SpinEdit
+        Inherits BaseEdit
+
+        Public Sub New()
+            EditValue = 0D
+            AddHandler Spin.ValueChanged, Sub() If Not Showing Then SetValue(Spin.Value, False)
+        End Sub
+
+        Protected Overrides Function CreateProperties() As RepositoryItem
+            Return New RepositoryItemSpinEdit
+        End Function
+
+        Protected Overrides Function CreateInner() As Control
+            Return New NumericUpDown With {.Minimum = Decimal.MinValue, .Maximum = Decimal.MaxValue, .DecimalPlaces = 0}
+        End Function
+
+        Public Shadows ReadOnly Property Properties As RepositoryItemSpinEdit
+            Get
+                Return DirectCast(Props, RepositoryItemSpinEdit)
+            End Get
+        End Property
+
+        Private ReadOnly Property Spin As NumericUpDown
+            Get
+                Return DirectCast(Inner, NumericUpDown)
+            End Get
+        End Property
+
+        Public Property Value As Decimal
+            Get
+                Return If(EditValue Is Nothing OrElse EditValue Is DBNull.Value, 0D, CDec(EditValue))
+            End Get
+            Set(value As Decimal)
+                EditValue = value
+            End Set
+        End Property
+
+        Protected Overrides Sub OnInnerEdited()
+        End Sub
+
+        Protected Overrides Sub ShowValue()
+            Dim d As Decimal
+            If EditValue IsNot Nothing AndAlso EditValue IsNot DBNull.Value AndAlso Decimal.TryParse(EditValue.ToString(), d) Then
+                Spin.Value = Math.Min(Spin.Maximum, Math.Max(Spin.Minimum, d))
+            End If
+        End Sub
+
+        Friend Overrides Sub ApplyProperties()
+            If Spin Is Nothing Then Return
+            Showing = True
+            Try
+                Spin.Minimum = If(Properties.MinValue < Properties.MaxValue, Properties.MinValue, Decimal.MinValue)
+                Spin.Maximum = If(Properties.MinValue < Properties.MaxValue, Properties.MaxValue, Decimal.MaxValue)
+                Spin.ReadOnly = Properties.ReadOnly
+                Spin.Increment = Properties.Increment
+                ShowValue()
+            Finally
+                Showing = False
+            End Try
+        End Sub
+    End Class
+
+    ''' <summary>A multi-line text editor.</summary>
+    Public Class MemoEdit
+        Inherits TextEdit
+
+        Public Sub New()
+            Dim box = DirectCast(Inner, TextBox)
+            box.Multiline = True
+            box.ScrollBars = ScrollBars.Vertical
+            box.AcceptsReturn = True
+            Size = New Size(100, 96)
+        End Sub
+
+        Protected Overrides Function CreateProperties() As RepositoryItem
+            Return New RepositoryItemMemoEdit
+        End Function
+
+        Public Shadows ReadOnly Property Properties As RepositoryItemMemoEdit
+            Get
+                Return DirectCast(Props, RepositoryItemMemoEdit)
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>A thin line between controls.</summary>
+    Public Class SeparatorControl
+        Inherits Control
+        Implements ISupportInitialize
+
+        Public Property LineOrientation As Orientation = Orientation.Horizontal
+
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If LineOrientation = Orientation.Horizontal Then
+                e.Graphics.DrawLine(SystemPens.ControlDark, Padding.Left, Height \ 2, Width - Padding.Right, Height \ 2)
+            Else
+                e.Graphics.DrawLine(SystemPens.ControlDark, Width \ 2, Padding.Top, Width \ 2, Height - Padding.Bottom)
+            End If
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Enum SplitCollapsePanel
+        None
+        Panel1
+        Panel2
+    End Enum
+
+    Public Enum SplitFixedPanel
+        None
+        Panel1
+        Panel2
+    End Enum
+
+    Public Enum LabelAutoSizeMode
+        [Default]
+        None
+        Horizontal
+        Vertical
+    End Enum
+
+    Public Enum ImageAlignToText
+        None
+        LeftTop
+        LeftCenter
+        LeftBottom
+        RightTop
+        RightCenter
+        RightBottom
+        TopLeft
+        TopCenter
+        TopRight
+        BottomLeft
+        BottomCenter
+        BottomRight
+    End Enum
+
+    Public Enum ImageLocation
+        [Default]
+        TopLeft
+        TopCenter
+        TopRight
+        MiddleLeft
+        MiddleCenter
+        MiddleRight
+        BottomLeft
+        BottomCenter
+        BottomRight
+    End Enum
 
     ''' <summary>A date editor: typed text becomes a Date EditValue; the drop-down button opens a calendar.</summary>
     Public Class DateEdit
@@ -723,6 +914,8 @@ Namespace DevExpress.XtraEditors
 
         Public ReadOnly Property Panel1 As New SplitGroupPanel
         Public ReadOnly Property Panel2 As New SplitGroupPanel
+        Public Property CollapsePanel As SplitCollapsePanel
+        Public Property FixedPanel As SplitFixedPanel = SplitFixedPanel.Panel1
 
         Public Property Horizontal As Boolean
             Get
@@ -768,24 +961,56 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
+    Public Class LabelControlImageOptions
+        Public Property Image As Image
+    End Class
+
     Public Class LabelControl
         Inherits Label
+        Private _autoSizeMode As LabelAutoSizeMode
 
         Public Sub New()
             AutoSize = True
         End Sub
 
         Public ReadOnly Property Appearance As New AppearanceObject
+        Public ReadOnly Property ImageOptions As New LabelControlImageOptions
+        Public Property AllowHtmlString As Boolean
+        Public Property ImageAlignToText As ImageAlignToText
+
+        ''' <summary>None and Vertical keep the label's width (the text wraps); the others size it to the text.</summary>
+        Public Shadows Property AutoSizeMode As LabelAutoSizeMode
+            Get
+                Return _autoSizeMode
+            End Get
+            Set(value As LabelAutoSizeMode)
+                _autoSizeMode = value
+                AutoSize = value = LabelAutoSizeMode.Default OrElse value = LabelAutoSizeMode.Horizontal
+            End Set
+        End Property
     End Class
 
     Public Class SimpleButtonImageOptions
         Public Property Image As Image
+        Public Property ImageToTextAlignment As ImageAlignToText
+        Public Property Location As ImageLocation
     End Class
 
     Public Class SimpleButton
         Inherits Button
         Public ReadOnly Property ImageOptions As New SimpleButtonImageOptions
         Public ReadOnly Property Appearance As New AppearanceObject
+        Public Property ToolTip As String = ""
+
+        Public Property AllowFocus As Boolean
+            Get
+                Return GetStyle(ControlStyles.Selectable)
+            End Get
+            Set(value As Boolean)
+                SetStyle(ControlStyles.Selectable, value)
+                TabStop = value
+            End Set
+        End Property
     End Class
 
     Public Class ListBoxControl
@@ -809,7 +1034,7 @@ Namespace DevExpress.XtraEditors
     Public Class GroupControl
         Inherits Panel
         Implements ISupportInitialize
-        Private Const CaptionHeight As Integer = 24
+        Private _showCaption As Boolean = True
         Private ReadOnly _headerButtons As New List(Of Button)
 
         Public Event CustomButtonClick(sender As Object, e As BaseButtonEventArgs)
@@ -821,6 +1046,25 @@ Namespace DevExpress.XtraEditors
 
         Public ReadOnly Property CustomHeaderButtons As ButtonsPanelControl.ButtonCollection
         Public Property CustomHeaderButtonsLocation As GroupElementLocation
+        Public Property GroupStyle As GroupStyle
+        Public Property AllowTouchScroll As Boolean
+
+        Public Property ShowCaption As Boolean
+            Get
+                Return _showCaption
+            End Get
+            Set(value As Boolean)
+                _showCaption = value
+                PerformLayout()
+                Invalidate()
+            End Set
+        End Property
+
+        Private ReadOnly Property CaptionHeight As Integer
+            Get
+                Return If(_showCaption, 24, 0)
+            End Get
+        End Property
         Public ReadOnly Property CaptionImageOptions As New GroupCaptionImageOptions
 
         ''' <summary>Presses a header button as the user would.</summary>
@@ -837,8 +1081,10 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
-            e.Graphics.FillRectangle(SystemBrushes.ControlDark, 0, 0, Width, CaptionHeight)
-            TextRenderer.DrawText(e.Graphics, Text, Font, New Point(6, 4), SystemColors.ControlLightLight)
+            If _showCaption Then
+                e.Graphics.FillRectangle(SystemBrushes.ControlDark, 0, 0, Width, CaptionHeight)
+                TextRenderer.DrawText(e.Graphics, Text, Font, New Point(6, 4), SystemColors.ControlLightLight)
+            End If
             e.Graphics.DrawRectangle(SystemPens.ControlDark, 0, 0, Width - 1, Height - 1)
         End Sub
 
@@ -895,6 +1141,8 @@ Namespace DevExpress.XtraEditors
         Public Sub New()
             MyBase.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         End Sub
+
+        Public ReadOnly Property Appearance As New AppearanceObject
 
         Public Shadows Property BorderStyle As BorderStyles
             Get

@@ -44,6 +44,7 @@ Namespace DevExpress.XtraGrid
             AddHandler Grid.CurrentCellDirtyStateChanged, Sub() View?.OnGridDirty()
             AddHandler Grid.CellValueChanged, Sub(s, e) View?.OnGridCellValueChanged(e)
             AddHandler Grid.CellClick, Sub(s, e) View?.OnGridCellClick(e)
+            AddHandler Grid.CellBeginEdit, Sub(s, e) View?.OnGridCellBeginEdit(e)
             AddHandler Grid.CellMouseClick, Sub(s, e) View?.OnGridCellMouseClick(e)
             AddHandler Grid.CellFormatting, Sub(s, e) View?.OnGridCellFormatting(e)
             AddHandler Grid.CellValueNeeded, Sub(s, e) View?.OnGridCellValueNeeded(e)
@@ -165,6 +166,7 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property AllowEdit As Boolean = True
         Public Property [ReadOnly] As Boolean
         Public Property AllowFocus As Boolean = True
+        Public Property ShowInCustomizationForm As Boolean = True
     End Class
 
     ''' <summary>A column: the FieldName it shows, Caption, Visible/VisibleIndex, Width and the in-cell editor (ColumnEdit).</summary>
@@ -181,6 +183,9 @@ Namespace DevExpress.XtraGrid.Columns
         Public ReadOnly Property OptionsColumn As New OptionsColumn
         Public ReadOnly Property Summary As New GridColumnSummaryItemCollection
         Public ReadOnly Property DisplayFormat As New FormatInfo
+        Public ReadOnly Property GroupFormat As New FormatInfo
+        Public ReadOnly Property AppearanceCell As New AppearanceObject
+        Public ReadOnly Property AppearanceHeader As New AppearanceObject
 
         Public Property Caption As String
             Get
@@ -238,7 +243,7 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property VisibleIndex As Integer
             Get
                 If Not _visible Then Return -1
-                Return If(View Is Nothing, CInt(_order), View.VisibleColumns().IndexOf(Me))
+                Return If(View Is Nothing, CInt(_order), View.VisibleColumns.IndexOf(Me))
             End Get
             Set(value As Integer)
                 If value < 0 Then
@@ -328,6 +333,14 @@ Namespace DevExpress.XtraGrid.Columns
         End Sub
     End Class
 
+    Public Class GridColumnReadOnlyCollection
+        Inherits ReadOnlyCollection(Of GridColumn)
+
+        Friend Sub New(columns As IList(Of GridColumn))
+            MyBase.New(columns)
+        End Sub
+    End Class
+
     Public Class GridColumnSummaryItemCollection
         Inherits Collection(Of GridSummaryItem)
 
@@ -403,6 +416,20 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public ReadOnly Property Value As Object
     End Class
 
+    Public Class CustomColumnDisplayTextEventArgs
+        Inherits EventArgs
+        Public Sub New(rowHandle As Integer, column As GridColumn, value As Object, displayText As String)
+            Me.RowHandle = rowHandle
+            Me.Column = column
+            Me.Value = value
+            Me.DisplayText = displayText
+        End Sub
+        Public ReadOnly Property RowHandle As Integer
+        Public ReadOnly Property Column As GridColumn
+        Public ReadOnly Property Value As Object
+        Public Property DisplayText As String
+    End Class
+
     Public Class FocusedRowChangedEventArgs
         Inherits EventArgs
         Public Sub New(prevFocusedRowHandle As Integer, focusedRowHandle As Integer)
@@ -446,6 +473,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property ShowFooter As Boolean
         Public Property ShowAutoFilterRow As Boolean
         Public Property ColumnAutoWidth As Boolean = True
+        Public Property ShowColumnHeaders As Boolean = True
+        Public Property ShowVerticalLines As DefaultBoolean
+        Public Property ShowHorizontalLines As DefaultBoolean
+        Public Property ShowPreview As Boolean
+        Public Property ShowViewCaption As Boolean
+        Public Property EnableAppearanceOddRow As Boolean
         Public Property ColumnHeaderAutoHeight As DefaultBoolean = DefaultBoolean.Default
         Public Property EnableAppearanceEvenRow As Boolean
         Public Property RowAutoHeight As Boolean
@@ -453,6 +486,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
     Public Class GridOptionsBehavior
         Public Property Editable As Boolean = True
+        Public Property [ReadOnly] As Boolean
+    End Class
+
+    Public Class GridOptionsCustomization
+        Public Property AllowFilter As Boolean = True
+        Public Property AllowGroup As Boolean = True
+        Public Property AllowSort As Boolean = True
     End Class
 
     Public Class GridOptionsSelection
@@ -484,6 +524,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property HeaderPanel As New AppearanceObject
         Public ReadOnly Property FocusedRow As New AppearanceObject
         Public ReadOnly Property SelectedRow As New AppearanceObject
+        Public ReadOnly Property EvenRow As New AppearanceObject
+        Public ReadOnly Property OddRow As New AppearanceObject
+        Public ReadOnly Property Row As New AppearanceObject
+        Public ReadOnly Property Preview As New AppearanceObject
+        Public ReadOnly Property RowSeparator As New AppearanceObject
+        Public ReadOnly Property ViewCaption As New AppearanceObject
     End Class
 
     Public Class RowStyleEventArgs
@@ -492,6 +538,17 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Me.RowHandle = rowHandle
         End Sub
         Public ReadOnly Property RowHandle As Integer
+        Public ReadOnly Property Appearance As New AppearanceObject
+    End Class
+
+    Public Class RowCellStyleEventArgs
+        Inherits EventArgs
+        Public Sub New(rowHandle As Integer, column As GridColumn)
+            Me.RowHandle = rowHandle
+            Me.Column = column
+        End Sub
+        Public ReadOnly Property RowHandle As Integer
+        Public ReadOnly Property Column As GridColumn
         Public ReadOnly Property Appearance As New AppearanceObject
     End Class
 
@@ -520,6 +577,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ''' <summary>True while the view itself writes to the DataGridView, so its events are not taken as the user's.</summary>
         Private _syncing As Boolean
         Private _mouseDown As Boolean
+        Private _focusedColumn As GridColumn
 
         Public Sub New()
             Columns = New GridColumnCollection(Me)
@@ -533,7 +591,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property OptionsFilter As New GridOptionsFilter
         Public ReadOnly Property OptionsMenu As New GridOptionsMenu
         Public ReadOnly Property OptionsNavigation As New GridOptionsNavigation
+        Public ReadOnly Property OptionsCustomization As New GridOptionsCustomization
         Public ReadOnly Property Appearance As New GridViewAppearances
+        Public Property BorderStyle As BorderStyles
+        Public Property CustomizationFormBounds As Rectangle
+        Public Property PreviewFieldName As String = ""
+        Public Property ViewCaption As String = ""
+        Public Property ViewCaptionHeight As Integer = -1
         Public Property ColumnPanelRowHeight As Integer = -1
         Public Property RowHeight As Integer = -1
         Public Property IndicatorWidth As Integer = -1
@@ -547,10 +611,19 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Event SelectionChanged(sender As Object, e As DevExpress.Data.SelectionChangedEventArgs)
         Public Event RowStyle(sender As Object, e As RowStyleEventArgs)
         Public Event CustomDrawRowIndicator(sender As Object, e As RowIndicatorCustomDrawEventArgs)
+        Public Event RowCellStyle(sender As Object, e As RowCellStyleEventArgs)
+        Public Event CustomColumnDisplayText(sender As Object, e As CustomColumnDisplayTextEventArgs)
+        Public Event ShowingEditor(sender As Object, e As CancelEventArgs)
 
         '--- rows and cells
 
         Public ReadOnly Property DataRowCount As Integer
+            Get
+                Return _list.Count
+            End Get
+        End Property
+
+        Public ReadOnly Property RowCount As Integer
             Get
                 Return _list.Count
             End Get
@@ -579,6 +652,24 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Public Function GetRowCellValue(rowHandle As Integer, column As GridColumn) As Object
             Return If(column Is Nothing, Nothing, GetRowCellValue(rowHandle, column.FieldName))
+        End Function
+
+        ''' <summary>The text the cell shows: lookup display text, display format, then CustomColumnDisplayText.</summary>
+        Public Function GetRowCellDisplayText(rowHandle As Integer, fieldName As String) As String
+            Return GetRowCellDisplayText(rowHandle, If(Columns.ColumnByFieldName(fieldName), New GridColumn With {.FieldName = fieldName}))
+        End Function
+
+        Public Function GetRowCellDisplayText(rowHandle As Integer, column As GridColumn) As String
+            If column Is Nothing Then Return ""
+            Return CellText(rowHandle, column, GetRowCellValue(rowHandle, column))
+        End Function
+
+        Private Function CellText(rowHandle As Integer, column As GridColumn, value As Object) As String
+            Dim lookup = TryCast(column.ColumnEdit, RepositoryItemLookUpEdit)
+            Dim text = If(lookup IsNot Nothing, lookup.DisplayText(value), column.DisplayFormat.Format(value))
+            Dim e As New CustomColumnDisplayTextEventArgs(rowHandle, column, value, text)
+            RaiseEvent CustomColumnDisplayText(Me, e)
+            Return If(e.DisplayText, "")
         End Function
 
         Public Function GetFocusedRowCellValue(fieldName As String) As Object
@@ -654,6 +745,33 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 RaiseFocusChanged(prev)
             End Set
         End Property
+
+        ''' <summary>The column of the current cell.</summary>
+        Public Property FocusedColumn As GridColumn
+            Get
+                Dim c = Grid?.CurrentCell
+                If c IsNot Nothing AndAlso TypeOf Grid.Columns(c.ColumnIndex).Tag Is GridColumn Then Return DirectCast(Grid.Columns(c.ColumnIndex).Tag, GridColumn)
+                Return _focusedColumn
+            End Get
+            Set(value As GridColumn)
+                _focusedColumn = value
+                Dim g = Grid
+                If g Is Nothing OrElse value Is Nothing OrElse _focused < 0 OrElse _focused >= g.Rows.Count Then Return
+                Dim c = g.Columns.Cast(Of DataGridViewColumn)().FirstOrDefault(Function(x) x.Tag Is value)
+                If c Is Nothing Then Return
+                _syncing = True
+                Try
+                    g.CurrentCell = g(c.Index, _focused)
+                Catch
+                Finally
+                    _syncing = False
+                End Try
+            End Set
+        End Property
+
+        Public Function Focus() As Boolean
+            Return GridControl IsNot Nothing AndAlso GridControl.Grid.Focus()
+        End Function
 
         Private Sub RaiseFocusChanged(prev As Integer)
             RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(prev, _focused))
@@ -751,6 +869,27 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Try
         End Sub
 
+        ''' <summary>Opens the editor of the focused cell.</summary>
+        Public Sub ShowEditor()
+            Dim g = Grid
+            If g IsNot Nothing AndAlso g.CurrentCell IsNot Nothing AndAlso Not g.CurrentCell.ReadOnly Then g.BeginEdit(True)
+        End Sub
+
+        Public Function PostEditor() As Boolean
+            Dim g = Grid
+            If g IsNot Nothing AndAlso g.IsCurrentCellInEditMode Then Return g.CommitEdit(DataGridViewDataErrorContexts.Commit)
+            Return True
+        End Function
+
+        Public Function UpdateCurrentRow() As Boolean
+            CloseEditor()
+            Return True
+        End Function
+
+        ''' <summary>The column chooser is not part of the stand-in.</summary>
+        Public Sub ShowCustomization()
+        End Sub
+
         Public Sub ClearColumnsFilter()
             Dim view = TryCast(_list, DataView)
             If view IsNot Nothing AndAlso view.RowFilter <> "" Then view.RowFilter = ""
@@ -772,10 +911,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
         '--- columns
 
         ''' <summary>The visible columns in their display order.</summary>
-        Friend Function VisibleColumns() As List(Of GridColumn)
-            Return Columns.Where(Function(c) c.Visible).Select(Function(c, i) New With {c, i}).
-                OrderBy(Function(x) x.c.Order).ThenBy(Function(x) x.i).Select(Function(x) x.c).ToList()
-        End Function
+        Public ReadOnly Property VisibleColumns As GridColumnReadOnlyCollection
+            Get
+                Return New GridColumnReadOnlyCollection(Columns.Where(Function(c) c.Visible).Select(Function(c, i) New With {c, i}).
+                    OrderBy(Function(x) x.c.Order).ThenBy(Function(x) x.i).Select(Function(x) x.c).ToList())
+            End Get
+        End Property
 
         ''' <summary>Numbers the other visible columns 0, 1, 2 ... before the moved one is put at its new place.</summary>
         Friend Sub NumberVisibleColumns(moved As GridColumn)
@@ -804,7 +945,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Function
 
         Private Function CanEdit(column As GridColumn) As Boolean
-            Return OptionsBehavior.Editable AndAlso column.OptionsColumn.AllowEdit AndAlso Not column.OptionsColumn.ReadOnly AndAlso
+            Return OptionsBehavior.Editable AndAlso Not OptionsBehavior.ReadOnly AndAlso column.OptionsColumn.AllowEdit AndAlso Not column.OptionsColumn.ReadOnly AndAlso
                 (column.ColumnEdit Is Nothing OrElse Not column.ColumnEdit.ReadOnly) AndAlso HasField(column.FieldName)
         End Function
 
@@ -842,6 +983,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 g.DataSource = Nothing
                 g.Columns.Clear()
                 g.RowHeadersVisible = OptionsView.ShowIndicator
+                g.ColumnHeadersVisible = OptionsView.ShowColumnHeaders
                 If IndicatorWidth > 4 Then g.RowHeadersWidth = IndicatorWidth
                 g.SelectionMode = DataGridViewSelectionMode.FullRowSelect
                 g.MultiSelect = OptionsSelection.MultiSelect AndAlso Not CheckMode
@@ -963,6 +1105,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If Grid.IsCurrentCellDirty AndAlso TypeOf Grid.CurrentCell Is DataGridViewCheckBoxCell Then Grid.CommitEdit(DataGridViewDataErrorContexts.Commit)
         End Sub
 
+        Friend Sub OnGridCellBeginEdit(e As DataGridViewCellCancelEventArgs)
+            Dim args As New CancelEventArgs
+            RaiseEvent ShowingEditor(Me, args)
+            If args.Cancel Then e.Cancel = True
+        End Sub
+
         Friend Sub OnGridCellValueChanged(e As DataGridViewCellEventArgs)
             If Not UserActs OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
             Dim col = TryCast(Grid.Columns(e.ColumnIndex).Tag, GridColumn)
@@ -1020,15 +1168,26 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Friend Sub OnGridCellFormatting(e As DataGridViewCellFormattingEventArgs)
             If e.RowIndex < 0 OrElse e.RowIndex >= _list.Count OrElse e.ColumnIndex < 0 Then Return
-            Dim lookup = TryCast(TryCast(Grid.Columns(e.ColumnIndex).Tag, GridColumn)?.ColumnEdit, RepositoryItemLookUpEdit)
-            If lookup IsNot Nothing Then
-                e.Value = lookup.DisplayText(e.Value)
-                e.FormattingApplied = True
+            Dim col = TryCast(Grid.Columns(e.ColumnIndex).Tag, GridColumn)
+            If col IsNot Nothing AndAlso Not TypeOf Grid.Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn AndAlso Not TypeOf Grid.Columns(e.ColumnIndex) Is DataGridViewButtonColumn Then
+                Dim lookup = TryCast(col.ColumnEdit, RepositoryItemLookUpEdit)
+                Dim text = If(lookup IsNot Nothing, lookup.DisplayText(e.Value), Nothing)
+                Dim args As New CustomColumnDisplayTextEventArgs(e.RowIndex, col, e.Value, If(text, If(TypeOf e.Value Is IFormattable AndAlso e.CellStyle.Format <> "", DirectCast(e.Value, IFormattable).ToString(e.CellStyle.Format, Nothing), If(e.Value Is Nothing OrElse e.Value Is DBNull.Value, "", e.Value.ToString()))))
+                RaiseEvent CustomColumnDisplayText(Me, args)
+                If lookup IsNot Nothing OrElse CustomColumnDisplayTextEvent IsNot Nothing Then
+                    e.Value = args.DisplayText
+                    e.FormattingApplied = True
+                End If
             End If
             Dim style As New RowStyleEventArgs(e.RowIndex)
             RaiseEvent RowStyle(Me, style)
             If Not style.Appearance.BackColor.IsEmpty Then e.CellStyle.BackColor = style.Appearance.BackColor
             If Not style.Appearance.ForeColor.IsEmpty Then e.CellStyle.ForeColor = style.Appearance.ForeColor
+            If col Is Nothing Then Return
+            Dim cell As New RowCellStyleEventArgs(e.RowIndex, col)
+            RaiseEvent RowCellStyle(Me, cell)
+            If Not cell.Appearance.BackColor.IsEmpty Then e.CellStyle.BackColor = cell.Appearance.BackColor
+            If Not cell.Appearance.ForeColor.IsEmpty Then e.CellStyle.ForeColor = cell.Appearance.ForeColor
         End Sub
 
         Friend Sub OnGridRowPostPaint(e As DataGridViewRowPostPaintEventArgs)
