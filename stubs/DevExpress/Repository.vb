@@ -209,6 +209,7 @@ Namespace DevExpress.XtraEditors.Repository
 
         ''' <summary>The rows a data source gives (DataTable, DataView, list).</summary>
         Friend Function ListOf(source As Object) As IList
+            If TypeOf source Is String Then Return New List(Of Object)
             If TypeOf source Is DataTable Then Return DirectCast(source, DataTable).DefaultView
             If TypeOf source Is DataSet AndAlso DirectCast(source, DataSet).Tables.Count > 0 Then Return DirectCast(source, DataSet).Tables(0).DefaultView
             If TypeOf source Is IListSource Then Return DirectCast(source, IListSource).GetList()

@@ -438,9 +438,10 @@ Namespace DevExpress.XtraTreeList
             Goster()
         End Sub
 
-        ''' <summary>Rebuilds the nodes from the data source.</summary>
+        ''' <summary>Rebuilds the nodes from the data source; with no focused node, the first one gets the focus.</summary>
         Public Sub RefreshDataSource()
             YapiDegisti()
+            If _focused Is Nothing AndAlso Nodes.Count > 0 Then OdakDegistir(Nodes(0))
         End Sub
 
         Public Sub BestFitColumns(Optional applyAutoWidth As Boolean = False)
@@ -618,6 +619,9 @@ Namespace DevExpress.XtraTreeList
                         Dim node As TreeListNode = Nothing
                         If _dugumler.TryGetValue(SatirAnahtari(_bagli(e.NewIndex)), node) Then SatirYenile(node) : Return
                     End If
+                Case ListChangedType.Reset
+                    RefreshDataSource()
+                    Return
             End Select
             YapiDegisti()
         End Sub
