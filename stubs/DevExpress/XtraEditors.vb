@@ -590,6 +590,11 @@ Namespace DevExpress.XtraEditors
                 Spin.Maximum = If(Properties.MinValue < Properties.MaxValue, Properties.MaxValue, Decimal.MaxValue)
                 Spin.ReadOnly = Properties.ReadOnly
                 Spin.Increment = Properties.Increment
+                ' "n2" / "f5" (mask or display format) give the decimal places shown.
+                Dim bicim = If(Properties.Mask.EditMask <> "", Properties.Mask.EditMask, Properties.DisplayFormat.FormatString)
+                Dim basamak As Integer
+                If bicim.Length > 1 AndAlso "nNfF".Contains(bicim(0)) AndAlso Integer.TryParse(bicim.Substring(1), basamak) Then Spin.DecimalPlaces = Math.Min(basamak, 10)
+                Spin.ThousandsSeparator = bicim.StartsWith("n", StringComparison.OrdinalIgnoreCase)
                 ShowValue()
             Finally
                 Showing = False

@@ -811,6 +811,11 @@ Namespace DevExpress.XtraTreeList
             EditorTusu(Me, New KeyEventArgs(key))
         End Sub
 
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            SatirlariGoster()
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             _initializing = True
         End Sub
