@@ -1106,6 +1106,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Friend Sub OnGridCellBeginEdit(e As DataGridViewCellCancelEventArgs)
+            Dim col = TryCast(Grid.Columns(e.ColumnIndex).Tag, GridColumn)
+            If col IsNot Nothing AndAlso Not CanEdit(col) Then e.Cancel = True : Return
             Dim args As New CancelEventArgs
             RaiseEvent ShowingEditor(Me, args)
             If args.Cancel Then e.Cancel = True

@@ -185,6 +185,10 @@ Namespace DevExpress.XtraTreeList
             AddHandler Grid.CellMouseClick, AddressOf HucreTiklandi
             AddHandler Grid.CurrentCellChanged, AddressOf HucreDegisti
             AddHandler Grid.CellValueChanged, AddressOf HucreDuzenlendi
+            AddHandler Grid.CellBeginEdit, Sub(s, e)
+                                               Dim col = DirectCast(Grid.Columns(e.ColumnIndex).Tag, TreeListColumn)
+                                               If Not Duzenlenebilir OrElse Not col.OptionsColumn.AllowEdit OrElse col.OptionsColumn.ReadOnly Then e.Cancel = True
+                                           End Sub
             AddHandler Grid.RowPostPaint, AddressOf SatirBasligi
             AddHandler Grid.DataError, Sub(s, e) e.ThrowException = False
             AddHandler Grid.KeyDown, Sub(s, e) OnKeyDown(e)
