@@ -16,6 +16,19 @@ Namespace DevExpress.Utils
         Far
     End Enum
 
+    Public Enum VertAlignment
+        [Default]
+        Top
+        Center
+        Bottom
+    End Enum
+
+    Public Enum WordWrap
+        [Default]
+        Wrap
+        NoWrap
+    End Enum
+
     Public Enum FormatType
         None
         Numeric
@@ -70,10 +83,15 @@ Namespace DevExpress.Utils
 
     Public Class TextOptions
         Public Property HAlignment As HorzAlignment
+        Public Property VAlignment As VertAlignment
+        Public Property WordWrap As WordWrap
     End Class
 
     Public Class AppearanceObject
         Public Property BackColor As Color
+        Public Property BackColor2 As Color
+        Public Property BaselineColor As Color
+        Public Property ProgressColor As Color
         Public Property ForeColor As Color
         Public Property BorderColor As Color
         Public Property Font As Font
@@ -84,6 +102,63 @@ Namespace DevExpress.Utils
 
     Public Class SerializableAppearanceObject
         Inherits AppearanceObject
+    End Class
+
+    Public Class PointFloat
+        Public Sub New(x As Single, y As Single)
+            Me.X = x
+            Me.Y = y
+        End Sub
+        Public Property X As Single
+        Public Property Y As Single
+    End Class
+
+    Public Class ImageCollectionStreamer
+    End Class
+
+    Public Class ImageCollectionImages
+        Inherits List(Of Image)
+        Public Sub SetKeyName(index As Integer, name As String)
+        End Sub
+    End Class
+
+    Public Class ImageCollection
+        Inherits ComponentModel.Component
+        Implements ComponentModel.ISupportInitialize
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(container As ComponentModel.IContainer)
+            container.Add(Me)
+        End Sub
+
+        Public Property ImageStream As ImageCollectionStreamer
+        Public ReadOnly Property Images As New ImageCollectionImages
+
+        Public Sub BeginInit() Implements ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ComponentModel.ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class ToolTipItemImageOptions
+        Public Property Image As Image
+    End Class
+
+    Public Class ToolTipItem
+        Public Property Text As String = ""
+        Public Property AllowHtmlText As DefaultBoolean
+        Public ReadOnly Property ImageOptions As New ToolTipItemImageOptions
+    End Class
+
+    Public Class ToolTipItemCollection
+        Inherits List(Of ToolTipItem)
+    End Class
+
+    Public Class SuperToolTip
+        Public ReadOnly Property Items As New ToolTipItemCollection
     End Class
 
     Public Class KeyShortcut
@@ -100,6 +175,28 @@ Namespace DevExpress.Utils.Drawing
     Public Class IndicatorObjectInfoArgs
         Public Property IsRowIndicator As Boolean = True
         Public Property DisplayText As String = ""
+        Public ReadOnly Property Appearance As New AppearanceObject
+    End Class
+
+    ''' <summary>Draws on the Graphics of a paint event.</summary>
+    Public Class GraphicsCache
+        Public Sub New(graphics As Graphics)
+            Me.Graphics = graphics
+        End Sub
+
+        Public ReadOnly Property Graphics As Graphics
+
+        Public Sub FillRectangle(color As Color, rect As RectangleF)
+            Using b As New SolidBrush(color)
+                Graphics.FillRectangle(b, rect)
+            End Using
+        End Sub
+
+        Public Sub DrawRectangle(x As Single, y As Single, width As Single, height As Single, color As Color, thickness As Single)
+            Using p As New Pen(color, thickness)
+                Graphics.DrawRectangle(p, x, y, width, height)
+            End Using
+        End Sub
     End Class
 
 End Namespace
@@ -111,6 +208,14 @@ Namespace DevExpress.LookAndFeel
             Public Shared ReadOnly Property Question As Color = Color.RoyalBlue
             Public Shared ReadOnly Property WindowText As Color = SystemColors.WindowText
             Public Shared ReadOnly Property Critical As Color = Color.Firebrick
+            Public Shared ReadOnly Property DisabledText As Color = SystemColors.GrayText
+            Public Shared ReadOnly Property Information As Color = Color.SteelBlue
+        End Class
+
+        Public Class FillColors
+            Public Shared ReadOnly Property Primary As Color = Color.FromArgb(0, 120, 215)
+            Public Shared ReadOnly Property Success As Color = Color.FromArgb(76, 175, 80)
+            Public Shared ReadOnly Property Danger As Color = Color.FromArgb(229, 57, 53)
         End Class
     End Class
 

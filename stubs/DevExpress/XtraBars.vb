@@ -102,6 +102,10 @@ Namespace DevExpress.XtraBars
         Public Property ItemShortcut As BarShortcut
         Public Property Alignment As BarItemLinkAlignment
         Public Property CaptionAlignment As BarItemCaptionAlignment
+        Public Property Description As String = ""
+        Public Property PaintStyle As BarItemPaintStyle
+        Public Property RibbonStyle As Ribbon.RibbonItemStyles = Ribbon.RibbonItemStyles.All
+        Public Property SuperTip As DevExpress.Utils.SuperToolTip
         Public ReadOnly Property ImageOptions As New BarItemImageOptions
 
         Public Event ItemClick(sender As Object, e As ItemClickEventArgs)
@@ -139,6 +143,18 @@ Namespace DevExpress.XtraBars
         ''' <summary>Clicks the item as the user would: raises ItemClick unless the item is disabled.</summary>
         Public Sub PerformClick()
             If _enabled Then RaiseEvent ItemClick(If(CObj(Manager), Me), New ItemClickEventArgs(Me))
+        End Sub
+
+        ''' <summary>Clicks the enabled, shown item whose ItemShortcut is the key pressed.</summary>
+        Friend Shared Sub RunShortcut(items As IEnumerable(Of BarItem), e As KeyEventArgs)
+            For Each item In items
+                If item.ItemShortcut Is Nothing OrElse item.ItemShortcut.Key = Keys.None OrElse item.ItemShortcut.Key <> e.KeyData Then Continue For
+                If Not item.Enabled OrElse Not item.Shown Then Continue For
+                e.Handled = True
+                e.SuppressKeyPress = True
+                item.PerformClick()
+                Return
+            Next
         End Sub
 
         Friend ReadOnly Property Shown As Boolean
@@ -196,11 +212,44 @@ Namespace DevExpress.XtraBars
         Inherits BarButtonItem
     End Class
 
+    Public Class BarItemAppearances
+        Public ReadOnly Property Normal As New DevExpress.Utils.AppearanceObject
+    End Class
+
+    ''' <summary>A caption on a bar; it raises ItemClick like a button.</summary>
+    Public Class BarStaticItem
+        Inherits BarItem
+        Public ReadOnly Property ItemAppearance As New BarItemAppearances
+        Public ReadOnly Property ItemInMenuAppearance As New BarItemAppearances
+    End Class
+
+    ''' <summary>An editor on a bar; shown as its caption (the repository item is kept, not drawn).</summary>
+    Public Class BarEditItem
+        Inherits BarItem
+        Public Property Edit As DevExpress.XtraEditors.Repository.RepositoryItem
+        Public Property EditWidth As Integer
+        Public Property EditValue As Object
+    End Class
+
+    ''' <summary>The links of a ribbon page group.</summary>
+    Public Class BarItemLinkCollection
+        Inherits Collection(Of LinkPersistInfo)
+
+        Public Overloads Sub Add(item As BarItem)
+            Add(New LinkPersistInfo(item))
+        End Sub
+
+        Public Overloads Sub Add(item As BarItem, beginGroup As Boolean)
+            Add(New LinkPersistInfo(item, beginGroup))
+        End Sub
+    End Class
+
     ''' <summary>A drop-down of other items.</summary>
     Public Class BarSubItem
         Inherits BarItem
 
         Public ReadOnly Property LinksPersistInfo As New LinksInfo
+        Public Property AllowDrawArrow As DevExpress.Utils.DefaultBoolean
 
         Friend Overrides Function CreateLink() As ToolStripItem
             Dim link As New ToolStripDropDownButton
@@ -215,6 +264,11 @@ Namespace DevExpress.XtraBars
     Public Class LinkPersistInfo
         Public Sub New(item As BarItem)
             Me.Item = item
+        End Sub
+
+        Public Sub New(item As BarItem, beginGroup As Boolean)
+            Me.Item = item
+            Me.BeginGroup = beginGroup
         End Sub
 
         Public Sub New(userDefines As BarLinkUserDefines, item As BarItem, paintStyle As BarItemPaintStyle)
@@ -248,6 +302,8 @@ Namespace DevExpress.XtraBars
         Public Property UseWholeRow As Boolean
         Public Property MultiLine As Boolean
         Public Property MinHeight As Integer
+        Public Property DrawSizeGrip As Boolean
+        Public Property RotateWhenVertical As Boolean = True
     End Class
 
     Public Class Bar
@@ -260,6 +316,7 @@ Namespace DevExpress.XtraBars
         Public Property DockStyle As BarDockStyle
         Public Property CanDockStyle As BarCanDockStyle = BarCanDockStyle.All
         Public Property FloatLocation As Point
+        Public Property FloatSize As Size
         Public Property StandaloneBarDockControl As StandaloneBarDockControl
         Public ReadOnly Property LinksPersistInfo As New LinksInfo
         Public ReadOnly Property OptionsBar As New OptionsBar
@@ -281,6 +338,9 @@ Namespace DevExpress.XtraBars
 
         Friend Sub New(manager As BarManager)
             _manager = manager
+        End Sub
+
+        Friend Sub New()
         End Sub
 
         Public Sub AddRange(items As BarItem())
@@ -336,6 +396,8 @@ Namespace DevExpress.XtraBars
         Public Property MaxItemId As Integer
         Public Property MainMenu As Bar
         Public Property AllowCustomization As Boolean = True
+        Public Property DockManager As Docking.DockManager
+        Public ReadOnly Property RepositoryItems As New DevExpress.XtraEditors.Repository.RepositoryItemCollection
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
@@ -382,14 +444,7 @@ Namespace DevExpress.XtraBars
         End Sub
 
         Private Sub FormKeyDown(sender As Object, e As KeyEventArgs)
-            For Each item In Items
-                If item.ItemShortcut Is Nothing OrElse item.ItemShortcut.Key = Keys.None OrElse item.ItemShortcut.Key <> e.KeyData Then Continue For
-                If Not item.Enabled OrElse Not item.Shown Then Continue For
-                e.Handled = True
-                e.SuppressKeyPress = True
-                item.PerformClick()
-                Return
-            Next
+            BarItem.RunShortcut(Items, e)
         End Sub
     End Class
 
@@ -409,5 +464,15 @@ Namespace DevExpress.XtraBars.Docking2010
         End Sub
         Public ReadOnly Property Button As IBaseButton
     End Class
+
+End Namespace
+
+Namespace DevExpress.XtraBars.Docking2010.Views
+
+    Public Enum DockingViewStyle
+        [Default]
+        Classic
+        Light
+    End Enum
 
 End Namespace

@@ -264,6 +264,12 @@ Namespace DevExpress.XtraTab
             End Set
         End Property
 
+        Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
+            MyBase.OnControlAdded(e)
+            Dim page = TryCast(e.Control, XtraTabPage)
+            If page IsNot Nothing AndAlso Not page.PageVisible Then page.TakeOut(Me)
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
@@ -275,10 +281,40 @@ Namespace DevExpress.XtraTab
         Public Property Image As Image
     End Class
 
+    Public Class PageAppearance
+        Public ReadOnly Property Header As New AppearanceObject
+    End Class
+
+    ''' <summary>A tab page; PageVisible = False takes it out of its tab control, True puts it back at its place.</summary>
     Public Class XtraTabPage
         Inherits TabPage
+        Private _visible As Boolean = True
+        Private _owner As TabControl
+        Private _index As Integer
 
         Public ReadOnly Property ImageOptions As New XtraTabPageImageOptions
+        Public ReadOnly Property Appearance As New PageAppearance
+
+        Public Property PageVisible As Boolean
+            Get
+                Return _visible
+            End Get
+            Set(value As Boolean)
+                _visible = value
+                If Not value Then
+                    TakeOut(TryCast(Parent, TabControl))
+                ElseIf _owner IsNot Nothing AndAlso Parent Is Nothing Then
+                    _owner.TabPages.Insert(Math.Min(_index, _owner.TabPages.Count), Me)
+                End If
+            End Set
+        End Property
+
+        Friend Sub TakeOut(owner As TabControl)
+            If owner Is Nothing Then Return
+            _owner = owner
+            _index = owner.TabPages.IndexOf(Me)
+            owner.TabPages.Remove(Me)
+        End Sub
     End Class
 
 End Namespace
