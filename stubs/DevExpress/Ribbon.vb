@@ -306,6 +306,7 @@ Namespace DevExpress.XtraBars.Docking
                 _tabs.Controls.Add(tab)
                 c.Visible = c Is _active
             Next
+            _tabs.SendToBack()
             _active.BringToFront()
         End Sub
     End Class

@@ -69,10 +69,14 @@ Namespace DevExpress.XtraGantt
         Public Property ShowHorzLines As Boolean = True
     End Class
 
-    ''' <summary>A task: a tree node of the gantt control.</summary>
+    ''' <summary>A task: a tree node of the gantt control, or the task view of a node the tree made.</summary>
     Public Class GanttControlNode
         Inherits TreeListNode
         Private ReadOnly _node As TreeListNode
+
+        Friend Sub New(tree As TreeList, id As Integer, row As Object)
+            MyBase.New(tree, id, row)
+        End Sub
 
         Friend Sub New(tree As TreeList, node As TreeListNode, row As Object)
             MyBase.New(tree, node.Id, row)
@@ -81,10 +85,10 @@ Namespace DevExpress.XtraGantt
 
         Public Shadows Property Expanded As Boolean
             Get
-                Return _node.Expanded
+                Return If(_node Is Nothing, MyBase.Expanded, _node.Expanded)
             End Get
             Set(value As Boolean)
-                _node.Expanded = value
+                If _node Is Nothing Then MyBase.Expanded = value Else _node.Expanded = value
             End Set
         End Property
     End Class
@@ -251,6 +255,7 @@ Namespace DevExpress.XtraGantt
         End Sub
 
         Private Sub PlaceChart()
+            If _chart Is Nothing Then Return
             Dim w = If(_splitter > 0, ClientSize.Width - _splitter - 4, ClientSize.Width \ 2)
             _chart.Width = Math.Max(w, 100)
             _chart.Invalidate()
@@ -277,12 +282,22 @@ Namespace DevExpress.XtraGantt
         Private Function ShownRows() As List(Of KeyValuePair(Of TreeListNode, Rectangle))
             Dim list As New List(Of KeyValuePair(Of TreeListNode, Rectangle))
             Dim grid = Controls.OfType(Of DataGridView)().FirstOrDefault()
-            If grid Is Nothing Then Return list
-            For i = 0 To grid.Rows.Count - 1
-                Dim node = TryCast(grid.Rows(i).Tag, TreeListNode)
-                Dim r = grid.GetRowDisplayRectangle(i, False)
-                If node IsNot Nothing AndAlso r.Height > 0 Then list.Add(New KeyValuePair(Of TreeListNode, Rectangle)(node, New Rectangle(0, grid.Top + r.Top, _chart.Width, r.Height)))
-            Next
+            If grid IsNot Nothing Then
+                For i = 0 To grid.Rows.Count - 1
+                    Dim node = TryCast(grid.Rows(i).Tag, TreeListNode)
+                    Dim r = grid.GetRowDisplayRectangle(i, False)
+                    If node IsNot Nothing AndAlso r.Height > 0 Then list.Add(New KeyValuePair(Of TreeListNode, Rectangle)(node, New Rectangle(0, grid.Top + r.Top, _chart.Width, r.Height)))
+                Next
+            End If
+            If list.Count > 0 Then Return list
+            Dim h = If(RowHeight > 0, RowHeight, 22)
+            Dim ekle As Action(Of TreeListNodes) = Sub(nodes)
+                                                       For Each n In nodes
+                                                           list.Add(New KeyValuePair(Of TreeListNode, Rectangle)(n, New Rectangle(0, 24 + list.Count * h, _chart.Width, h)))
+                                                           If n.Expanded Then ekle(n.Nodes)
+                                                       Next
+                                                   End Sub
+            ekle(Nodes)
             Return list
         End Function
 

@@ -379,9 +379,15 @@ Namespace DevExpress.XtraReports.UI
         ''' <summary>Prints the report's lines as text on the named printer (the default one when empty); nothing when there is no such printer.</summary>
         Public Sub Print(Optional printerName As String = "")
             Dim text = Lines()
+            Dim printers As List(Of String)
+            Try
+                printers = PrinterSettings.InstalledPrinters.Cast(Of String)().ToList()
+            Catch
+                Return
+            End Try
+            If If(String.IsNullOrEmpty(printerName), printers.Count = 0, Not printers.Contains(printerName)) Then Return
             Using doc As New PrintDocument
                 If Not String.IsNullOrEmpty(printerName) Then doc.PrinterSettings.PrinterName = printerName
-                If Not doc.PrinterSettings.IsValid Then Return
                 Dim i = 0
                 AddHandler doc.PrintPage, Sub(s, e)
                                               Dim y As Single = e.MarginBounds.Top
