@@ -228,7 +228,6 @@ Namespace DevExpress.XtraBars
         Inherits BarItem
         Public Property Edit As DevExpress.XtraEditors.Repository.RepositoryItem
         Public Property EditWidth As Integer
-        Public Property EditValue As Object
     End Class
 
     ''' <summary>The links of a ribbon page group.</summary>

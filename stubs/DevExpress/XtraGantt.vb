@@ -1,7 +1,6 @@
 ' Stand-in for DevExpress (DevExpress.XtraGantt): no scheduling. A GanttControl is the TreeList of its tasks with a
 ' chart beside it: for each shown row a bar from the start to the finish field (and the baseline fields), drawn
 ' after CustomTaskDisplayText and CustomDrawTask; hovering a bar raises TaskToolTipShowing.
-Imports System.ComponentModel
 Imports DevExpress.Utils
 Imports DevExpress.Utils.Drawing
 Imports DevExpress.XtraGantt.Drawing

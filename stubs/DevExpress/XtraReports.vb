@@ -131,9 +131,7 @@ Namespace DevExpress.XtraReports.Parameters
         Inherits Component
         Public Property Name As String = ""
         Public Property Description As String = ""
-        Public Property Type As Type = GetType(String)
         Public Property Value As Object
-        Public Property Visible As Boolean = True
     End Class
 
     ''' <summary>The report's parameters, also by name.</summary>
