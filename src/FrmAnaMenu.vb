@@ -19,6 +19,8 @@ Public Class FrmAnaMenu
         Dim Uretim As New ToolStripMenuItem("Üretim")
         Uretim.DropDownItems.Add("MRP Kayıtları", Nothing, Sub() Ac(Of FrmMrpKayitlari)(Nothing))
         Dim Recete As New ToolStripMenuItem("Reçete")
+        Recete.DropDownItems.Add("Reçete Tanımları", Nothing, Sub() Ac(Sub(f As FrmRecete) f.YeniRecete()))
+        Recete.DropDownItems.Add("Reçete Listesi", Nothing, Sub() Call New FrmReceteList("", ObredexCommon.Obredex.Enums.ReceteType.Tumu, False).Show())
         Recete.DropDownItems.Add("Stok Reçete Kullanımı", Nothing, Sub() Ac(Of FrmStokReceteKullanim)(Nothing))
         AnaMenu.Items.Add(Recete)
         AnaMenu.Items.Add(Uretim)

@@ -205,6 +205,205 @@ Partial Public Class FrmRecete
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Reçeteyi tek işlemde kaydeder: kart (TURTRECKART), ağacın satırları ağaç anahtarlarıyla (TURTRECDETAY), her
+    ''' operasyonun süresi (TURTRECSURE) ve notlar (TURTRECNOT); eksik alt reçeteleri oluşturur. Kaydet kartı yeniden
+    ''' açar, Kaydet && Yeni yeni bir kart başlatır.
+    ''' </summary>
+    Private Sub btnKaydet_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKaydet.ItemClick, btnKaydetYeni.ItemClick
+        Try
+            GridViewReceteNotlari.PostEditor()
+            Dim RecKod As String = txtreckod.Text.Trim
+            If RecKod = "" Then
+                Msg.Mesaj("Lütfen Reçete Kodu Giriniz ...", True)
+                txtreckod.Focus()
+                Exit Sub
+            End If
+            If txtaciklama.Text.Trim = "" Then
+                Msg.Mesaj("Lütfen Reçete Açıklaması Giriniz ...", True)
+                txtaciklama.Focus()
+                Exit Sub
+            End If
+            If txtmamkod.Text.Trim = "" Then
+                Msg.Mesaj("Lütfen Ürün Girişi Yapınız ...", True)
+                txtmamkod.Focus()
+                Exit Sub
+            End If
+            If Not IsNumeric(txtmiktar.EditValue) OrElse CDec(txtmiktar.EditValue) <= 0 Then
+                Msg.Mesaj("Lütfen Miktar Giriniz ...", True)
+                txtmiktar.Focus()
+                Exit Sub
+            End If
+
+            Dim YeniKart As Boolean = Not txtreckod.Properties.ReadOnly
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Baglan.Open()
+            Dim cmd As New SqlClient.SqlCommand
+            cmd.Connection = Baglan
+            cmd.Parameters.AddWithValue("@RecKod", RecKod)
+            cmd.CommandText = "SELECT COUNT(*) FROM " & ObredexCommon.Islemler.SirketName & "..TURTRECKART WHERE URTRECKOD=@RecKod"
+            If YeniKart AndAlso cmd.ExecuteScalar() > 0 Then
+                Baglan.Close()
+                Msg.Mesaj("Reçete Kodu Daha Önce Tanımlanmış ...", True)
+                Exit Sub
+            End If
+            Baglan.Close()
+
+            If Msg.Sor(Msg.AskSave, False) <> DialogResult.OK Then Exit Sub
+            If KayitKontrolEt(ObredexCommon.Obredex.Enums.Moduller.Recete, RecKod) Then
+                Msg.Mesaj("Reçete Başka Bir Kullanıcı Tarafından Kaydediliyor ...", True)
+                Exit Sub
+            End If
+            TabloKilit(ObredexCommon.Obredex.Enums.Moduller.Recete, RecKod)
+            Try
+                Baglan.Open()
+                Dim trans As SqlClient.SqlTransaction = Baglan.BeginTransaction
+                cmd.Transaction = trans
+                Try
+                    With cmd.Parameters
+                        .AddWithValue("@ACIKLAMA", txtaciklama.Text.Trim)
+                        .AddWithValue("@ACIKLAMA2", txtaciklama2.Text.Trim)
+                        .AddWithValue("@ACIKLAMA3", txtaciklama3.Text.Trim)
+                        .AddWithValue("@TIPI", CInt(If(txtReceteTip.EditValue, ObredexCommon.Obredex.Enums.ReceteType.Master)))
+                        .AddWithValue("@CALFLAG", If(CBool(If(txtDurum.EditValue, True)), 1, 0))
+                        .AddWithValue("@DEPOKOD", txtDepoKodu.Text.Trim)
+                        .AddWithValue("@MAMKOD", txtmamkod.Text.Trim)
+                        .AddWithValue("@MAMCINS", txtmamcins.Text.Trim)
+                        .AddWithValue("@MAMBRM", txtmambrm.Text.Trim)
+                        .AddWithValue("@MAMMIKTAR", CDec(txtmiktar.EditValue))
+                        .AddWithValue("@OZKOD1", txtOzKod1.Text.Trim)
+                        .AddWithValue("@OZKOD2", txtOzKod2.Text.Trim)
+                        .AddWithValue("@OZKOD3", txtOzKod3.Text.Trim)
+                        .AddWithValue("@OZKOD4", txtOzKod4.Text.Trim)
+                        .AddWithValue("@OZKOD5", txtOzKod5.Text.Trim)
+                        .AddWithValue("@REVKOD", txtRevizyonKodu.Text.Trim)
+                        .AddWithValue("@REVTAR", If(txtRevizyonTar.EditValue Is Nothing, New Date(1900, 1, 1), CDate(txtRevizyonTar.EditValue)))
+                        .AddWithValue("@KULKOD", ObredexCommon.Islemler.KulKod)
+                        .AddWithValue("@TARIH", Now)
+                    End With
+                    If YeniKart Then
+                        cmd.CommandText = "INSERT INTO " & ObredexCommon.Islemler.SirketName & "..TURTRECKART(URTRECKOD,URTRECACIKLAMA,URTRECACIKLAMA2,URTRECACIKLAMA3,
+                        URTRECTIPI,URTRECCALFLAG,URTRECDEPOKOD,URTRECMAMKOD,URTRECMAMCINS,URTRECMAMBRM,URTRECMAMMIKTAR,
+                        URTRECOZKOD1,URTRECOZKOD2,URTRECOZKOD3,URTRECOZKOD4,URTRECOZKOD5,URTRECREVKOD,URTRECREVTAR,
+                        URTRECILKKULKOD,URTRECILKTAR,URTRECSONKULKOD,URTRECSONTAR)
+                        VALUES(@RecKod,@ACIKLAMA,@ACIKLAMA2,@ACIKLAMA3,@TIPI,@CALFLAG,@DEPOKOD,@MAMKOD,@MAMCINS,@MAMBRM,@MAMMIKTAR,
+                        @OZKOD1,@OZKOD2,@OZKOD3,@OZKOD4,@OZKOD5,@REVKOD,@REVTAR,@KULKOD,@TARIH,@KULKOD,@TARIH)"
+                    Else
+                        cmd.CommandText = "UPDATE " & ObredexCommon.Islemler.SirketName & "..TURTRECKART SET URTRECACIKLAMA=@ACIKLAMA,URTRECACIKLAMA2=@ACIKLAMA2,
+                        URTRECACIKLAMA3=@ACIKLAMA3,URTRECTIPI=@TIPI,URTRECCALFLAG=@CALFLAG,URTRECDEPOKOD=@DEPOKOD,URTRECMAMKOD=@MAMKOD,
+                        URTRECMAMCINS=@MAMCINS,URTRECMAMBRM=@MAMBRM,URTRECMAMMIKTAR=@MAMMIKTAR,URTRECOZKOD1=@OZKOD1,URTRECOZKOD2=@OZKOD2,
+                        URTRECOZKOD3=@OZKOD3,URTRECOZKOD4=@OZKOD4,URTRECOZKOD5=@OZKOD5,URTRECREVKOD=@REVKOD,URTRECREVTAR=@REVTAR,
+                        URTRECSONKULKOD=@KULKOD,URTRECSONTAR=@TARIH WHERE URTRECKOD=@RecKod"
+                    End If
+                    cmd.ExecuteNonQuery()
+
+                    cmd.Parameters.Clear()
+                    cmd.Parameters.AddWithValue("@RecKod", RecKod)
+                    cmd.CommandText = "DELETE FROM " & ObredexCommon.Islemler.SirketName & "..TURTRECDETAY WHERE URTRECKOD=@RecKod"
+                    cmd.ExecuteNonQuery()
+                    cmd.CommandText = "DELETE FROM " & ObredexCommon.Islemler.SirketName & "..TURTRECSURE WHERE URTRECSURRECKOD=@RecKod"
+                    cmd.ExecuteNonQuery()
+                    cmd.CommandText = "DELETE FROM " & ObredexCommon.Islemler.SirketName & "..TURTRECNOT WHERE URTRECKOD=@RecKod"
+                    cmd.ExecuteNonQuery()
+
+                    ' Bir satırın anahtarı (URTRECPARENT) ağaçtaki sırasıdır, ilk kök 0'dır; URTRECKEY üst satırın
+                    ' anahtarıdır, köklerde 0.
+                    Dim Anahtarlar As New Dictionary(Of DevExpress.XtraTreeList.Nodes.TreeListNode, Integer)
+                    Dim AltReceteler As New List(Of DevExpress.XtraTreeList.Nodes.TreeListNode)
+                    For Each node As DevExpress.XtraTreeList.Nodes.TreeListNode In treelistRecete.GetNodeList()
+                        Dim Dugum = node
+                        Dim Deger = Function(alan As String) If(IsDBNull(Dugum(alan)) OrElse Dugum(alan) Is Nothing, "", Dugum(alan).ToString.Trim)
+                        Dim Sayi = Function(alan As String) If(IsNumeric(Deger(alan)), CDec(Dugum(alan)), 0D)
+                        If Deger("URTRECSTKKOD") = "" Then Continue For
+                        Anahtarlar.Add(node, Anahtarlar.Count)
+                        Dim SatirTip As Integer = If(IsNumeric(Deger("URTRECSATIRTIP")), CInt(node("URTRECSATIRTIP")), 1)
+                        If SatirTip = 2 Then AltReceteler.Add(node)
+                        cmd.Parameters.Clear()
+                        With cmd.Parameters
+                            .AddWithValue("@RecKod", RecKod)
+                            .AddWithValue("@KEY", If(node.ParentNode IsNot Nothing AndAlso Anahtarlar.ContainsKey(node.ParentNode), Anahtarlar(node.ParentNode), 0))
+                            .AddWithValue("@PARENT", Anahtarlar(node))
+                            .AddWithValue("@SATIRTIP", SatirTip)
+                            For Each Alan In {"URTRECSTKKOD", "URTRECSTKCINS", "URTRECSTKBRM", "URTRECSTKGRUP", "URTRECKALITE", "URTRECACIKLAMA", "URTRECOPR",
+                                              "URTRECOPRSURE", "URTRECSETUPSURE", "URTRECISTASYON", "URTRECFASONMALIYET", "URTRECOPRMALIYET"}
+                                .AddWithValue("@" & Alan, Deger(Alan))
+                            Next
+                            For Each Alan In {"URTRECMIKTAR", "URTRECMIKTAR2", "URTRECMIKTAR3", "URTRECEN", "URTRECBOY", "URTRECKALINLIK"}
+                                .AddWithValue("@" & Alan, Sayi(Alan))
+                            Next
+                        End With
+                        cmd.CommandText = "INSERT INTO " & ObredexCommon.Islemler.SirketName & "..TURTRECDETAY(URTRECKOD,URTRECKEY,URTRECPARENT,URTRECSATIRTIP,
+                        URTRECSTKKOD,URTRECSTKCINS,URTRECSTKBRM,URTRECSTKGRUP,URTRECMIKTAR,URTRECMIKTAR2,URTRECMIKTAR3,URTRECEN,URTRECBOY,
+                        URTRECKALINLIK,URTRECKALITE,URTRECACIKLAMA,URTRECOPR,URTRECOPRSURE,URTRECSETUPSURE,URTRECISTASYON,URTRECFASONMALIYET,URTRECOPRMALIYET)
+                        VALUES(@RecKod,@KEY,@PARENT,@SATIRTIP,@URTRECSTKKOD,@URTRECSTKCINS,@URTRECSTKBRM,@URTRECSTKGRUP,@URTRECMIKTAR,@URTRECMIKTAR2,
+                        @URTRECMIKTAR3,@URTRECEN,@URTRECBOY,@URTRECKALINLIK,@URTRECKALITE,@URTRECACIKLAMA,@URTRECOPR,@URTRECOPRSURE,@URTRECSETUPSURE,
+                        @URTRECISTASYON,@URTRECFASONMALIYET,@URTRECOPRMALIYET)"
+                        cmd.ExecuteNonQuery()
+
+                        ' Satırın her operasyonu için, aynı sıradaki istasyon ve süreyle bir süre kaydı.
+                        Dim Oprs() As String = Deger("URTRECOPR").Split(UrtIslemler.OpratorAyrac)
+                        Dim Istasyonlar() As String = Deger("URTRECISTASYON").Split(UrtIslemler.OpratorAyrac)
+                        Dim Sureler() As String = Deger("URTRECOPRSURE").Split(UrtIslemler.OpratorAyrac)
+                        For i = 0 To Oprs.Length - 1
+                            If Oprs(i).Trim = "" Then Continue For
+                            cmd.Parameters.Clear()
+                            cmd.Parameters.AddWithValue("@RecKod", RecKod)
+                            cmd.Parameters.AddWithValue("@TEZGAH", If(i < Istasyonlar.Length, Istasyonlar(i).Trim, ""))
+                            cmd.Parameters.AddWithValue("@SURE", If(i < Sureler.Length AndAlso IsNumeric(Sureler(i)), CDec(Sureler(i)), 0D))
+                            cmd.Parameters.AddWithValue("@TARIH", New Date(1900, 1, 1))
+                            cmd.CommandText = "INSERT INTO " & ObredexCommon.Islemler.SirketName & "..TURTRECSURE(URTRECSURRECKOD,URTRECSURTEZGAH,URTRECSURSURE,
+                            URTRECSURBASLANGIC,URTRECSURBITIS) VALUES(@RecKod,@TEZGAH,@SURE,@TARIH,@TARIH)"
+                            cmd.ExecuteNonQuery()
+                        Next
+                    Next
+
+                    Dim Notlar As DataTable = TryCast(GridControl6.DataSource, DataTable)
+                    If Notlar IsNot Nothing Then
+                        For Each Satir As DataRow In Notlar.Rows
+                            If Satir.RowState = DataRowState.Deleted OrElse Satir("URTRECNOT").ToString.Trim = "" Then Continue For
+                            cmd.Parameters.Clear()
+                            cmd.Parameters.AddWithValue("@RecKod", RecKod)
+                            cmd.Parameters.AddWithValue("@NOT", Satir("URTRECNOT").ToString.Trim)
+                            cmd.CommandText = "INSERT INTO " & ObredexCommon.Islemler.SirketName & "..TURTRECNOT(URTRECKOD,URTRECNOT) VALUES(@RecKod,@NOT)"
+                            cmd.ExecuteNonQuery()
+                        Next
+                    End If
+
+                    cmd.Parameters.Clear()
+                    For Each node In AltReceteler
+                        Dim Eksik As String = OtomatikAltReceteOlustur(node("URTRECSTKKOD").ToString.Trim, node, cmd)
+                        If Not String.IsNullOrEmpty(Eksik) Then Throw New Exception(Eksik & " Kodlu Stok Kartı Bulunamadı ...")
+                    Next
+
+                    Dim ManUrt = New ObredexCommon.Obredex.Data.TTech.Manage.ManageUretim(cmd, ObredexCommon.Islemler.MasterName, ObredexCommon.Islemler.KulKod, ObredexCommon.Islemler.SirketName)
+                    ManUrt.InsertUrtLog(Now(), ObredexCommon.Obredex.Enums.UrtLogKonu.ReceteTanim, RecKod, "", 0, 0, ObredexCommon.Islemler.KulKod, RecKod & " Kodlu Reçete Kaydedildi.", "", "", "", "", 0, 0, 0, 0, 0, "")
+                    trans.Commit()
+                Catch
+                    Try
+                        trans.Rollback()
+                    Catch
+                    End Try
+                    Throw
+                End Try
+            Finally
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
+                TabloKilitSil(ObredexCommon.Obredex.Enums.Moduller.Recete, RecKod)
+            End Try
+
+            Bekle = False
+            Msg.Mesaj(Msg.Saved, False)
+            If e.Item Is btnKaydetYeni Then
+                YeniRecete()
+            Else
+                txtreckod.Properties.ReadOnly = True
+                BtnGizle()
+                EskiRecete(RecKod)
+            End If
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
     Private Sub BarButtonItem25_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKapat.ItemClick
         Try
             Me.Close()

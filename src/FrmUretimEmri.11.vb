@@ -414,6 +414,61 @@ Partial Public Class FrmUretimEmri
         End Try
     End Sub
 
+    ''' <summary>
+    ''' SATTALEP'e yayınlanmış talep satırları (CHECKED=1) kilitlenir: takip numaraları lockedRowsSatinalma'ya
+    ''' alınır ve satırlar seçili gösterilir.
+    ''' </summary>
+    Private Sub GridViewSatTalepTop_DataSourceChanged(sender As Object, e As EventArgs)
+        Try
+            Dim view = UserTopluTalep1.GridViewSatTalepTop
+            lockedRowsSatinalma.Clear()
+            isInternalSelection = True
+            For i = 0 To view.DataRowCount - 1
+                If view.GetRowCellValue(i, "CHECKED").ToString = "1" Then
+                    lockedRowsSatinalma.Add(view.GetRowCellValue(i, "TALTAKIPNO").ToString)
+                    view.SelectRow(i)
+                End If
+            Next
+        Catch ex As Exception
+        Finally
+            isInternalSelection = False
+        End Try
+    End Sub
+
+    ''' <summary>Kilitli (yayınlanmış) talep satırlarının seçimi kaldırılamaz.</summary>
+    Private Sub GridViewSatTalepTop_SelectionChanged(sender As Object, e As DevExpress.Data.SelectionChangedEventArgs)
+        If isInternalSelection Then Exit Sub
+        Try
+            Dim view = UserTopluTalep1.GridViewSatTalepTop
+            isInternalSelection = True
+            For i = 0 To view.DataRowCount - 1
+                If lockedRowsSatinalma.Contains(view.GetRowCellValue(i, "TALTAKIPNO").ToString) AndAlso Not view.IsRowSelected(i) Then view.SelectRow(i)
+            Next
+        Catch ex As Exception
+        Finally
+            isInternalSelection = False
+        End Try
+    End Sub
+
+    Private Sub GridViewSatTalepTop_RowCellStyle(sender As Object, e As RowCellStyleEventArgs)
+        Try
+            If e.RowHandle >= 0 AndAlso lockedRowsSatinalma.Contains(UserTopluTalep1.GridViewSatTalepTop.GetRowCellValue(e.RowHandle, "TALTAKIPNO").ToString) Then
+                e.Appearance.BackColor = Color.Green
+                e.Appearance.ForeColor = Color.White
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>Yayınlanmış talep satırları düzenlenemez.</summary>
+    Private Sub GridView1_ShowingEditor(sender As Object, e As System.ComponentModel.CancelEventArgs)
+        Try
+            Dim view = UserTopluTalep1.GridViewSatTalepTop
+            If view.FocusedRowHandle >= 0 AndAlso lockedRowsSatinalma.Contains(view.GetRowCellValue(view.FocusedRowHandle, "TALTAKIPNO").ToString) Then e.Cancel = True
+        Catch ex As Exception
+        End Try
+    End Sub
+
     Private Sub GridViewIsemri_ShowingEditor(sender As Object, e As System.ComponentModel.CancelEventArgs)
         Try
             Dim view As GridView = TryCast(sender, GridView)

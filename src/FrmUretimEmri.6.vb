@@ -293,6 +293,30 @@ Partial Public Class FrmUretimEmri
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Emri txtRecKod'daki reçeteyle doldurur, reçete seçicisinin yaptığı gibi: açıklama, birim, mamul kodu ve adı.
+    ''' Miktar çağıranın verdiği gibi kalır.
+    ''' </summary>
+    Public Sub ReceteGetir()
+        Try
+            Using Bag As New SqlConnection(Islemler.Command.Connection.ConnectionString)
+                Bag.Open()
+                Dim komut As New SqlCommand("select * from " & Islemler.SirketName & "..TURTRECKART WITH(NOLOCK) WHERE URTRECKOD=@RecKod", Bag)
+                komut.Parameters.AddWithValue("@RecKod", txtRecKod.Text.Trim)
+                Using RecSql As SqlDataReader = komut.ExecuteReader
+                    If RecSql.Read Then
+                        txtRecAciklama.Text = RecSql("URTRECACIKLAMA").ToString.Trim
+                        txtBirim.Text = RecSql("URTRECMAMBRM").ToString.Trim
+                        txtStkKod.Text = RecSql("URTRECMAMKOD").ToString.Trim
+                        txtStkCinsi.Text = RecSql("URTRECMAMCINS").ToString.Trim
+                    End If
+                End Using
+            End Using
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
     Private Sub txtRecKod_TextChanged(sender As Object, e As EventArgs) Handles txtRecKod.TextChanged
         Try
             ' An empty code clears every field filled from the recipe and hides the open button at

@@ -128,7 +128,7 @@ Partial Public Class FrmUretimEmri
         End Try
     End Sub
 
-    Private Sub GridViewIsemri_CellValueChanged(sender As Object, e As CellValueChangedEventArgs)
+    Private Sub GridViewIsemri_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs)
         Try
             If IsEmriYanBekle = False Then
                 IsEmriYanTopla(e)
@@ -142,7 +142,7 @@ Partial Public Class FrmUretimEmri
     ''' chain of operations. A row's next operation must equal the following row's operation, and a
     ''' row's depot is the depot of the route of its next operation.
     ''' </summary>
-    Public Sub IsEmriYanTopla(e As CellValueChangedEventArgs)
+    Public Sub IsEmriYanTopla(e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs)
         Try
             ' İşlem satırının bilgileri
             Dim Rec As String = GridViewIsemri.GetRowCellValue(e.RowHandle, "URTISHARRECKOD")

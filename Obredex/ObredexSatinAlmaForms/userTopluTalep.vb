@@ -27,7 +27,7 @@ Namespace ObredexSatinAlmaForms
 
         Public Event DataSourceChanged As EventHandler
         Public Event SelectionChanged(sender As Object, e As DevExpress.Data.SelectionChangedEventArgs)
-        Public Event RowCellStyle(sender As Object, e As EventArgs)
+        Public Event RowCellStyle(sender As Object, e As RowCellStyleEventArgs)
         Public Event ShowingEditor As System.ComponentModel.CancelEventHandler
 
         Public Sub New()
@@ -156,6 +156,14 @@ Namespace ObredexSatinAlmaForms
 
         Private Sub GridViewSatTalepTop_DataSourceChanged(sender As Object, e As EventArgs) Handles GridViewSatTalepTop.DataSourceChanged
             RaiseEvent DataSourceChanged(sender, e)
+        End Sub
+
+        Private Sub GridViewSatTalepTop_RowCellStyle(sender As Object, e As RowCellStyleEventArgs) Handles GridViewSatTalepTop.RowCellStyle
+            RaiseEvent RowCellStyle(sender, e)
+        End Sub
+
+        Private Sub GridViewSatTalepTop_ShowingEditor(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles GridViewSatTalepTop.ShowingEditor
+            RaiseEvent ShowingEditor(sender, e)
         End Sub
 
         Private Sub GridViewSatTalepTop_SelectionChanged(sender As Object, e As DevExpress.Data.SelectionChangedEventArgs) Handles GridViewSatTalepTop.SelectionChanged

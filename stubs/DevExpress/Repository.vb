@@ -578,6 +578,15 @@ Namespace DevExpress.XtraEditors.Controls
     End Class
 
     Public Class LookUpColumnInfo
+        Public Sub New()
+        End Sub
+
+        Public Sub New(fieldName As String, caption As String, width As Integer, formatType As FormatType, formatString As String, visible As Boolean,
+                       alignment As HorzAlignment)
+            Me.New(fieldName, caption)
+            Me.Visible = visible
+        End Sub
+
         Public Sub New(fieldName As String, caption As String)
             Me.FieldName = fieldName
             Me.Caption = caption

@@ -161,6 +161,12 @@ Namespace DevExpress.Utils
         Public ReadOnly Property Items As New ToolTipItemCollection
     End Class
 
+    ''' <summary>Types a report layout may deserialize; the stand-in's layouts hold no types, so registering is accepted and kept no further.</summary>
+    Public NotInheritable Class DeserializationSettings
+        Public Shared Sub RegisterTrustedClass(tur As Type)
+        End Sub
+    End Class
+
     Public Class KeyShortcut
         Public Sub New(key As Keys)
             Me.Key = key
