@@ -139,6 +139,17 @@ DO $$ BEGIN
     CREATE OPERATOR tsql.<> (LEFTARG = boolean, RIGHTARG = integer, FUNCTION = tsql.bool_ne_int);
     CREATE OPERATOR tsql.<> (LEFTARG = integer, RIGHTARG = boolean, FUNCTION = tsql.int_ne_bool);
   END IF;
+  IF NOT EXISTS (SELECT 1 FROM pg_proc WHERE proname = 'text_eq_int') THEN
+    -- nvarchar compared with int: the text is converted to int (error 245 when it is not a number)
+    CREATE FUNCTION tsql.text_eq_int(text, integer) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::integer = $2';
+    CREATE FUNCTION tsql.int_eq_text(integer, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1 = $2::integer';
+    CREATE FUNCTION tsql.text_ne_int(text, integer) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::integer <> $2';
+    CREATE FUNCTION tsql.int_ne_text(integer, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1 <> $2::integer';
+    CREATE OPERATOR tsql.= (LEFTARG = text, RIGHTARG = integer, FUNCTION = tsql.text_eq_int);
+    CREATE OPERATOR tsql.= (LEFTARG = integer, RIGHTARG = text, FUNCTION = tsql.int_eq_text);
+    CREATE OPERATOR tsql.<> (LEFTARG = text, RIGHTARG = integer, FUNCTION = tsql.text_ne_int);
+    CREATE OPERATOR tsql.<> (LEFTARG = integer, RIGHTARG = text, FUNCTION = tsql.int_ne_text);
+  END IF;
   -- SUM(int) stays int as in SQL Server (PostgreSQL gives bigint)
   IF NOT EXISTS (SELECT 1 FROM pg_proc WHERE proname = 'sum' AND pronamespace = 'tsql'::regnamespace) THEN
     CREATE AGGREGATE tsql.sum(integer) (SFUNC = int4pl, STYPE = integer);
