@@ -318,12 +318,26 @@ WHERE TURTISHAR.URTISHARFISID=TURTISFIS.URTISID AND URTISHARFISID=@FisId ORDER B
                 FisTip = Sorgu.ParamFisTip.Uretim
                 txtTarih.Focus()
                 Bekle = False
+                GridDegisim = False
+                BarButtonItem4.Enabled = True
             Else
                 r.Close()
                 ' The reader has already been closed at this point, so the connection is free for
                 ' the next query.
                 Msg.Mesaj("Belirtmiş Olduğunuz İş Emri Bulunamadı ...", True)
             End If
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+    Private Sub txtFisTipNo_TextChanged(sender As Object, e As EventArgs) Handles txtFisTipNo.TextChanged
+        Try
+            If txtFisTipNo.Text.Trim = "" Or txtFisTipNo.Text.Trim = "0" Then Exit Sub
+            ' Eski sets the number while its reader still holds Baglan, so the parameters are read on a connection of their own.
+            Dim Sorgu As New ManageFisTip(New SqlClient.SqlCommand() With {.Connection = New SqlClient.SqlConnection(Islemler.Command.Connection.ConnectionString)}, CInt(txtFisTipNo.Text), Moduller.Uretim, Islemler.MasterName)
+            FisTipGenel = Sorgu.ParamFisTip.UretimGenel
+            FisTip = Sorgu.ParamFisTip.Uretim
+            Me.Text = FisTipGenel.URTGENFTACIKLAMA
         Catch ex As Exception
             Msg.Hata(ex)
         End Try

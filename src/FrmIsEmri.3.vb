@@ -192,4 +192,69 @@ Partial Public Class FrmIsEmri
         End Try
     End Sub
 
+    Private Sub FrmIsEmri_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Try
+            Lay.EventObject(GridView1, Me.Name)
+            Lay.EventObject(GridView3, Me.Name)
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
+    Private Sub btnOtomatikGenislik_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnOtomatikGenislik.ItemClick
+        Try
+            GridView1.BestFitColumns()
+        Catch
+        End Try
+    End Sub
+
+    Private Sub BarButtonItem16_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem16.ItemClick
+        Try
+            If GridDegisim AndAlso Msg.Sor(Msg.AskAdd, True) <> DialogResult.OK Then Exit Sub
+            Dim Liste As New userIsEmriList With {.Dock = DockStyle.Fill}
+            Dim Pencere As New XtraForm With {.Text = "İş Emri Listesi", .Size = New Size(900, 500), .StartPosition = FormStartPosition.CenterParent}
+            Pencere.Controls.Add(Liste)
+            AddHandler Liste.GridControl1.DoubleClick, Sub() Pencere.DialogResult = DialogResult.OK
+            Liste.Liste(0, False)
+            If Pencere.ShowDialog(Me) = DialogResult.OK AndAlso Liste.GridViewIsEmriList.FocusedRowHandle >= 0 Then
+                Eski(CInt(Liste.GridViewIsEmriList.GetFocusedRowCellValue("URTISID")))
+            End If
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
+    Private Sub BarButtonItem4_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem4.ItemClick
+        Try
+            ' Only a loaded work order (Eski sets txtId) is printed.
+            If txtId.Text.Trim = "" Then Exit Sub
+            GridControl1.ShowPrintPreview()
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
+    Private Sub secEmirFisi_ButtonClick(sender As Object, e As Controls.ButtonPressedEventArgs) Handles secEmirFisi.ButtonClick
+        Try
+            If GridView1.FocusedRowHandle < 0 Then Exit Sub
+            Dim frmEmir As New FrmUretimEmri
+            frmEmir.Eski(CInt(GridView1.GetFocusedRowCellValue("URTISHARURTEMRID")))
+            frmEmir.Show()
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
+    Private Sub secIstasyon_ButtonClick(sender As Object, e As Controls.ButtonPressedEventArgs) Handles secIstasyon.ButtonClick
+        Try
+            ' Only the stations of the line's operation are offered.
+            Dim xfrm As New FrmIstasyonOprList(GridView1.GetFocusedRowCellValue("URTISHAROPERASYON").ToString)
+            If xfrm.ShowDialog = DialogResult.OK Then
+                GridView1.SetFocusedRowCellValue("URTISHARISTASYON", xfrm.IResult(0).MakKod)
+            End If
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
 End Class

@@ -105,6 +105,21 @@ Namespace DevExpress.XtraGrid
             View?.RaiseKeyDown(e)
         End Sub
 
+        ''' <summary>Print preview: a window with the main view's visible columns and rows as display texts.</summary>
+        Public Sub ShowPrintPreview()
+            Dim g As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .Name = "gridRapor"}
+            Dim cols = View.VisibleColumns.ToList()
+            For Each c In cols : g.Columns.Add(c.Name, c.HeaderText) : Next
+            If cols.Count > 0 Then
+                For r = 0 To View.DataRowCount - 1
+                    g.Rows.Add(cols.Select(Function(c) CObj(View.GetRowCellDisplayText(r, c))).ToArray())
+                Next
+            End If
+            Dim f As New Form With {.Text = "Baskı Önizleme", .Size = New Size(900, 650), .StartPosition = FormStartPosition.CenterScreen}
+            f.Controls.Add(g)
+            f.Show()
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             Initializing = True
         End Sub
