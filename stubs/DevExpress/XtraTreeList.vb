@@ -377,6 +377,13 @@ Namespace DevExpress.XtraTreeList
                         If degerler(i) IsNot Nothing AndAlso table.Columns.Contains(Columns(i).FieldName) Then SetField(row, Columns(i).FieldName, degerler(i))
                     Next
                 End If
+                ' A numeric key left empty gets the next free value, so the new node can take children.
+                If table.Columns.Contains(KeyFieldName) AndAlso row.IsNull(KeyFieldName) AndAlso Type.GetTypeCode(table.Columns(KeyFieldName).DataType) >= TypeCode.SByte AndAlso
+                    Type.GetTypeCode(table.Columns(KeyFieldName).DataType) <= TypeCode.Decimal Then
+                    Dim enBuyuk = table.Rows.Cast(Of DataRow).Where(Function(r) r.RowState <> DataRowState.Deleted AndAlso Not r.IsNull(KeyFieldName)).
+                        Select(Function(r) Convert.ToDecimal(r(KeyFieldName))).DefaultIfEmpty(-1D).Max()
+                    row(KeyFieldName) = Convert.ChangeType(enBuyuk + 1, table.Columns(KeyFieldName).DataType)
+                End If
                 table.Rows.Add(row)
                 If Not _dugumler.ContainsKey(row) Then Yapilandir()
                 Dim node As TreeListNode = Nothing
