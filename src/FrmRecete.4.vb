@@ -321,8 +321,8 @@ from " + Islemler.SirketName + "..TURTROTAGRUP WITH(NOLOCK) WHERE URTGRUPKOD=@gr
                     If dt.Rows.Count <> 0 Then
                         Dim SipDt As New DataTable
                         SipDt = TryCast(GridControl3.DataSource, DataTable)
-                        Dim SipEv As String = ""
                         For p As Integer = 0 To dt.Rows.Count - 1
+                            Dim SipEv As String = ""
                             For i As Integer = 0 To SipDt.Rows.Count - 1
                                 If dt(p)(0).ToString().Trim() = GridViewOpr.GetRowCellValue(i, "URTROTAKOD").ToString.Trim Then
                                     Continue For
@@ -330,7 +330,7 @@ from " + Islemler.SirketName + "..TURTROTAGRUP WITH(NOLOCK) WHERE URTGRUPKOD=@gr
                                 SipEv = SipEv + If(SipEv.ToString.Trim = "", "", UrtIslemler.OpratorAyrac) + GridViewOpr.GetRowCellValue(i, "URTROTAKOD").ToString.Trim
                             Next
 
-                            SipDt.Rows.Add(dt(p)(0).ToString().Trim(), dt(p)(1).ToString().Trim(), 0, 0)
+                            SipDt.Rows.Add(dt(p)(0).ToString().Trim(), "", dt(p)(1).ToString().Trim(), 0, 0)
                             SipEv = SipEv + If(SipEv.ToString.Trim = "", "", UrtIslemler.OpratorAyrac) + dt(p)(0).ToString().Trim()
                             treelistRecete.SetFocusedRowCellValue("URTRECOPR", SipEv)
                             treelistRecete.SetFocusedRowCellValue("URTRECISTASYON", "")

@@ -268,7 +268,7 @@ Partial Public Class FrmRecete
             Dim ListFrm As New ObredexForms.FrmListOzkod(gelensender, Moduller.Recete)
 
 
-            ListFrm.ShowDialog()
+            If ListFrm.ShowDialog() = DialogResult.OK Then TryCast(sender, ButtonEdit).Text = ListFrm.Result(0).OzKod
         Catch ex As Exception
 
         End Try
@@ -474,9 +474,9 @@ Partial Public Class FrmRecete
             Next
             Dim node As TreeListNode = treelistRecete.FocusedNode
             For i As Integer = 0 To dt.Rows.Count - 1
-                ' One new row is added per pasted line. Focus then moves forward from the focused
-                ' node, so the pasted values fill the nodes after it, in order.
-                GridView1.AddNewRow()
+                ' One new sibling node is added per pasted line. Focus then moves forward from the
+                ' focused node, so the pasted values fill the nodes after it, in order.
+                treelistRecete.AppendNode(New Object() {""}, node.ParentNode)
             Next
             For i As Integer = 0 To dt.Rows.Count - 1
                 treelistRecete.FocusedNode = treelistRecete.FocusedNode.NextNode

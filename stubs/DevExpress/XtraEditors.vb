@@ -148,6 +148,11 @@ Namespace DevExpress.XtraEditors
             InnerKeyDown(Inner, New KeyEventArgs(key))
         End Sub
 
+        ''' <summary>Double-clicks the editor as the user would: raises DoubleClick.</summary>
+        Public Sub PerformDoubleClick()
+            OnDoubleClick(EventArgs.Empty)
+        End Sub
+
         Protected Overrides Sub OnGotFocus(e As EventArgs)
             MyBase.OnGotFocus(e)
             If Inner.CanFocus Then Inner.Focus()

@@ -77,4 +77,298 @@ Public Class ReceteTanimTestleri
                  End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Liste_AranirKalemleriGosterilirSecilenKartAcilirOncekiSonraki()
+        Dim S = Stoklar("MAM", "HAM")
+        Dim Kod = ReceteKur(S(0), S(1))
+        Dim frm = Ac(Of FrmRecete)("Reçete Tanımları")
+        DiyalogdaYap(Of FrmReceteList)(Sub(d)
+                                           d.txtAra.Text = Kod
+                                           d.txtAra.PerformKeyDown(Keys.Enter)
+                                           Assert.Equal(1, d.GridViewReceteList.DataRowCount)
+                                           d.GridViewReceteList.FocusedRowHandle = 0
+                                           Assert.Equal(S(1), d.GridViewReceteKalemList.GetRowCellValue(0, "URTRECSTKKOD"))
+                                           d.GridControl1.PerformKeyDown(Keys.Enter)
+                                       End Sub)
+        Calistir(Sub()
+                     frm.btnListe.PerformClick()
+                     Assert.Equal(Kod, frm.txtreckod.Text)
+                     Assert.Equal(S(1), frm.treelistRecete.Nodes(0).Nodes(0)("URTRECSTKKOD"))
+                     frm.btnSonraki.PerformClick()
+                     Assert.Equal(Sorgu("SELECT MAX(URTRECKOD) FROM {db}..TURTRECKART WHERE URTRECKOD < @p0", Kod), frm.txtreckod.Text)
+                     frm.btnOnceki.PerformClick()
+                     Assert.Equal(Kod, frm.txtreckod.Text)
+                     frm.Close()
+                 End Sub)
+        Dim Liste = Ac(Of FrmReceteList)("Reçete Listesi")
+        Calistir(Sub()
+                     Liste.txtAra.Text = Kod
+                     Liste.txtAra.PerformKeyDown(Keys.Enter)
+                     Liste.GridViewReceteList.FocusedRowHandle = 0
+                     Liste.GridControl1.PerformDoubleClick()
+                     Dim Kart = Application.OpenForms.OfType(Of FrmRecete).Last
+                     Assert.Equal(Kod, Kart.txtreckod.Text)
+                     Kart.Close()
+                     Liste.btnYeniRecete.PerformClick()
+                     Kart = Application.OpenForms.OfType(Of FrmRecete).Last
+                     Assert.Equal("", Kart.txtreckod.Text)
+                     Assert.False(Kart.txtreckod.Properties.ReadOnly)
+                     Kart.Close()
+                     Liste.BarButtonItem4.PerformClick()
+                     Assert.True(Liste.IsDisposed)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Revizyon_YeniKodlaKaydedilirKaynagiIleBaglanir()
+        Dim S = Stoklar("MAM", "HAM")
+        Dim Kod = ReceteKur(S(0), S(1)), Yeni = Benzersiz("REV")
+        Dim frm = Ac(Of FrmRecete)("Reçete Tanımları")
+        Cevapla(DialogResult.Yes, DialogResult.Yes)
+        Calistir(Sub()
+                     frm.EskiRecete(Kod)
+                     frm.btnRevizyon.PerformClick()
+                     Assert.Equal(Kod, frm.txtRevizyonKodu.Text)
+                     Assert.False(frm.btnSil.Enabled)
+                     frm.txtreckod.Text = Yeni
+                     frm.btnKaydet.PerformClick()
+                     frm.EskiRecete(Kod)
+                     Assert.Equal(Yeni, frm.GridView1.GetRowCellValue(0, "URTRECKOD").ToString.Trim)
+                 End Sub)
+        Assert.Equal(S(1), Sorgu("SELECT URTRECSTKKOD FROM {db}..TURTRECDETAY WHERE URTRECKOD = @p0 AND URTRECPARENT = 1", Yeni))
+        Calistir(Sub()
+                     DiyalogdaYap(Of FrmRecete)(Sub(d)
+                                                    Assert.Equal(Yeni, d.txtreckod.Text)
+                                                    DiyalogdaYap(Of FrmRecete)(Sub(k)
+                                                                                   Assert.Equal(Kod, k.txtreckod.Text)
+                                                                                   k.Close()
+                                                                               End Sub)
+                                                    d.txtRevizyonKodu.PerformDoubleClick()
+                                                    d.Close()
+                                                End Sub)
+                     frm.GridView1.FocusedRowHandle = 0
+                     frm.GridControl1.PerformDoubleClick()
+                     frm.Close()
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub KopyalaVeSil_KopyaKaydedilirUretimEmrindekiSilinmezDigeriSilinir()
+        Dim S = Stoklar("MAM", "HAM")
+        Dim Kod = ReceteKur(S(0), S(1)), Kopya = Benzersiz("KOP"), Emirli = ReceteKur(S(0), S(1))
+        Sorgu("INSERT INTO {db}..TURTEMRFIS (URTFISTIPI, URTEMRNO, URTEMRRECKOD, URTEMRMIKTAR) VALUES (1, @p1, @p0, 1)", Emirli, Benzersiz("E"))
+        Dim frm = Ac(Of FrmRecete)("Reçete Tanımları")
+        Calistir(Sub()
+                     frm.EskiRecete(Kod)
+                     DiyalogdaYap(Of FrmRecete)(Sub(d)
+                                                    Cevapla(DialogResult.Yes)
+                                                    d.txtreckod.Text = Kopya
+                                                    d.btnKaydet.PerformClick()
+                                                    d.Close()
+                                                End Sub)
+                     frm.btnKopyala.PerformClick()
+                 End Sub)
+        Assert.Equal(S(1), Sorgu("SELECT URTRECSTKKOD FROM {db}..TURTRECDETAY WHERE URTRECKOD = @p0 AND URTRECPARENT = 1", Kopya))
+        Mesajlar.Clear()
+        Calistir(Sub()
+                     frm.EskiRecete(Emirli)
+                     frm.btnSil.PerformClick()
+                 End Sub)
+        Cevapla(DialogResult.Yes, DialogResult.No)
+        Calistir(Sub()
+                     frm.EskiRecete(Kod)
+                     frm.btnSil.PerformClick()
+                     Assert.Equal("", frm.txtreckod.Text)
+                     frm.Close()
+                 End Sub)
+        Assert.Equal("Üretim Emri Hazırlanmış Reçete Üzerinde Silme İşlemi Yapılamaz ...", Mesajlar(0))
+        Assert.Equal(1L, CLng(Sorgu("SELECT COUNT(*) FROM {db}..TURTRECKART WHERE URTRECKOD IN (@p0, @p1)", Kod, Emirli)))
+        Assert.Equal(0L, CLng(Sorgu("SELECT COUNT(*) FROM {db}..TURTRECDETAY WHERE URTRECKOD = @p0", Kod)))
+    End Sub
+
+    <Fact>
+    Public Sub YeniUretimEmri_ReceteVeMiktarlaDoluAcilir()
+        Dim S = Stoklar("MAM", "HAM")
+        Dim Kod = ReceteKur(S(0), S(1))
+        Dim frm = Ac(Of FrmRecete)("Reçete Tanımları")
+        DiyalogdaYap(Of ObredexForms.FrmUrtFisTipList)(Sub(d)
+                                                          d.GridView1.FocusedRowHandle = 0
+                                                          d.btnSec.PerformClick()
+                                                      End Sub)
+        DiyalogdaYap(Of FrmUretimEmri)(Sub(d)
+                                           Assert.Equal(Kod, d.txtRecKod.Text)
+                                           Assert.Equal(S(0), d.txtStkKod.Text)
+                                           Assert.Equal(1D, CDec(d.txtMiktar.EditValue))
+                                           d.Close()
+                                       End Sub)
+        Calistir(Sub()
+                     frm.EskiRecete(Kod)
+                     frm.BarButtonItem16.PerformClick()
+                     frm.Close()
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Kaydet_KodsuzVeUrunsuzKartReddedilir()
+        Dim frm = Ac(Of FrmRecete)("Reçete Tanımları")
+        Mesajlar.Clear()
+        Calistir(Sub()
+                     frm.txtaciklama.Text = "Masa"
+                     frm.btnKaydet.PerformClick()
+                     frm.txtreckod.Text = Benzersiz("REC")
+                     frm.btnKaydet.PerformClick()
+                     frm.Bekle = False
+                     frm.Close()
+                 End Sub)
+        Assert.Equal({"Lütfen Reçete Kodu Giriniz ...", "Lütfen Ürün Girişi Yapınız ..."}, Mesajlar)
+    End Sub
+
+    <Fact>
+    Public Sub Baslik_StokDepoOzelKodSecilirKaydedilmeyenKapanisSorulur()
+        Dim S = Stoklar("MAM")
+        Dim Depo = Benzersiz("D"), Oz = Benzersiz("OZ")
+        Sorgu("INSERT INTO {db}..DEPO (DEPKOD, DEPADI) VALUES (@p0, 'Merkez')", Depo)
+        Sorgu("INSERT INTO {db}..OZELKOD (OZKMODUL, OZKNO, OZKKOD, OZKACIKLAMA) VALUES (@p1, 2, @p0, 'Seri')", Oz, CInt(ObredexCommon.Obredex.Enums.Moduller.Recete))
+        Dim frm = Ac(Of FrmRecete)("Reçete Tanımları")
+        DiyalogdaYap(Of ObredexStokForms.FrmListStk)(Sub(d)
+                                                        d.GridView1.FocusedRowHandle = Satir(d.GridView1, "STKKOD", S(0))
+                                                        d.btnSec.PerformClick()
+                                                    End Sub)
+        DiyalogdaYap(Of ObredexForms.FrmListDepo)(Sub(d)
+                                                     d.GridView1.FocusedRowHandle = Satir(d.GridView1, "DEPKOD", Depo)
+                                                     d.btnSec.PerformClick()
+                                                 End Sub)
+        DiyalogdaYap(Of ObredexForms.FrmListOzkod)(Sub(d)
+                                                      d.GridView1.FocusedRowHandle = Satir(d.GridView1, "OZKKOD", Oz)
+                                                      d.btnSec.PerformClick()
+                                                  End Sub)
+        Cevapla(DialogResult.No)
+        Calistir(Sub()
+                     frm.txtmamkod.PerformClick(frm.txtmamkod.Properties.Buttons(0))
+                     frm.txtDepoKodu.PerformClick(frm.txtDepoKodu.Properties.Buttons(0))
+                     frm.txtOzKod2.PerformClick(frm.txtOzKod2.Properties.Buttons(0))
+                     Assert.Equal({S(0), S(0) & " Adı", "ADET", Depo, Oz}, {frm.txtmamkod.Text, frm.txtmamcins.Text, frm.txtmambrm.Text, frm.txtDepoKodu.Text, frm.txtOzKod2.Text})
+                     Assert.True(frm.btnMamKart.Enabled)
+                     frm.Close()
+                     Assert.False(frm.IsDisposed)
+                 End Sub)
+        Cevapla(DialogResult.Yes)
+        Calistir(Sub() frm.btnKapat.PerformClick())
+        Assert.True(frm.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub Agac_OgeNumaralanirAdlarYenilenirYapistirilirSatirSilinir()
+        Dim S = Stoklar("MAM", "HAM", "VID")
+        Dim Kod = ReceteKur(S(0), S(1))
+        Sorgu("UPDATE {db}..STKKART SET STKCINSI = 'Yeni ad' WHERE STKKOD = @p0", S(1))
+        Dim frm = Ac(Of FrmRecete)("Reçete Tanımları")
+        Calistir(Sub()
+                     frm.EskiRecete(Kod)
+                     Dim Kok = frm.treelistRecete.Nodes(0)
+                     frm.BarButtonItem18.PerformClick()
+                     Assert.Equal(Kok("URTRECOGE").ToString & "." & Kok.Nodes(0).Id, Kok.Nodes(0)("URTRECOGE"))
+                     frm.BarButtonItem30.PerformClick()
+                     Assert.Equal("Yeni ad", Kok.Nodes(0)("URTRECSTKCINS"))
+                     Clipboard.SetText(S(2) & vbTab & "4" & vbCrLf)
+                     frm.treelistRecete.FocusedNode = Kok.Nodes(0)
+                     frm.BarButtonItem34.PerformClick()
+                     Assert.Equal({S(2), S(2) & " Adı", "4"}, {Kok.Nodes(1)("URTRECSTKKOD"), Kok.Nodes(1)("URTRECSTKCINS"), CDec(Kok.Nodes(1)("URTRECMIKTAR")).ToString("0")})
+                     frm.treelistRecete.FocusedNode = Kok.Nodes(0)
+                     frm.BarButtonItem5.PerformClick()
+                     Assert.Equal(S(2), Kok.Nodes.Single()("URTRECSTKKOD"))
+                     frm.Bekle = False
+                     frm.Close()
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Operasyon_GrupEklenirSiraDegisirSilinirTanimEkranlariAcilir()
+        Dim S = Stoklar("MAM", "HAM")
+        Dim Kod = ReceteKur(S(0), S(1))
+        Dim A = Benzersiz("OPA"), B = Benzersiz("OPB"), Grup = Benzersiz("GRP")
+        Sorgu("INSERT INTO {db}..TURTROTA (URTROTAKOD, URTROTAACIKLAMA) VALUES (@p0, 'Kesim'), (@p1, 'Boya')", A, B)
+        Sorgu("INSERT INTO {db}..TURTROTAGRUP (URTGRUPKOD, URTGRUPADI, URTGRUPROTAKOD) VALUES (@p0, 'Hat', @p1), (@p0, 'Hat', @p2)", Grup, A, B)
+        Dim frm = Ac(Of FrmRecete)("Reçete Tanımları")
+        DiyalogdaYap(Of FrmOperasyonGrupTan)(Sub(d) d.Close())
+        DiyalogdaYap(Of FrmOperasyon)(Sub(d) d.Close())
+        Calistir(Sub()
+                     frm.OperasyonList()
+                     frm.EskiRecete(Kod)
+                     Dim Ham = frm.treelistRecete.Nodes(0).Nodes(0)
+                     frm.treelistRecete.FocusedNode = Ham
+                     frm.txtOperasyonGrup.EditValue = Grup
+                     frm.txtOperasyonGrup.PerformKeyDown(Keys.Enter)
+                     Assert.Equal(A & ";" & B, Ham("URTRECOPR"))
+                     frm.treelistRecete.FocusedNode = frm.treelistRecete.Nodes(0)
+                     frm.treelistRecete.FocusedNode = Ham
+                     frm.GridViewOpr.FocusedRowHandle = 0
+                     frm.GridViewOpr.SelectRow(0)
+                     frm.btnAsagi.PerformClick()
+                     Assert.Equal(B & ";" & A, Ham("URTRECOPR"))
+                     frm.GridViewOpr.ClearSelection()
+                     frm.GridViewOpr.FocusedRowHandle = 0
+                     frm.btnSatirSil.PerformClick()
+                     Assert.Equal(A, Ham("URTRECOPR"))
+                     frm.SimpleButton4.PerformClick()
+                     frm.SimpleButton5.PerformClick()
+                     frm.Bekle = False
+                     frm.Close()
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub KartlarVeDisaVer_StokKartiAltReceteAcilirAgacVeListelerDisaVerilir()
+        Dim S = Stoklar("MAM", "HAM")
+        Dim Alt = ReceteKur(S(1), S(0)), Kod = ReceteKur(S(0), S(1))
+        Sorgu("UPDATE {db}..TURTRECDETAY SET URTRECSATIRTIP = 2, URTRECSTKKOD = @p1 WHERE URTRECKOD = @p0 AND URTRECPARENT = 1", Kod, Alt)
+        Dim Dosyalar = {"agac", "liste", "kalem"}.Select(Function(d) IO.Path.Combine(IO.Path.GetTempPath(), Benzersiz(d) & ".xlsx")).ToArray
+        Dim frm = Ac(Of FrmRecete)("Reçete Tanımları")
+        DiyalogdaYap(Of ObredexStokForms.FrmStkKart)(Sub(d)
+                                                        Assert.Equal(S(0), d.txtStkKod.Text)
+                                                        d.Close()
+                                                    End Sub)
+        DiyalogdaYap(Of ObredexForms.FrmExport)(Sub(d)
+                                                   d.txtDosya.Text = Dosyalar(0)
+                                                   d.btnKaydet.PerformClick()
+                                               End Sub)
+        Calistir(Sub()
+                     frm.EskiRecete(Kod)
+                     frm.btnMamKart.PerformClick()
+                     frm.BarButtonItem7.PerformClick()
+                     frm.treelistRecete.FocusedNode = frm.treelistRecete.Nodes(0).Nodes(0)
+                     frm.BarButtonItem6.PerformClick()
+                     Dim AltKart = Application.OpenForms.OfType(Of FrmRecete).Last
+                     Assert.Equal(Alt, AltKart.txtreckod.Text)
+                     AltKart.Close()
+                     frm.Close()
+                 End Sub)
+        Using Kitap As New ClosedXML.Excel.XLWorkbook(Dosyalar(0))
+            Assert.Contains(Kitap.Worksheet(1).CellsUsed(), Function(c) c.GetString() = Alt)
+        End Using
+        Dim Liste = Ac(Of FrmReceteList)("Reçete Listesi")
+        For i = 1 To 2
+            Dim Yol = Dosyalar(i)
+            DiyalogdaYap(Of ObredexForms.FrmExport)(Sub(d)
+                                                       d.txtDosya.Text = Yol
+                                                       d.btnKaydet.PerformClick()
+                                                   End Sub)
+        Next
+        Calistir(Sub()
+                     Liste.txtAra.Text = Kod
+                     Liste.txtAra.PerformKeyDown(Keys.Enter)
+                     Liste.GridViewReceteList.FocusedRowHandle = 0
+                     Liste.btnReceteListDisaVer.PerformClick()
+                 End Sub)
+        Bekle(Function() Not Application.OpenForms.OfType(Of ObredexForms.FrmExport).Any)
+        Calistir(Sub() Liste.btnReecteKalemListDisaVer.PerformClick())
+        Bekle(Function() Not Application.OpenForms.OfType(Of ObredexForms.FrmExport).Any)
+        Calistir(Sub() Liste.Close())
+        For i = 1 To 2
+            Using Kitap As New ClosedXML.Excel.XLWorkbook(Dosyalar(i))
+                Assert.Contains(Kitap.Worksheet(1).CellsUsed(), Function(c) c.GetString() = If(i = 1, Kod, Alt))
+            End Using
+        Next
+    End Sub
+
 End Class
