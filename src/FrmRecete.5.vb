@@ -277,7 +277,7 @@ Partial Public Class FrmRecete
                         .AddWithValue("@OZKOD4", txtOzKod4.Text.Trim)
                         .AddWithValue("@OZKOD5", txtOzKod5.Text.Trim)
                         .AddWithValue("@REVKOD", txtRevizyonKodu.Text.Trim)
-                        .AddWithValue("@REVTAR", If(txtRevizyonTar.EditValue Is Nothing, New Date(1900, 1, 1), CDate(txtRevizyonTar.EditValue)))
+                        .AddWithValue("@REVTAR", If(IsDate(txtRevizyonTar.EditValue), CDate(txtRevizyonTar.EditValue), New Date(1900, 1, 1)))
                         .AddWithValue("@KULKOD", ObredexCommon.Islemler.KulKod)
                         .AddWithValue("@TARIH", Now)
                     End With
