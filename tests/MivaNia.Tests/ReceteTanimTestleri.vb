@@ -82,16 +82,17 @@ Public Class ReceteTanimTestleri
         Dim S = Stoklar("MAM", "HAM")
         Dim Kod = ReceteKur(S(0), S(1))
         Dim frm = Ac(Of FrmRecete)("Reçete Tanımları")
+        Dim Gorulen As New List(Of Object)
         DiyalogdaYap(Of FrmReceteList)(Sub(d)
                                            d.txtAra.Text = Kod
                                            d.txtAra.PerformKeyDown(Keys.Enter)
-                                           Assert.Equal(1, d.GridViewReceteList.DataRowCount)
                                            d.GridViewReceteList.FocusedRowHandle = 0
-                                           Assert.Equal(S(1), d.GridViewReceteKalemList.GetRowCellValue(0, "URTRECSTKKOD"))
+                                           Gorulen.AddRange({d.GridViewReceteList.DataRowCount, d.GridViewReceteKalemList.GetRowCellValue(0, "URTRECSTKKOD")})
                                            d.GridControl1.PerformKeyDown(Keys.Enter)
                                        End Sub)
         Calistir(Sub()
                      frm.btnListe.PerformClick()
+                     Assert.Equal({1, S(1)}, Gorulen.ToArray)
                      Assert.Equal(Kod, frm.txtreckod.Text)
                      Assert.Equal(S(1), frm.treelistRecete.Nodes(0).Nodes(0)("URTRECSTKKOD"))
                      frm.btnSonraki.PerformClick()
@@ -122,7 +123,7 @@ Public Class ReceteTanimTestleri
     <Fact>
     Public Sub Revizyon_YeniKodlaKaydedilirKaynagiIleBaglanir()
         Dim S = Stoklar("MAM", "HAM")
-        Dim Kod = ReceteKur(S(0), S(1)), Yeni = Benzersiz("REV")
+        Dim Kod = ReceteKur(S(0), S(1)), Yeni = Benzersiz("REV"), Gorulen As New List(Of String)
         Dim frm = Ac(Of FrmRecete)("Reçete Tanımları")
         Cevapla(DialogResult.Yes, DialogResult.Yes)
         Calistir(Sub()
@@ -138,18 +139,21 @@ Public Class ReceteTanimTestleri
         Assert.Equal(S(1), Sorgu("SELECT URTRECSTKKOD FROM {db}..TURTRECDETAY WHERE URTRECKOD = @p0 AND URTRECPARENT = 1", Yeni))
         Calistir(Sub()
                      DiyalogdaYap(Of FrmRecete)(Sub(d)
-                                                    Assert.Equal(Yeni, d.txtreckod.Text)
-                                                    DiyalogdaYap(Of FrmRecete)(Sub(k)
-                                                                                   Assert.Equal(Kod, k.txtreckod.Text)
-                                                                                   k.Close()
-                                                                               End Sub)
-                                                    d.txtRevizyonKodu.PerformDoubleClick()
-                                                    d.Close()
+                                                    Gorulen.Add(d.txtreckod.Text)
+                                                    d.BeginInvoke(New MethodInvoker(Sub()
+                                                                                        DiyalogdaYap(Of FrmRecete)(Sub(k)
+                                                                                                                       Gorulen.Add(k.txtreckod.Text)
+                                                                                                                       k.Close()
+                                                                                                                   End Sub)
+                                                                                        d.txtRevizyonKodu.PerformDoubleClick()
+                                                                                        d.Close()
+                                                                                    End Sub))
                                                 End Sub)
                      frm.GridView1.FocusedRowHandle = 0
                      frm.GridControl1.PerformDoubleClick()
                      frm.Close()
                  End Sub)
+        Assert.Equal({Yeni, Kod}, Gorulen)
     End Sub
 
     <Fact>
@@ -158,13 +162,15 @@ Public Class ReceteTanimTestleri
         Dim Kod = ReceteKur(S(0), S(1)), Kopya = Benzersiz("KOP"), Emirli = ReceteKur(S(0), S(1))
         Sorgu("INSERT INTO {db}..TURTEMRFIS (URTFISTIPI, URTEMRNO, URTEMRRECKOD, URTEMRMIKTAR) VALUES (1, @p1, @p0, 1)", Emirli, Benzersiz("E"))
         Dim frm = Ac(Of FrmRecete)("Reçete Tanımları")
+        Cevapla(DialogResult.Yes)
         Calistir(Sub()
                      frm.EskiRecete(Kod)
                      DiyalogdaYap(Of FrmRecete)(Sub(d)
-                                                    Cevapla(DialogResult.Yes)
                                                     d.txtreckod.Text = Kopya
-                                                    d.btnKaydet.PerformClick()
-                                                    d.Close()
+                                                    d.BeginInvoke(New MethodInvoker(Sub()
+                                                                                        d.btnKaydet.PerformClick()
+                                                                                        d.Close()
+                                                                                    End Sub))
                                                 End Sub)
                      frm.btnKopyala.PerformClick()
                  End Sub)
@@ -195,10 +201,9 @@ Public Class ReceteTanimTestleri
                                                           d.GridView1.FocusedRowHandle = 0
                                                           d.btnSec.PerformClick()
                                                       End Sub)
+        Dim Gorulen As New List(Of String)
         DiyalogdaYap(Of FrmUretimEmri)(Sub(d)
-                                           Assert.Equal(Kod, d.txtRecKod.Text)
-                                           Assert.Equal(S(0), d.txtStkKod.Text)
-                                           Assert.Equal(1D, CDec(d.txtMiktar.EditValue))
+                                           Gorulen.AddRange({d.txtRecKod.Text, d.txtStkKod.Text, CDec(d.txtMiktar.EditValue).ToString("0")})
                                            d.Close()
                                        End Sub)
         Calistir(Sub()
@@ -206,6 +211,7 @@ Public Class ReceteTanimTestleri
                      frm.BarButtonItem16.PerformClick()
                      frm.Close()
                  End Sub)
+        Assert.Equal({Kod, S(0), "1"}, Gorulen)
     End Sub
 
     <Fact>
@@ -244,7 +250,9 @@ Public Class ReceteTanimTestleri
                                                   End Sub)
         Cevapla(DialogResult.No)
         Calistir(Sub()
-                     frm.txtmamkod.PerformClick(frm.txtmamkod.Properties.Buttons(0))
+                     frm.BarButtonItem3.PerformClick()
+                     frm.treelistRecete.FocusedNode = frm.treelistRecete.Nodes(0)
+                     frm.secStkKod.PerformClick(frm.secStkKod.Buttons(0))
                      frm.txtDepoKodu.PerformClick(frm.txtDepoKodu.Properties.Buttons(0))
                      frm.txtOzKod2.PerformClick(frm.txtOzKod2.Properties.Buttons(0))
                      Assert.Equal({S(0), S(0) & " Adı", "ADET", Depo, Oz}, {frm.txtmamkod.Text, frm.txtmamcins.Text, frm.txtmambrm.Text, frm.txtDepoKodu.Text, frm.txtOzKod2.Text})
@@ -324,8 +332,9 @@ Public Class ReceteTanimTestleri
         Sorgu("UPDATE {db}..TURTRECDETAY SET URTRECSATIRTIP = 2, URTRECSTKKOD = @p1 WHERE URTRECKOD = @p0 AND URTRECPARENT = 1", Kod, Alt)
         Dim Dosyalar = {"agac", "liste", "kalem"}.Select(Function(d) IO.Path.Combine(IO.Path.GetTempPath(), Benzersiz(d) & ".xlsx")).ToArray
         Dim frm = Ac(Of FrmRecete)("Reçete Tanımları")
+        Dim Kart As String = Nothing
         DiyalogdaYap(Of ObredexStokForms.FrmStkKart)(Sub(d)
-                                                        Assert.Equal(S(0), d.txtStkKod.Text)
+                                                        Kart = d.txtStkKod.Text
                                                         d.Close()
                                                     End Sub)
         DiyalogdaYap(Of ObredexForms.FrmExport)(Sub(d)
@@ -335,6 +344,7 @@ Public Class ReceteTanimTestleri
         Calistir(Sub()
                      frm.EskiRecete(Kod)
                      frm.btnMamKart.PerformClick()
+                     Assert.Equal(S(0), Kart)
                      frm.BarButtonItem7.PerformClick()
                      frm.treelistRecete.FocusedNode = frm.treelistRecete.Nodes(0).Nodes(0)
                      frm.BarButtonItem6.PerformClick()
@@ -364,9 +374,10 @@ Public Class ReceteTanimTestleri
         Calistir(Sub() Liste.btnReecteKalemListDisaVer.PerformClick())
         Bekle(Function() Not Application.OpenForms.OfType(Of ObredexForms.FrmExport).Any)
         Calistir(Sub() Liste.Close())
-        For i = 1 To 2
+        For Each i In {1, 2}
+            Dim Beklenen = If(i = 1, Kod, Alt)
             Using Kitap As New ClosedXML.Excel.XLWorkbook(Dosyalar(i))
-                Assert.Contains(Kitap.Worksheet(1).CellsUsed(), Function(c) c.GetString() = If(i = 1, Kod, Alt))
+                Assert.Contains(Kitap.Worksheet(1).CellsUsed(), Function(c) c.GetString() = Beklenen)
             End Using
         Next
     End Sub
