@@ -347,6 +347,10 @@ Public Class ReceteTanimTestleri
                      Assert.Equal(S(0), Kart)
                      frm.BarButtonItem7.PerformClick()
                      frm.treelistRecete.FocusedNode = frm.treelistRecete.Nodes(0).Nodes(0)
+                     DiyalogdaYap(Of ObredexStokForms.FrmDetayStk)(Sub(d) d.Close())
+                     frm.BarButtonItem29.PerformClick()
+                     DiyalogdaYap(Of ObredexForms.FrmListDizaynTip)(Sub(d) d.Close())
+                     frm.btnYazdir.PerformClick()
                      frm.BarButtonItem6.PerformClick()
                      Dim AltKart = Application.OpenForms.OfType(Of FrmRecete).Last
                      Assert.Equal(Alt, AltKart.txtreckod.Text)
