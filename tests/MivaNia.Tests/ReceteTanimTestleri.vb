@@ -87,7 +87,8 @@ Public Class ReceteTanimTestleri
                                            d.txtAra.Text = Kod
                                            d.txtAra.PerformKeyDown(Keys.Enter)
                                            d.GridViewReceteList.FocusedRowHandle = 0
-                                           Gorulen.AddRange({d.GridViewReceteList.DataRowCount, d.GridViewReceteKalemList.GetRowCellValue(0, "URTRECSTKKOD")})
+                                           Gorulen.Add(d.GridViewReceteList.DataRowCount)
+                                           If d.GridViewReceteKalemList.DataRowCount > 0 Then Gorulen.Add(d.GridViewReceteKalemList.GetRowCellValue(0, "URTRECSTKKOD"))
                                            d.GridControl1.PerformKeyDown(Keys.Enter)
                                        End Sub)
         Calistir(Sub()
@@ -203,7 +204,7 @@ Public Class ReceteTanimTestleri
                                                       End Sub)
         Dim Gorulen As New List(Of String)
         DiyalogdaYap(Of FrmUretimEmri)(Sub(d)
-                                           Gorulen.AddRange({d.txtRecKod.Text, d.txtStkKod.Text, CDec(d.txtMiktar.EditValue).ToString("0")})
+                                           Gorulen.AddRange({d.txtRecKod.Text, d.txtStkKod.Text, Convert.ToString(d.txtMiktar.EditValue)})
                                            d.Close()
                                        End Sub)
         Calistir(Sub()
@@ -211,7 +212,8 @@ Public Class ReceteTanimTestleri
                      frm.BarButtonItem16.PerformClick()
                      frm.Close()
                  End Sub)
-        Assert.Equal({Kod, S(0), "1"}, Gorulen)
+        Assert.Equal({Kod, S(0)}, Gorulen.Take(2))
+        Assert.Equal(1D, CDec(Gorulen(2)))
     End Sub
 
     <Fact>
