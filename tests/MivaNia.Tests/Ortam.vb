@@ -25,6 +25,7 @@ Public Module Ortam
                                            Dim h = Arayuz.Handle
                                            Dim Zamanlayici As New Windows.Forms.Timer With {.Interval = 50}
                                            AddHandler Zamanlayici.Tick, AddressOf DiyaloglariCevapla
+                                           AddHandler Application.ThreadException, Sub(s, ev) Mesajlar.Add("Hata: " & ev.Exception.Message)
                                            Zamanlayici.Start()
                                            MivaNia.Baslangic.OturumAc()
                                            AnaMenu = New MivaNia.FrmAnaMenu
@@ -122,8 +123,26 @@ Public Module Ortam
             Next
             If Pencere IsNot Nothing Then Diyaloglar.Remove(Bekleyen)
         End SyncLock
-        If Pencere IsNot Nothing Then Bekleyen.Value.Invoke(Pencere)
+        If Pencere IsNot Nothing Then
+            Try
+                Bekleyen.Value.Invoke(Pencere)
+            Catch ex As Exception
+                Mesajlar.Add("Hata: " & ex.Message)
+                If Pencere.Modal Then Pencere.DialogResult = DialogResult.Cancel
+            End Try
+            Exit Sub
+        End If
+        ' Beklenmeyen ve 10 saniyedir açık kalan kalıcı pencere kapatılır ki test takılmasın; test onun yüzünden düşer.
+        For Each f In Acik.Where(Function(x) x.Modal AndAlso Not TypeOf x Is DevExpress.XtraEditors.XtraMessageBoxForm)
+            If Not Acilis.ContainsKey(f) Then Acilis(f) = Date.Now
+            If Date.Now - Acilis(f) > TimeSpan.FromSeconds(10) Then
+                Mesajlar.Add("Beklenmeyen pencere: " & f.Text)
+                f.DialogResult = DialogResult.Cancel
+            End If
+        Next
     End Sub
+
+    Private ReadOnly Acilis As New Dictionary(Of Form, Date)
 
     ''' <summary>Verilen ön ekle benzersiz bir kod üretir.</summary>
     Public Function Benzersiz(onEk As String) As String
