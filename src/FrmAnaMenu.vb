@@ -30,6 +30,8 @@ Public Class FrmAnaMenu
         Recete.DropDownItems.Add("Genel Reçete Bileşen Listesi", Nothing, Sub() Ac(Of FrmReceteBilesen)(Nothing))
         Recete.DropDownItems.Add("Reçete İzleme", Nothing, Sub() Ac(Of FrmReceteIzle)(Nothing))
         Recete.DropDownItems.Add("Stok Reçete Kullanımı", Nothing, Sub() Ac(Of FrmStokReceteKullanim)(Nothing))
+        Recete.DropDownItems.Add("Serbest Reçete", Nothing, Sub() Ac(Sub(f As FrmSerbestRecete) f.Yeni()))
+        Recete.DropDownItems.Add("Serbest Reçete Listesi", Nothing, Sub() Ac(Of FrmListSerbestRecete)(Nothing))
         AnaMenu.Items.Add(Recete)
         AnaMenu.Items.Add(Uretim)
         AnaMenu.Items.Add(Tanimlar)
