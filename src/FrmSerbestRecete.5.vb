@@ -193,15 +193,15 @@ Partial Public Class FrmSerbestRecete
     End Sub
 
 
-    Private Sub txtStkGirId_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles txtStkGirId.ButtonClick
+    Private Sub txtStkGirId_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles txtStkGirId.ButtonClick, txtStkCikId.ButtonClick
         Try
             ' An empty id or 0 means no stock slip is linked, so nothing is opened.
-            If txtStkCikId.Text.Trim = "" Or txtStkCikId.Text.Trim = "0" Then
+            If sender.Text.Trim = "" Or sender.Text.Trim = "0" Then
             Else
                 Dim FormStkFis As New FrmStkFis
                 ' CInt throws on non-numeric text. The outer handler reports that error instead of
                 ' opening a slip.
-                FormStkFis.EskiStkFis(CInt(txtStkCikId.Text.Trim))
+                FormStkFis.EskiStkFis(CInt(sender.Text.Trim))
                 FormStkFis.Show()
             End If
 
@@ -243,8 +243,16 @@ Partial Public Class FrmSerbestRecete
             mycom.Transaction = t
 
             Try
-
-                mycom.CommandText = ""
+                mycom.Parameters.AddWithValue("@FisId", CInt(txtId.Text.Trim))
+                mycom.CommandText = "DELETE FROM TURTSRECHAR WHERE URTSRECHARFISID=@FisId"
+                mycom.ExecuteNonQuery()
+                mycom.CommandText = "DELETE FROM TURTSREC WHERE URTSRECFISID=@FisId"
+                mycom.ExecuteNonQuery()
+                mycom.CommandText = "DELETE FROM TURTSRECFIS WHERE URTSRECFISID=@FisId"
+                mycom.ExecuteNonQuery()
+                t.Commit()
+                Baglan.Close()
+                Yeni()
             Catch ex As Exception
                 ' Rollback has its own handler because it can throw as well, for example when the
                 ' connection has dropped. Its error is reported separately from the original one.
