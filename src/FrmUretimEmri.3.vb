@@ -369,6 +369,7 @@ URTROTAKISAKOD FROM " & Islemler.SirketName & "..TURTROTA WITH(NOLOCK) ORDER BY 
 
                 ' The screen now matches the stored order, so a new order will not prompt.
                 Bekle = False
+                YanBekle = False
             Else
                 DR.Close()
                 Msg.Mesaj("Üretim Emir Fişi Bulunamadı ...", True)

@@ -19,6 +19,7 @@ Namespace ObredexCommon.Obredex.Enums.Design
     ''' <summary>Dizayn (rapor tasarımı) modülleri.</summary>
     Public Enum Moduller
         ReceteTanim = 1
+        ÜretimEmri = 2
     End Enum
 
 End Namespace
