@@ -45,7 +45,7 @@ Public Class UretimEmriTestleri
                          frm.SimpleButton2.PerformClick()
                      Next
                      frm.btnHesapla.PerformClick()
-                     Assert.False(frm.btnHesapla.Enabled)
+                     Assert.False(frm.btnHesapla.Enabled, String.Join(" | ", Mesajlar))
                  End Sub)
     End Sub
 
@@ -135,10 +135,10 @@ Public Class UretimEmriTestleri
                      Assert.Equal("Belirtmiş Olduğunuz Reçete Kartı Çalışma Durumu Kapalı ...", Mesajlar.Last)
                      Assert.Equal("", frm.txtStkKod.Text)
                  End Sub)
-        Cevapla(DialogResult.Cancel)
+        Cevapla(DialogResult.No)
         Calistir(Sub() frm.Close())
         Assert.False(frm.IsDisposed)
-        Cevapla(DialogResult.OK)
+        Cevapla(DialogResult.Yes)
         Calistir(Sub() frm.Close())
         Assert.True(frm.IsDisposed)
     End Sub
