@@ -156,6 +156,7 @@ Public Class UretimEmriTestleri
                                              d.txtMakineKodu.Text = "M1"
                                              d.txtUcHaneliKod.Text = "123"
                                              d.btnOlustur.PerformClick()
+                                             If d.Visible Then d.Close()
                                          End Sub)
         Calistir(Sub()
                      frm.btnSeriNoOlustur.PerformClick()
