@@ -16,7 +16,7 @@ Partial Public Class FrmUretimEmri
 
 
     Private Sub secIstasyon_ButtonClick(sender As Object, _
-    e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
+    e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles secIstasyon.ButtonClick
         Try
             ' Listeden seçim ekranı açıyoruz
             Dim frm As New FrmIstasyonList(True)

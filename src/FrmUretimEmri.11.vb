@@ -469,7 +469,7 @@ Partial Public Class FrmUretimEmri
         End Try
     End Sub
 
-    Private Sub GridViewIsemri_ShowingEditor(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub GridViewIsemri_ShowingEditor(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles GridViewIsemri.ShowingEditor
         Try
             Dim view As GridView = TryCast(sender, GridView)
             If view Is Nothing Then Return
@@ -483,6 +483,17 @@ Partial Public Class FrmUretimEmri
                 Dim kilitliKolonlar As String() = {"URTISHARSURE", "URTISHARSIRANO"}
                 If kilitliKolonlar.Contains(view.FocusedColumn.FieldName) Then e.Cancel = True
             End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>İş emrine yayınlanmış operasyonlar (CHECKED=1) kilitlenir; süre ve sıra no'ları düzenlenemez, yeniden yayınlanmaz.</summary>
+    Private Sub GridViewIsemri_DataSourceChanged(sender As Object, e As EventArgs) Handles GridViewIsemri.DataSourceChanged
+        Try
+            lockedRowsIsEmirleri.Clear()
+            For i = 0 To GridViewIsemri.DataRowCount - 1
+                If GridViewIsemri.GetRowCellValue(i, "CHECKED").ToString = "1" Then lockedRowsIsEmirleri.Add(CInt(GridViewIsemri.GetRowCellValue(i, "URTISHAROPRID")))
+            Next
         Catch ex As Exception
         End Try
     End Sub

@@ -150,6 +150,34 @@ Partial Public Class FrmUretimEmri
         End Try
     End Sub
 
+    ''' <summary>Görev listesi hücrelerini durum ve gecikmeye göre CustomDrawTask'ın renkleriyle boyar.</summary>
+    Private Sub GanttControlGerceklesen_NodeCellStyle(sender As Object, e As DevExpress.XtraTreeList.GetCustomNodeCellStyleEventArgs) Handles GanttControlGerceklesen.NodeCellStyle
+        Try
+            Dim durumKod As String = If(e.Node.GetValue("DURUMKOD"), "").ToString()
+            Dim gercekBitis As Object = e.Node.GetValue("GERCEKBITTAR")
+            If gercekBitis IsNot Nothing AndAlso Not Convert.IsDBNull(gercekBitis) AndAlso Convert.ToDateTime(gercekBitis) > New DateTime(1900, 1, 2) _
+                AndAlso Not {"PLAN_DISI", "PLAN_DISI_DEVAM", "DEPODAN_TUKETIM", "UST_KOD_DEPODAN_TUKETIM"}.Contains(durumKod) Then
+                Dim gecikme As Object = e.Node.GetValue("GECIKMEDAKIKA")
+                durumKod = If(gecikme IsNot Nothing AndAlso Not Convert.IsDBNull(gecikme) AndAlso Convert.ToDouble(gecikme) > 0.5, "GECIKTI", "ZAMANINDA")
+            End If
+            Select Case durumKod
+                Case "GECIKTI", "OZET_GECIKTI", "GECIKTI_BASLAMADI", "GECIKTI_DEVAM", "GECIKTI_KISMI", "GECIKTI_TEMIN", "TEMIN_GECIKTI", "UST_OPERASYON_GECIKTI"
+                    e.Appearance.BackColor = Color.FromArgb(229, 115, 115)
+                    e.Appearance.ForeColor = Color.FromArgb(127, 0, 0)
+                Case "ZAMANINDA", "OZET_ZAMANINDA", "TEMIN_ZAMANINDA", "UST_OPERASYON_ZAMANINDA", "DEPODAN_TUKETIM", "UST_KOD_DEPODAN_TUKETIM"
+                    e.Appearance.BackColor = Color.FromArgb(102, 187, 106)
+                    e.Appearance.ForeColor = Color.FromArgb(27, 94, 32)
+                Case "DEVAM_EDIYOR", "KISMI_KAPANDI", "PLAN_DISI", "PLAN_DISI_DEVAM", "TEMIN_DEVAM", "KISMI_TEMIN"
+                    e.Appearance.BackColor = Color.FromArgb(255, 167, 38)
+                    e.Appearance.ForeColor = Color.FromArgb(93, 42, 0)
+                Case "BASLAMADI", "PLAN", "OZET_PLAN"
+                    e.Appearance.BackColor = Color.FromArgb(176, 190, 197)
+                    e.Appearance.ForeColor = Color.FromArgb(38, 50, 56)
+            End Select
+        Catch
+        End Try
+    End Sub
+
     Private Sub GanttControlGerceklesen_CustomTaskDisplayText(ByVal sender As Object, ByVal e As DevExpress.XtraGantt.CustomTaskDisplayTextEventArgs) Handles GanttControlGerceklesen.CustomTaskDisplayText
         Try
             ' All three texts are cleared first, so only RightText is ever shown;

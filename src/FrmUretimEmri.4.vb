@@ -65,6 +65,7 @@ Partial Public Class FrmUretimEmri
             da.Fill(dt)
 
             GridControl4.DataSource = dt
+            UserIsEmriList1.Liste(RefNo, False)
 
         Catch ex As Exception
             ' Unlike the other loaders, a failure here reaches the caller. The others leave their

@@ -128,7 +128,7 @@ Partial Public Class FrmUretimEmri
         End Try
     End Sub
 
-    Private Sub GridViewIsemri_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs)
+    Private Sub GridViewIsemri_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridViewIsemri.CellValueChanged
         Try
             If IsEmriYanBekle = False Then
                 IsEmriYanTopla(e)
@@ -453,6 +453,71 @@ WHERE SIPFISREFNO=(SELECT SIPHARREFNO FROM " & Islemler.SirketName & "..SIPHAR W
 
         Catch ex As Exception
             Msg.Hata(ex)
+        End Try
+    End Sub
+
+    ''' <summary>Yayınlanmış depo talebi satırları (STKHARGCFLAG=1) kilitlenir: takip numaraları listeye alınır, satırlar seçili kalır.</summary>
+    Private Sub GridViewDepodanTuketilecekler_DataSourceChanged(sender As Object, e As EventArgs) Handles GridViewDepodanTuketilecekler.DataSourceChanged
+        Try
+            lockedRowsDepodanTuketilecek.Clear()
+            isInternalSelection = True
+            For i = 0 To GridViewDepodanTuketilecekler.DataRowCount - 1
+                If GridViewDepodanTuketilecekler.GetRowCellValue(i, "STKHARGCFLAG").ToString = "1" Then
+                    lockedRowsDepodanTuketilecek.Add(GridViewDepodanTuketilecekler.GetRowCellValue(i, "STKHARACIKLAMA1").ToString.Trim)
+                    GridViewDepodanTuketilecekler.SelectRow(i)
+                End If
+            Next
+        Catch ex As Exception
+        Finally
+            isInternalSelection = False
+        End Try
+    End Sub
+
+    Private Sub GridViewDepodanTuketilecekler_SelectionChanged(sender As Object, e As DevExpress.Data.SelectionChangedEventArgs) Handles GridViewDepodanTuketilecekler.SelectionChanged
+        If isInternalSelection Then Exit Sub
+        Try
+            isInternalSelection = True
+            For i = 0 To GridViewDepodanTuketilecekler.DataRowCount - 1
+                If lockedRowsDepodanTuketilecek.Contains(GridViewDepodanTuketilecekler.GetRowCellValue(i, "STKHARACIKLAMA1").ToString.Trim) AndAlso Not GridViewDepodanTuketilecekler.IsRowSelected(i) Then GridViewDepodanTuketilecekler.SelectRow(i)
+            Next
+        Catch ex As Exception
+        Finally
+            isInternalSelection = False
+        End Try
+    End Sub
+
+    Private Sub GridViewDepodanTuketilecekler_RowCellStyle(sender As Object, e As RowCellStyleEventArgs) Handles GridViewDepodanTuketilecekler.RowCellStyle
+        Try
+            If e.RowHandle >= 0 AndAlso lockedRowsDepodanTuketilecek.Contains(GridViewDepodanTuketilecekler.GetRowCellValue(e.RowHandle, "STKHARACIKLAMA1").ToString.Trim) Then
+                e.Appearance.BackColor = Color.Green
+                e.Appearance.ForeColor = Color.White
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub btnStkKarti_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnStkKarti.ItemClick, btnDetayBilgi.ItemClick
+        Try
+            If GridViewDepodanTuketilecekler.FocusedRowHandle < 0 Then Exit Sub
+            Dim StokKod As String = GridViewDepodanTuketilecekler.GetFocusedRowCellValue("STKHARSTKKOD").ToString.Trim
+            If e.Item.Name = btnStkKarti.Name Then
+                Dim frmstk As New ObredexStokForms.FrmStkKart
+                frmstk.Eski_stok(StokKod)
+                frmstk.Show()
+            Else
+                Dim frmStk As New ObredexStokForms.FrmDetayStk(StokKod)
+                frmStk.Show()
+            End If
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
+    Private Sub btnDisaVer_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnDisaVer.ItemClick
+        Try
+            Dim Frm As New ObredexForms.FrmExport(GridViewDepodanTuketilecekler, "Depo Talepleri")
+            Frm.Show()
+        Catch ex As Exception
         End Try
     End Sub
 

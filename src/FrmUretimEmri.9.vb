@@ -422,6 +422,83 @@ Partial Public Class FrmUretimEmri
     End Sub
 
     ''' <summary>
+    ''' Seçili, henüz SATTALEP'e yayınlanmamış talep satırlarını satınalma talebi ekranında açar; Kaydet'ten sonra
+    ''' yazılan talebin numarası emrin satırına işlenir, log yazılır ve liste yenilenir.
+    ''' </summary>
+    Private Sub btnSatinalmaOnayaGonder_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSatinalmaOnayaGonder.ItemClick
+        Try
+            Dim UretimEmriRefNo As Integer = If(txtRefNo.Text.Trim = "", 0, CInt(txtRefNo.Text.Trim))
+            If UretimEmriRefNo = 0 Then
+                Msg.Mesaj("Kayıt Edilmemiş Bir Üretim Emri İçin Satınalma Talebi Yayınlayamazsınız ...", True)
+                Exit Sub
+            End If
+            Dim view = UserTopluTalep1.GridViewSatTalepTop
+            Dim LTALEP As New List(Of ObredexCommon.Obredex.Data.PrileZo.Models.ModelSatinalmaGrup.TALEP)
+            For Each i In view.GetSelectedRows()
+                Dim Deger = Function(alan As String) view.GetRowCellValue(i, alan).ToString.Trim
+                If lockedRowsSatinalma.Contains(Deger("TALTAKIPNO")) Then Continue For
+                LTALEP.Add(New ObredexCommon.Obredex.Data.PrileZo.Models.ModelSatinalmaGrup.TALEP With {.TALTAR = Now, .TALTALEPTAR = Now, .TALSATONTAR = Now,
+                    .TALTALEPEDEN = Islemler.KulKod, .TALKODTIP = 1, .TALSTKKOD = Deger("TALSTKKOD"), .TALSTKCINS = Deger("TALSTKCINS"), .TALSTKBRM = Deger("TALSTKBRM"),
+                    .TALMIKTAR = CDec(view.GetRowCellValue(i, "TALMIKTAR")), .TALDEPO = Deger("TALDEPO"), .TALCARKOD = Deger("TALCARKOD"), .TALCARUNVAN = Deger("TALCARUNVAN"),
+                    .TALACIKLAMA = If(Deger("TALACIKLAMA") = "", "Üretim Emri No : " & txtEvrakNo1.Text.Trim & " - Reçete Kodu : " & txtRecKod.Text.Trim, Deger("TALACIKLAMA")),
+                    .TALACIKLAMA1 = Deger("TALACIKLAMA1"), .TALOZKOD1 = Deger("TALOZKOD1"), .TALKAYNAK = Moduller.ÜretimEmri, .TALKAYNAKID = UretimEmriRefNo,
+                    .TALDURUM = 1, .TALTAKIPNO = Deger("TALTAKIPNO")})
+            Next
+            If LTALEP.Count = 0 Then
+                Msg.Mesaj("Lütfen Önce Yayınlanacak Bir Satınalma Talebi Seçiniz ...", True)
+                Exit Sub
+            End If
+            If Msg.Sor("Seçili Satırlar İçin Satınalma Talebi Yayınlamak İstediğinize Emin Misiniz ...", False) <> DialogResult.OK Then Exit Sub
+
+            Dim FrmTalep As New ObredexSatinAlmaForms.FrmSatTalepGirisTop
+            FrmTalep.UserTopluTalep1.Yeni(LTALEP)
+            If FrmTalep.ShowDialog() <> DialogResult.OK Then Exit Sub
+
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Baglan.Open()
+            Dim komut As New SqlCommand With {.Connection = Baglan}
+            Dim tra As SqlTransaction = Baglan.BeginTransaction
+            komut.Transaction = tra
+            Try
+                Dim mng As New ManageUretim(komut, Islemler.MasterName, Islemler.KulKod, Islemler.SirketName)
+                For Each Talep In LTALEP
+                    ' Yazılan talep satırı takip numarası ve kaynağıyla bulunur; numarası emrin satırına işlenir.
+                    komut.Parameters.Clear()
+                    komut.Parameters.AddWithValue("@TakipNo", Talep.TALTAKIPNO)
+                    komut.Parameters.AddWithValue("@EmrId", UretimEmriRefNo)
+                    komut.Parameters.AddWithValue("@Kaynak", CInt(Moduller.ÜretimEmri))
+                    komut.CommandText = "SELECT TOP 1 TALID, TALNO FROM " & Islemler.SirketName & "..SATTALEP WHERE TALTAKIPNO=@TakipNo AND TALKAYNAKID=@EmrId AND TALKAYNAK=@Kaynak ORDER BY TALID DESC"
+                    Dim Yazilan As New DataTable
+                    Call New SqlDataAdapter(komut).Fill(Yazilan)
+                    If Yazilan.Rows.Count = 0 Then Continue For
+                    komut.Parameters.AddWithValue("@TalId", Yazilan.Rows(0)("TALID"))
+                    komut.Parameters.AddWithValue("@TalNo", Yazilan.Rows(0)("TALNO").ToString)
+                    komut.CommandText = "UPDATE " & Islemler.SirketName & "..TURTEMRSATTALEP SET URTEMRTALTALID=@TalId, URTEMRTALTALNO=@TalNo WHERE URTEMRTALEMRID=@EmrId AND URTEMRTALTAKIPNO=@TakipNo AND URTEMRTALSTKKOD=@StkKod"
+                    komut.Parameters.AddWithValue("@StkKod", Talep.TALSTKKOD)
+                    komut.ExecuteNonQuery()
+                    komut.Parameters.Clear()
+                    mng.InsertUrtLog(Now, UrtLogKonu.SatinalmaTalebiYayinla, Talep.TALSTKKOD, "", UretimEmriRefNo, CInt(Yazilan.Rows(0)("TALID")), Islemler.KulKod, Talep.TALSTKKOD & " Kodlu Stok İçin Satınalma Talebi Yayınlandı.", "", "", "", "", 0, 0, 0, 0, 0, Talep.TALTAKIPNO)
+                Next
+                Dim bildirim As New ManageBildirim(komut, Islemler.MasterName, Islemler.KulKod, Islemler.KulAdi, Islemler.SirketName)
+                bildirim.BildirimYaz(7, 301, 3, "", UretimEmriRefNo, "")
+                tra.Commit()
+            Catch ex As Exception
+                Try
+                    tra.Rollback()
+                Catch ex2 As Exception
+                End Try
+                Msg.Hata(ex)
+            End Try
+            SatinalmaTalepleriniGetir(UretimEmriRefNo, New SqlCommand With {.Connection = Baglan})
+            LogGetir(UretimEmriRefNo, New SqlCommand With {.Connection = Baglan})
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Mesaj("Satınalma Talepleri Başarıyla Yayınlandı ...", False)
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Only a real focused row opens the form, since group rows and the new-item row have negative
     ''' handles. After a confirmed add, the work-order grid is reloaded.
     ''' </summary>
@@ -445,6 +522,111 @@ Partial Public Class FrmUretimEmri
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
         Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Seçili, yayınlanmamış operasyonları sekmenin fiş tipi ve özel kodlarıyla tek iş emri fişi (TURTISFIS/TURTISHAR)
+    ''' olarak yayınlar; operasyon satırlarını ve emrin iş emri numarasını günceller, log yazar, listeyi yeniler.
+    ''' </summary>
+    Private Sub btnIsEmriYayinla_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnIsEmriYayinla.ItemClick
+        Try
+            Dim UretimEmriRefNo As Integer = If(txtRefNo.Text.Trim = "", 0, CInt(txtRefNo.Text.Trim))
+            If UretimEmriRefNo = 0 Then
+                Msg.Mesaj("Kayıt Edilmemiş Bir Üretim Emri İçin İş Emri Yayınlayamazsınız ...", True)
+                Exit Sub
+            End If
+            Dim Satirlar = GridViewIsemri.GetSelectedRows().Where(Function(i) Not lockedRowsIsEmirleri.Contains(CInt(GridViewIsemri.GetRowCellValue(i, "URTISHAROPRID")))).ToList
+            If Satirlar.Count = 0 Then
+                Msg.Mesaj("Lütfen Önce Yayınlanacak Bir Operasyon Seçiniz ...", True)
+                Exit Sub
+            End If
+            If Not OperasyonSiraNumaralariGecerli() Then Exit Sub
+            Dim FisTipNo As Integer = If(txtIsEmriFisTipi.EditValue Is Nothing OrElse txtIsEmriFisTipi.EditValue.ToString.Trim = "", 0, CInt(txtIsEmriFisTipi.EditValue))
+            If FisTipNo = 0 Then
+                Msg.Mesaj("Lütfen İş Emri Fiş Tipini Seçiniz ...", True)
+                Exit Sub
+            End If
+            If Msg.Sor("Seçili Operasyonları İş Emri Olarak Yayınlamak İstediğinize Emin Misiniz ...", False) <> DialogResult.OK Then Exit Sub
+
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Baglan.Open()
+            Dim komut As New SqlCommand With {.Connection = Baglan}
+            Dim tra As SqlTransaction = Baglan.BeginTransaction
+            komut.Transaction = tra
+            Dim IsEmriId As Integer
+            Try
+                Dim FisTip As New ObredexCommon.Obredex.Data.Eta.Manage.ManageFisTip(komut, FisTipNo, Moduller.Uretim, Islemler.MasterName, Islemler.SirketName)
+                Dim IsEmriNo As String = txtEvrakNo1.Text.Trim
+                If FisTip.ParamFisTip.Uretim.URTFTEVRAKNO <> 0 Then IsEmriNo = ObredexCommon.Obredex.Data.Eta.Genel.GetEtaEvrakNo(Moduller.Uretim, FisTip.ParamFisTip.Uretim.URTFTEVRAKNO, komut)
+                komut.CommandText = "INSERT INTO " & Islemler.SirketName & "..TURTISFIS (URTISTIPNO,URTISTAR,URTISNO,URTISNO2,URTISACIKLAMA,URTISOZKOD1,URTISOZKOD2,URTISOZKOD3,URTISILKKULKOD,URTISILKTAR,URTISSONKULKOD,URTISSONTAR)
+VALUES (@TipNo,@Tar,@No,@No2,@Aciklama,@OzKod1,@OzKod2,@OzKod3,@KulKod,GETDATE(),@KulKod,GETDATE()) SELECT SCOPE_IDENTITY()"
+                komut.Parameters.AddWithValue("@TipNo", FisTipNo)
+                komut.Parameters.AddWithValue("@Tar", Now)
+                komut.Parameters.AddWithValue("@No", IsEmriNo)
+                komut.Parameters.AddWithValue("@No2", txtEvrakNo1.Text.Trim)
+                komut.Parameters.AddWithValue("@Aciklama", "Üretim Emri No : " & txtEvrakNo1.Text.Trim & " - Reçete Kodu : " & txtRecKod.Text.Trim)
+                komut.Parameters.AddWithValue("@OzKod1", txtIsEmriOzKod1.Text.Trim)
+                komut.Parameters.AddWithValue("@OzKod2", txtIsEmriOzKod2.Text.Trim)
+                komut.Parameters.AddWithValue("@OzKod3", txtIsEmriOzKod3.Text.Trim)
+                komut.Parameters.AddWithValue("@KulKod", Islemler.KulKod)
+                IsEmriId = CInt(komut.ExecuteScalar)
+
+                Dim mng As New ManageUretim(komut, Islemler.MasterName, Islemler.KulKod, Islemler.SirketName)
+                For Each i In Satirlar
+                    Dim Deger = Function(alan As String) GridViewIsemri.GetRowCellValue(i, alan)
+                    Dim OprId As Integer = CInt(Deger("URTISHAROPRID"))
+                    Dim TakipNo As String = Deger("URTISHARTAKIPNO").ToString.Trim
+                    If TakipNo = "" Then TakipNo = UretimEmriRefNo & "-" & OprId
+                    Dim OprIsEmriNo As String = If(Deger("URTISHARISEMRNO").ToString.Trim = "", IsEmriNo, Deger("URTISHARISEMRNO").ToString.Trim)
+                    komut.Parameters.Clear()
+                    komut.Parameters.AddWithValue("@FisId", IsEmriId)
+                    komut.Parameters.AddWithValue("@OprId", OprId)
+                    komut.Parameters.AddWithValue("@EmrId", UretimEmriRefNo)
+                    komut.Parameters.AddWithValue("@TakipNo", TakipNo)
+                    komut.Parameters.AddWithValue("@IsEmriNo", OprIsEmriNo)
+                    komut.Parameters.AddWithValue("@Tar", Now)
+                    For Each Alan In {"DEPOKOD", "RECKOD", "USTRECKOD", "STKKOD", "STKCINS", "STKBRM", "MIKTAR", "ISTASYON", "OPERASYON", "SONRAKIOPR", "ACIKLAMA", "BASTAR", "BITTAR", "SURE", "EKSURE", "SIRANO"}
+                        komut.Parameters.AddWithValue("@" & Alan, If(Deger("URTISHAR" & Alan), DBNull.Value))
+                    Next
+                    komut.CommandText = "INSERT INTO " & Islemler.SirketName & "..TURTISHAR (URTISHARFISID,URTISHAROPRID,URTISHARURTEMRID,URTISHAROPRTAKIPNO,URTISHARISEMRNO,URTISHARTAR,
+URTISHARDEPOKOD,URTISHARRECKOD,URTISHARUSTRECKOD,URTISHARSTKKOD,URTISHARSTKCINS,URTISHARSTKBRM,URTISHARMIKTAR,URTISHARISTASYON,URTISHAROPERASYON,
+URTISHARSONRAKIOPR,URTISHARACIKLAMA,URTISHARBASTAR,URTISHARBITTAR,URTISHARSURE,URTISHAREKSURE,URTISHARSIRANO)
+VALUES (@FisId,@OprId,@EmrId,@TakipNo,@IsEmriNo,@Tar,@DEPOKOD,@RECKOD,@USTRECKOD,@STKKOD,@STKCINS,@STKBRM,@MIKTAR,@ISTASYON,@OPERASYON,
+@SONRAKIOPR,@ACIKLAMA,@BASTAR,@BITTAR,@SURE,@EKSURE,@SIRANO)"
+                    komut.ExecuteNonQuery()
+                    komut.CommandText = "UPDATE " & Islemler.SirketName & "..TURTEMRISOPR SET URTEMRISOPRISFISID=@FisId, URTEMRISOPRTAKIPNO=@TakipNo, URTEMRISOPRISEMRNO=@IsEmriNo,
+URTEMRISOPRDEPOKOD=@DEPOKOD, URTEMRISOPRISTASYON=@ISTASYON, URTEMRISOPROPERASYON=@OPERASYON, URTEMRISOPRSONOPERASYON=@SONRAKIOPR,
+URTEMRISOPRBASTAR=@BASTAR, URTEMRISOPRBITTAR=@BITTAR, URTEMRISOPRSURE=@SURE, URTEMRISOPREKSURE=@EKSURE, URTEMRISOPRSIRANO=@SIRANO WHERE URTEMRISOPRID=@OprId"
+                    komut.ExecuteNonQuery()
+                    komut.Parameters.Clear()
+                    mng.InsertUrtLog(Now, UrtLogKonu.YeniGirdi, Deger("URTISHARSTKKOD").ToString.Trim, "", UretimEmriRefNo, IsEmriId, Islemler.KulKod, OprIsEmriNo & " Numaralı İş Emrine " & Deger("URTISHAROPERASYON").ToString.Trim & " Operasyonu Yayınlandı.", "", "", "", "", 0, 0, 0, 0, 0, TakipNo)
+                Next
+
+                komut.Parameters.AddWithValue("@FisId", IsEmriId)
+                komut.Parameters.AddWithValue("@EmrId", UretimEmriRefNo)
+                komut.CommandText = "UPDATE " & Islemler.SirketName & "..TURTEMRFIS SET URTEMRISEMRIREFNO=@FisId WHERE URTEMRID=@EmrId"
+                komut.ExecuteNonQuery()
+                komut.Parameters.Clear()
+                Dim bildirim As New ManageBildirim(komut, Islemler.MasterName, Islemler.KulKod, Islemler.KulAdi, Islemler.SirketName)
+                bildirim.BildirimYaz(7, 300, 3, "", UretimEmriRefNo, "")
+                tra.Commit()
+            Catch ex As Exception
+                Try
+                    tra.Rollback()
+                Catch ex2 As Exception
+                End Try
+                Msg.Hata(ex)
+                Exit Sub
+            End Try
+
+            txtIsEmriRefNo.Text = IsEmriId.ToString
+            IsEmirleriniGetir(UretimEmriRefNo, New SqlCommand With {.Connection = Baglan})
+            LogGetir(UretimEmriRefNo, New SqlCommand With {.Connection = Baglan})
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Mesaj("İş Emirleri Başarıyla Yayınlandı ...", False)
+        Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 

@@ -34,6 +34,8 @@ Namespace ObredexSatinAlmaForms
             ObredexForms.FrmSecimListesi.Izgara(GridControl1, GridViewSatTalepTop, "TALSTKKOD", "Stok Kodu", "TALSTKCINS", "Stok Adı", "TALSTKBRM", "Birim",
                                                 "TALMIKTAR", "Miktar", "TALDEPO", "Depo", "TALTALEPTAR", "Talep Tarihi", "TALACIKLAMA", "Açıklama",
                                                 "TALNO", "Talep No", "TALTAKIPNO", "Takip No")
+            GridViewSatTalepTop.OptionsSelection.MultiSelect = True
+            GridViewSatTalepTop.OptionsSelection.MultiSelectMode = GridMultiSelectMode.CheckBoxRowSelect
             btnStokEkle.Text = "Stok Ekle" : btnStokEkle.Dock = DockStyle.Left
             btnSatirSil.Text = "Satır Sil" : btnSatirSil.Dock = DockStyle.Left
             Arac.Controls.AddRange(New Control() {btnSatirSil, btnStokEkle})

@@ -7,7 +7,7 @@ Namespace ObredexCommon.Obredex.Enums
         Uretim = 7
         Recete = 8
         DepoTalep = 9
-        ÜretimEmri = 10
+        ÜretimEmri = 7
         UretimModul = 11
         IsEmirJet = 12
     End Enum
