@@ -488,6 +488,7 @@ Partial Public Class FrmUretimEmri
                 Catch ex2 As Exception
                 End Try
                 Msg.Hata(ex)
+                Exit Sub
             End Try
             SatinalmaTalepleriniGetir(UretimEmriRefNo, New SqlCommand With {.Connection = Baglan})
             LogGetir(UretimEmriRefNo, New SqlCommand With {.Connection = Baglan})

@@ -73,7 +73,7 @@ Public Class UretimEmriYayinTestleri
         Dim Istasyon = IstasyonEkle()
         Dim frm = EmirAc(Id, Sub(e)
                                  For Each Sira In {1, 2}
-                                     Sorgu("INSERT INTO {db}..TURTEMRISOPR (URTEMRISOPREMRID, URTEMRISOPRTAKIPNO, URTEMRISOPRRECKOD, URTEMRISOPRUSTRECKOD, URTEMRISOPRBILKOD, URTEMRISOPRBILCINS, URTEMRISOPRBILBRM, URTEMRISOPRMIKTAR, URTEMRISOPRISTASYON, URTEMRISOPROPERASYON, URTEMRISOPRSURE, URTEMRISOPRSIRANO) VALUES (@p0, @p1, 'R1', '', 'GOVDE', 'Gövde', 'AD', 10, @p2, 'KESIM', '01:00', @p3)", e, Benzersiz("OP"), Istasyon, Sira)
+                                     Sorgu("INSERT INTO {db}..TURTEMRISOPR (URTEMRISOPREMRID, URTEMRISOPRTAKIPNO, URTEMRISOPRRECKOD, URTEMRISOPRUSTRECKOD, URTEMRISOPRBILKOD, URTEMRISOPRBILCINS, URTEMRISOPRBILBRM, URTEMRISOPRMIKTAR, URTEMRISOPRISTASYON, URTEMRISOPROPERASYON, URTEMRISOPRSURE, URTEMRISOPRSIRANO, URTEMRISOPRISEMRNO) VALUES (@p0, @p1, 'R1', '', 'GOVDE', 'Gövde', 'AD', 10, @p2, 'KESIM', '01:00', @p3, '')", e, Benzersiz("OP"), Istasyon, Sira)
                                  Next
                              End Sub)
         Cevapla(DialogResult.Yes)
@@ -89,6 +89,20 @@ Public Class UretimEmriYayinTestleri
                  End Sub)
         Assert.Equal(1, CInt(Sorgu("SELECT COUNT(*) FROM {db}..TURTISHAR WHERE URTISHARURTEMRID = @p0", Id)))
         Assert.Equal(CInt(Sorgu("SELECT URTEMRISEMRIREFNO FROM {db}..TURTEMRFIS WHERE URTEMRID = @p0", Id)), CInt(Sorgu("SELECT URTISHARFISID FROM {db}..TURTISHAR WHERE URTISHARURTEMRID = @p0", Id)))
+        ' Operasyon Ekle: odaktaki operasyonun ardına yeni bir operasyon eklenir.
+        Dim Rota = Benzersiz("R")
+        Sorgu("INSERT INTO {db}..TURTROTA (URTROTAKOD, URTROTAACIKLAMA, URTROTAVARSAYILANIST) VALUES (@p0, 'Boya', @p1)", Rota, Istasyon)
+        DiyalogdaYap(Of FrmUretimEmriOperasyonEkle)(Sub(d)
+                                                        d.txtOperasyonKodu.Text = Rota
+                                                        Cevapla(DialogResult.Yes)
+                                                        d.btnKaydet.PerformClick()
+                                                    End Sub)
+        Calistir(Sub()
+                     frm.GridViewIsemri.FocusedRowHandle = 1
+                     frm.btnOperasyonEkle.PerformClick()
+                     Assert.Equal("İş Emri Başarıyla Eklendi ...", Mesajlar.Last)
+                     Satir(frm.GridViewIsemri, "URTISHAROPERASYON", Rota)
+                 End Sub)
         ' Yayınlanmış operasyon silinemez.
         Cevapla(DialogResult.Yes)
         Calistir(Sub()
@@ -112,8 +126,9 @@ Public Class UretimEmriYayinTestleri
         Calistir(Sub()
                      frm.btnGanttGetir.PerformClick()
                      Dim Plan = DirectCast(frm.GanttControl1.DataSource, DataView)
-                     Dim Kok = Plan.Cast(Of DataRowView).Single(Function(r) CInt(r("USTID")) = 0)
-                     Dim Opr = Plan.Cast(Of DataRowView).Single(Function(r) CInt(r("USTID")) = CInt(Kok("GANTTID")))
+                     Dim Kok = Plan.Cast(Of DataRowView).Single(Function(r) r("DURUM").ToString = "ROOT")
+                     Dim Opr = Plan.Cast(Of DataRowView).Single(Function(r) r("DURUM").ToString = "OPERASYON")
+                     Assert.Equal(Kok("GANTTID"), Opr("USTID"))
                      Assert.Equal(Istasyon & " Adı", Opr("KAYNAK").ToString)
                      Assert.True(CDate(Opr("BITTAR")) > CDate(Opr("BASTAR")))
                      Assert.True(CDate(Kok("BITTAR")) >= CDate(Opr("BITTAR")))
