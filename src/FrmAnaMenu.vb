@@ -23,6 +23,8 @@ Public Class FrmAnaMenu
                                                       End Sub)
         Uretim.DropDownItems.Add("Üretim Emri Operasyon Listesi", Nothing, Sub() Ac(Of FrmUretimEmriOperasyon)(Nothing))
         Uretim.DropDownItems.Add("İş Emri MRP", Nothing, Sub() Ac(Of FrmOnIsEmri)(Nothing))
+        Uretim.DropDownItems.Add("Açık İş Emri Listesi", Nothing, Sub() Call New FrmIsEmriHarList(ObredexCommon.Obredex.Enums.Eta.AkFlag.Acik).Show())
+        Uretim.DropDownItems.Add("Kapalı İş Emri Listesi", Nothing, Sub() Call New FrmIsEmriHarList(ObredexCommon.Obredex.Enums.Eta.AkFlag.Kapali).Show())
         Uretim.DropDownItems.Add("MRP Kayıtları", Nothing, Sub() Ac(Of FrmMrpKayitlari)(Nothing))
         Dim Recete As New ToolStripMenuItem("Reçete")
         Recete.DropDownItems.Add("Reçete Tanımları", Nothing, Sub() Ac(Sub(f As FrmRecete) f.YeniRecete()))

@@ -302,6 +302,10 @@ Namespace DevExpress.XtraReports.UI
         Inherits Band
     End Class
 
+    Public Class ReportFooterBand
+        Inherits Band
+    End Class
+
     Public Class BandCollection
         Inherits Collection(Of Band)
 

@@ -69,8 +69,8 @@ End Namespace
 Namespace ObredexCommon.Obredex.Enums.Eta
 
     Public Enum AkFlag
-        Acik = 0
-        Kapali = 1
+        Acik = 1
+        Kapali = 2
     End Enum
 
     ''' <summary>Üretim genel fiş tipleri (URTGENFISTIP.URTGENFTTIP).</summary>
@@ -85,14 +85,14 @@ Namespace ObredexCommon.Obredex.Enums.Satinalma
 
     ''' <summary>Sipariş satırının açık/kapalı bayrağı (SIPHARAKFLAG).</summary>
     Public Enum Fark1Tip
-        Acik = 0
-        Kapali = 1
+        Acik = 1
+        Kapali = 2
     End Enum
 
     ''' <summary>Sipariş satırının kapalılık bayrağı (SIPHARGCFLAG).</summary>
     Public Enum Fark2Tip
         Kapalidegil = 0
-        Kapali = 1
+        Kapali = 2
     End Enum
 
 End Namespace
