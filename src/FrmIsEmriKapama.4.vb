@@ -424,4 +424,83 @@ Partial Public Class FrmIsEmriKapama
             Msg.Hata(ex)
         End Try
     End Sub
+
+    Private Sub btnDurusEkle_Click(sender As Object, e As EventArgs) Handles btnDurusEkle.Click
+        AktiviteEkle(dtDuruslar, txtDurus, txtDurusAciklama, txtDurBasTar, txtDurBitTar, txtDurSure, "MAKAKTDUR", "Duruş")
+    End Sub
+
+    Private Sub btnArizaEkle_Click(sender As Object, e As EventArgs) Handles btnArizaEkle.Click
+        AktiviteEkle(dtArizalar, txtAriza, txtArizaAciklama, txtArizaBasTar, txtArizaBitTar, txtArizaSure, "MAKAKTARZ", "Arıza")
+    End Sub
+
+    ''' <summary>
+    ''' Adds a stoppage or breakdown row for the focused line and takes its minutes off the line's duration: the inverse
+    ''' of btnDurusSatirSil/btnArizaSatirSil, with the same rule that it lies inside the line's start and end.
+    ''' </summary>
+    Private Sub AktiviteEkle(tablo As DataTable, neden As LookUpEdit, aciklama As MemoEdit, bas As DateEdit, bit As DateEdit, sure As TextEdit, onEk As String, ad As String)
+        Try
+            Dim satir As Integer = GridViewIsEmri.FocusedRowHandle
+            If satir < 0 OrElse System.Convert.ToString(GridViewIsEmri.GetRowCellValue(satir, "URTISHARSTKKOD")).Trim = "" Then
+                Msg.Mesaj("Lütfen " & ad & " Eklenecek İş Emri Satırını Seçiniz ...", True)
+                Exit Sub
+            End If
+            If neden.EditValue Is Nothing OrElse IsDBNull(neden.EditValue) OrElse neden.EditValue.ToString = "" Then
+                Msg.Mesaj("Lütfen " & ad & " Nedeni Seçiniz ...", True)
+                Exit Sub
+            End If
+            If sure.Text = "" Then
+                Msg.Mesaj("Lütfen " & ad & " Başlangıç Ve Bitiş Tarihlerini Giriniz ...", True)
+                Exit Sub
+            End If
+            Dim iEmriBas As Object = GridViewIsEmri.GetRowCellValue(satir, "URTISHARBASTAR")
+            Dim iEmriBit As Object = GridViewIsEmri.GetRowCellValue(satir, "URTISHARBITTAR")
+            If iEmriBas Is Nothing OrElse IsDBNull(iEmriBas) OrElse iEmriBit Is Nothing OrElse IsDBNull(iEmriBit) OrElse
+               CDate(bas.EditValue) < CDate(iEmriBas) OrElse CDate(bit.EditValue) > CDate(iEmriBit) Then
+                Msg.Mesaj(ad & " süresi iş emri başlangıç ve bitiş tarihleri arasında olmalıdır!", True)
+                Exit Sub
+            End If
+            Dim yeni As DataRow = tablo.NewRow
+            yeni("MAKAKTKOD") = System.Convert.ToString(GridViewIsEmri.GetRowCellValue(satir, "URTISHARISTASYON"))
+            yeni("MAKAKTOPRKOD") = System.Convert.ToString(GridViewIsEmri.GetRowCellValue(satir, "URTISHAROPERATORKOD"))
+            yeni("MAKAKTOPRID") = GridViewIsEmri.GetRowCellValue(satir, "URTISHAROPRID")
+            yeni("MAKAKTISLKOD") = neden.EditValue.ToString
+            yeni("MAKAKTISLACIK") = neden.Text
+            yeni("MAKAKTNEDEN") = aciklama.Text
+            yeni(onEk & "BASTAR") = CDate(bas.EditValue)
+            yeni(onEk & "BITTAR") = CDate(bit.EditValue)
+            yeni(onEk & "SURE") = sure.Text
+            tablo.Rows.Add(yeni)
+
+            ' Example: "09:00" less a stoppage of "00:45" leaves 495 minutes, written as "08:15".
+            Dim toplam As String = System.Convert.ToString(GridViewIsEmri.GetRowCellValue(satir, "URTISHARSURE"))
+            Dim parts1 As String() = If(toplam.Contains(":"), toplam, "00:00").Split(":"c)
+            Dim parts2 As String() = sure.Text.Split(":"c)
+            Dim totalMinutes As Integer = CInt(parts1(0)) * 60 + CInt(parts1(1)) - (CInt(parts2(0)) * 60 + CInt(parts2(1)))
+            yanbekle = True
+            GridViewIsEmri.SetRowCellValue(satir, "URTISHARSURE", String.Format("{0:00}:{1:00}", Math.Floor(totalMinutes / 60), totalMinutes Mod 60))
+            yanbekle = False
+
+            neden.EditValue = Nothing
+            aciklama.Text = ""
+            bas.EditValue = Nothing
+            bit.EditValue = Nothing
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
+    Private Sub txtDurTar_EditValueChanged(sender As Object, e As EventArgs) Handles txtDurBasTar.EditValueChanged, txtDurBitTar.EditValueChanged
+        txtDurSure.Text = SureMetni(txtDurBasTar.EditValue, txtDurBitTar.EditValue)
+    End Sub
+
+    Private Sub txtArizaTar_EditValueChanged(sender As Object, e As EventArgs) Handles txtArizaBasTar.EditValueChanged, txtArizaBitTar.EditValueChanged
+        txtArizaSure.Text = SureMetni(txtArizaBasTar.EditValue, txtArizaBitTar.EditValue)
+    End Sub
+
+    ''' <summary>"HH:mm" from start to end when both are set and the end is later; otherwise empty.</summary>
+    Private Function SureMetni(bas As Object, bit As Object) As String
+        If bas Is Nothing OrElse bit Is Nothing OrElse IsDBNull(bas) OrElse IsDBNull(bit) OrElse CDate(bit) <= CDate(bas) Then Return ""
+        Dim dakika As Integer = CInt(Math.Floor((CDate(bit) - CDate(bas)).TotalMinutes))
+        Return String.Format("{0:00}:{1:00}", dakika \ 60, dakika Mod 60)
+    End Function
 End Class
