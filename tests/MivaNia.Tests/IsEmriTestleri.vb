@@ -66,7 +66,7 @@ URTISHARSTKBRM, URTISHARMIKTAR, URTISHARISTASYON, URTISHAROPERASYON, URTISHARDEP
                      Assert.Equal("", frm.txtDurSure.Text)
                      Cevapla(DialogResult.OK)
                      frm.btnKaydet.PerformClick()
-                     Assert.NotEqual("0", frm.txtId.Text)
+                     Assert.True(frm.txtId.Text <> "0", String.Join(" | ", Mesajlar))
                  End Sub)
         Dim OprId = Sorgu("SELECT URTISHAROPRID FROM {db}..TURTISHAR WHERE URTISHAROPRTAKIPNO=@p0 AND URTISHARFISID=@p1", Takip, CInt(frm.txtId.Text))
         Assert.Equal(6, CInt(Sorgu("SELECT COUNT(*) FROM {db}..TMAKINEAKT WHERE MAKAKTOPRID=@p0", OprId)))
