@@ -189,6 +189,7 @@ Partial Public Class FrmUretimEmri
 
             btnHesapla.Enabled = True
             GroupTuketimDepo.Enabled = True
+            PanelControl2.Enabled = True
 
             UserDocument1.Getir("")
 

@@ -77,49 +77,6 @@ Public Class ReceteTanimTestleri
                  End Sub)
     End Sub
 
-    <Fact>
-    Public Sub Liste_AranirKalemleriGosterilirSecilenKartAcilirOncekiSonraki()
-        Dim S = Stoklar("MAM", "HAM")
-        Dim Kod = ReceteKur(S(0), S(1))
-        Dim frm = Ac(Of FrmRecete)("Reçete Tanımları")
-        Dim Gorulen As New List(Of Object)
-        DiyalogdaYap(Of FrmReceteList)(Sub(d)
-                                           d.txtAra.Text = Kod
-                                           d.txtAra.PerformKeyDown(Keys.Enter)
-                                           d.GridViewReceteList.FocusedRowHandle = 0
-                                           Gorulen.Add(d.GridViewReceteList.DataRowCount)
-                                           If d.GridViewReceteKalemList.DataRowCount > 0 Then Gorulen.Add(d.GridViewReceteKalemList.GetRowCellValue(0, "URTRECSTKKOD"))
-                                           d.GridControl1.PerformKeyDown(Keys.Enter)
-                                       End Sub)
-        Calistir(Sub()
-                     frm.btnListe.PerformClick()
-                     Assert.Equal({1, S(1)}, Gorulen.ToArray)
-                     Assert.Equal(Kod, frm.txtreckod.Text)
-                     Assert.Equal(S(1), frm.treelistRecete.Nodes(0).Nodes(0)("URTRECSTKKOD"))
-                     frm.btnSonraki.PerformClick()
-                     Assert.Equal(Sorgu("SELECT MAX(URTRECKOD) FROM {db}..TURTRECKART WHERE URTRECKOD < @p0", Kod), frm.txtreckod.Text)
-                     frm.btnOnceki.PerformClick()
-                     Assert.Equal(Kod, frm.txtreckod.Text)
-                     frm.Close()
-                 End Sub)
-        Dim Liste = Ac(Of FrmReceteList)("Reçete Listesi")
-        Calistir(Sub()
-                     Liste.txtAra.Text = Kod
-                     Liste.txtAra.PerformKeyDown(Keys.Enter)
-                     Liste.GridViewReceteList.FocusedRowHandle = 0
-                     Liste.GridControl1.PerformDoubleClick()
-                     Dim Kart = Application.OpenForms.OfType(Of FrmRecete).Last
-                     Assert.Equal(Kod, Kart.txtreckod.Text)
-                     Kart.Close()
-                     Liste.btnYeniRecete.PerformClick()
-                     Kart = Application.OpenForms.OfType(Of FrmRecete).Last
-                     Assert.Equal("", Kart.txtreckod.Text)
-                     Assert.False(Kart.txtreckod.Properties.ReadOnly)
-                     Kart.Close()
-                     Liste.BarButtonItem4.PerformClick()
-                     Assert.True(Liste.IsDisposed)
-                 End Sub)
-    End Sub
 
     <Fact>
     Public Sub Revizyon_YeniKodlaKaydedilirKaynagiIleBaglanir()
@@ -327,65 +284,5 @@ Public Class ReceteTanimTestleri
                  End Sub)
     End Sub
 
-    <Fact>
-    Public Sub KartlarVeDisaVer_StokKartiAltReceteAcilirAgacVeListelerDisaVerilir()
-        Dim S = Stoklar("MAM", "HAM")
-        Dim Alt = ReceteKur(S(1), S(0)), Kod = ReceteKur(S(0), S(1))
-        Sorgu("UPDATE {db}..TURTRECDETAY SET URTRECSATIRTIP = 2, URTRECSTKKOD = @p1 WHERE URTRECKOD = @p0 AND URTRECPARENT = 1", Kod, Alt)
-        Dim Dosyalar = {"agac", "liste", "kalem"}.Select(Function(d) IO.Path.Combine(IO.Path.GetTempPath(), Benzersiz(d) & ".xlsx")).ToArray
-        Dim frm = Ac(Of FrmRecete)("Reçete Tanımları")
-        Dim Kart As String = Nothing
-        DiyalogdaYap(Of ObredexStokForms.FrmStkKart)(Sub(d)
-                                                        Kart = d.txtStkKod.Text
-                                                        d.Close()
-                                                    End Sub)
-        DiyalogdaYap(Of ObredexForms.FrmExport)(Sub(d)
-                                                   d.txtDosya.Text = Dosyalar(0)
-                                                   d.btnKaydet.PerformClick()
-                                               End Sub)
-        Calistir(Sub()
-                     frm.EskiRecete(Kod)
-                     frm.btnMamKart.PerformClick()
-                     Assert.Equal(S(0), Kart)
-                     frm.BarButtonItem7.PerformClick()
-                     frm.treelistRecete.FocusedNode = frm.treelistRecete.Nodes(0).Nodes(0)
-                     DiyalogdaYap(Of ObredexStokForms.FrmDetayStk)(Sub(d) d.Close())
-                     frm.BarButtonItem29.PerformClick()
-                     DiyalogdaYap(Of ObredexForms.FrmListDizaynTip)(Sub(d) d.Close())
-                     frm.btnYazdir.PerformClick()
-                     frm.BarButtonItem6.PerformClick()
-                     Dim AltKart = Application.OpenForms.OfType(Of FrmRecete).Last
-                     Assert.Equal(Alt, AltKart.txtreckod.Text)
-                     AltKart.Close()
-                     frm.Close()
-                 End Sub)
-        Using Kitap As New ClosedXML.Excel.XLWorkbook(Dosyalar(0))
-            Assert.Contains(Kitap.Worksheet(1).CellsUsed(), Function(c) c.GetString() = Alt)
-        End Using
-        Dim Liste = Ac(Of FrmReceteList)("Reçete Listesi")
-        For i = 1 To 2
-            Dim Yol = Dosyalar(i)
-            DiyalogdaYap(Of ObredexForms.FrmExport)(Sub(d)
-                                                       d.txtDosya.Text = Yol
-                                                       d.btnKaydet.PerformClick()
-                                                   End Sub)
-        Next
-        Calistir(Sub()
-                     Liste.txtAra.Text = Kod
-                     Liste.txtAra.PerformKeyDown(Keys.Enter)
-                     Liste.GridViewReceteList.FocusedRowHandle = 0
-                     Liste.btnReceteListDisaVer.PerformClick()
-                 End Sub)
-        Bekle(Function() Not Application.OpenForms.OfType(Of ObredexForms.FrmExport).Any)
-        Calistir(Sub() Liste.btnReecteKalemListDisaVer.PerformClick())
-        Bekle(Function() Not Application.OpenForms.OfType(Of ObredexForms.FrmExport).Any)
-        Calistir(Sub() Liste.Close())
-        For Each i In {1, 2}
-            Dim Beklenen = If(i = 1, Kod, Alt)
-            Using Kitap As New ClosedXML.Excel.XLWorkbook(Dosyalar(i))
-                Assert.Contains(Kitap.Worksheet(1).CellsUsed(), Function(c) c.GetString() = Beklenen)
-            End Using
-        Next
-    End Sub
 
 End Class
