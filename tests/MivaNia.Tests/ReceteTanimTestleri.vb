@@ -15,8 +15,8 @@ Public Class ReceteTanimTestleri
     ''' <summary>Mamul kökü ve bir hammadde satırı olan kayıtlı bir reçete kurar.</summary>
     Private Function ReceteKur(mamul As String, ham As String, Optional aktif As Integer = 1) As String
         Dim Kod = Benzersiz("REC")
-        Sorgu("INSERT INTO {db}..TURTRECKART (URTRECKOD, URTRECACIKLAMA, URTRECTIPI, URTRECCALFLAG, URTRECMAMKOD, URTRECMAMCINS, URTRECMAMBRM, URTRECMAMMIKTAR,
-               URTRECREVKOD, URTRECREVTAR, URTRECILKKULKOD, URTRECILKTAR, URTRECSONKULKOD, URTRECSONTAR) VALUES (@p0, 'Masa', 1, @p3, @p1, 'Masa', 'ADET', 1, '', '19000101', '', '20261201', '', '20261201')", Kod, mamul, ham, aktif)
+        Sorgu("INSERT INTO {db}..TURTRECKART (URTRECKOD, URTRECACIKLAMA, URTRECACIKLAMA2, URTRECACIKLAMA3, URTRECTIPI, URTRECCALFLAG, URTRECMAMKOD, URTRECMAMCINS, URTRECMAMBRM, URTRECMAMMIKTAR,
+               URTRECREVKOD, URTRECREVTAR, URTRECILKKULKOD, URTRECILKTAR, URTRECSONKULKOD, URTRECSONTAR) VALUES (@p0, 'Masa', '', '', 1, @p3, @p1, 'Masa', 'ADET', 1, '', '19000101', '', '20261201', '', '20261201')", Kod, mamul, ham, aktif)
         Sorgu("INSERT INTO {db}..TURTRECDETAY (URTRECKOD, URTRECKEY, URTRECPARENT, URTRECSATIRTIP, URTRECSTKKOD, URTRECSTKCINS, URTRECMIKTAR) VALUES
                (@p0, 0, 0, 1, @p1, 'Masa', 1), (@p0, 0, 1, 1, @p2, 'Sunta', 2)", Kod, mamul, ham)
         Return Kod
@@ -284,5 +284,49 @@ Public Class ReceteTanimTestleri
                  End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Liste_AranirKalemleriGosterilirSecilenKartAcilirOncekiSonraki()
+        Dim S = Stoklar("MAM", "HAM")
+        Dim Kod = ReceteKur(S(0), S(1))
+        Dim frm = Ac(Of FrmRecete)("Reçete Tanımları")
+        Dim Gorulen As New List(Of Object)
+        DiyalogdaYap(Of FrmReceteList)(Sub(d)
+                                           d.txtAra.Text = Kod
+                                           d.txtAra.PerformKeyDown(Keys.Enter)
+                                           d.GridViewReceteList.FocusedRowHandle = 0
+                                           Gorulen.Add(d.GridViewReceteList.DataRowCount)
+                                           For i = 0 To d.GridViewReceteKalemList.DataRowCount - 1 : Gorulen.Add(d.GridViewReceteKalemList.GetRowCellValue(i, "URTRECSTKKOD")) : Next
+                                           d.GridControl1.PerformKeyDown(Keys.Enter)
+                                       End Sub)
+        Calistir(Sub()
+                     frm.btnListe.PerformClick()
+                     Assert.Equal(1, Gorulen(0))
+                     Assert.Contains(S(1), Gorulen)
+                     Assert.Equal(Kod, frm.txtreckod.Text)
+                     Assert.Equal(S(1), frm.treelistRecete.Nodes(0).Nodes(0)("URTRECSTKKOD"))
+                     frm.btnSonraki.PerformClick()
+                     Assert.Equal(Sorgu("SELECT MAX(URTRECKOD) FROM {db}..TURTRECKART WHERE URTRECKOD < @p0", Kod), frm.txtreckod.Text)
+                     frm.btnOnceki.PerformClick()
+                     Assert.Equal(Kod, frm.txtreckod.Text)
+                     frm.Close()
+                 End Sub)
+        Dim Liste = Ac(Of FrmReceteList)("Reçete Listesi")
+        Calistir(Sub()
+                     Liste.txtAra.Text = Kod
+                     Liste.txtAra.PerformKeyDown(Keys.Enter)
+                     Liste.GridViewReceteList.FocusedRowHandle = 0
+                     Liste.GridControl1.PerformDoubleClick()
+                     Dim Kart = Application.OpenForms.OfType(Of FrmRecete).Last
+                     Assert.Equal(Kod, Kart.txtreckod.Text)
+                     Kart.Close()
+                     Liste.btnYeniRecete.PerformClick()
+                     Kart = Application.OpenForms.OfType(Of FrmRecete).Last
+                     Assert.Equal("", Kart.txtreckod.Text)
+                     Assert.False(Kart.txtreckod.Properties.ReadOnly)
+                     Kart.Close()
+                     Liste.BarButtonItem4.PerformClick()
+                     Assert.True(Liste.IsDisposed)
+                 End Sub)
+    End Sub
 
 End Class
