@@ -329,4 +329,63 @@ Public Class ReceteTanimTestleri
                  End Sub)
     End Sub
 
+    <Fact>
+    Public Sub KartlarVeDisaVer_StokKartiAltReceteAcilirAgacVeListelerDisaVerilir()
+        Dim S = Stoklar("MAM", "HAM")
+        Dim Alt = ReceteKur(S(1), S(0)), Kod = ReceteKur(S(0), S(1))
+        Sorgu("UPDATE {db}..TURTRECDETAY SET URTRECSATIRTIP = 2, URTRECSTKKOD = @p1 WHERE URTRECKOD = @p0 AND URTRECPARENT = 1", Kod, Alt)
+        Dim Dosyalar = {"agac", "liste", "kalem"}.Select(Function(d) IO.Path.Combine(IO.Path.GetTempPath(), Benzersiz(d) & ".xlsx")).ToArray
+        Dim frm = Ac(Of FrmRecete)("Reçete Tanımları")
+        Dim Kart As String = Nothing
+        DiyalogdaYap(Of ObredexStokForms.FrmStkKart)(Sub(d)
+                                                        Kart = d.txtStkKod.Text
+                                                        d.Close()
+                                                    End Sub)
+        DiyalogdaYap(Of ObredexForms.FrmExport)(Sub(d)
+                                                   d.txtDosya.Text = Dosyalar(0)
+                                                   d.btnKaydet.PerformClick()
+                                               End Sub)
+        Calistir(Sub()
+                     frm.EskiRecete(Kod)
+                     frm.btnMamKart.PerformClick()
+                     Assert.Equal(S(0), Kart)
+                     frm.BarButtonItem7.PerformClick()
+                     frm.treelistRecete.FocusedNode = frm.treelistRecete.Nodes(0).Nodes(0)
+                     DiyalogdaYap(Of ObredexStokForms.FrmDetayStk)(Sub(d) d.Close())
+                     frm.BarButtonItem29.PerformClick()
+                     DiyalogdaYap(Of ObredexForms.FrmListDizaynTip)(Sub(d) d.Close())
+                     frm.btnYazdir.PerformClick()
+                     frm.BarButtonItem6.PerformClick()
+                     Dim AltKart = Application.OpenForms.OfType(Of FrmRecete).Last
+                     Assert.Equal(Alt, AltKart.txtreckod.Text)
+                     AltKart.Close()
+                     frm.Close()
+                 End Sub)
+        Assert.True(IO.File.Exists(Dosyalar(0)))
+        Dim Liste = Ac(Of FrmReceteList)("Reçete Listesi")
+        For i = 1 To 2
+            Dim Yol = Dosyalar(i)
+            DiyalogdaYap(Of ObredexForms.FrmExport)(Sub(d)
+                                                       d.txtDosya.Text = Yol
+                                                       d.btnKaydet.PerformClick()
+                                                   End Sub)
+        Next
+        Calistir(Sub()
+                     Liste.txtAra.Text = Kod
+                     Liste.txtAra.PerformKeyDown(Keys.Enter)
+                     Liste.GridViewReceteList.FocusedRowHandle = 0
+                     Liste.btnReceteListDisaVer.PerformClick()
+                 End Sub)
+        Bekle(Function() Not Application.OpenForms.OfType(Of ObredexForms.FrmExport).Any)
+        Calistir(Sub() Liste.btnReecteKalemListDisaVer.PerformClick())
+        Bekle(Function() Not Application.OpenForms.OfType(Of ObredexForms.FrmExport).Any)
+        Calistir(Sub() Liste.Close())
+        For Each i In {1, 2}
+            Dim Beklenen = If(i = 1, Kod, Alt)
+            Using Kitap As New ClosedXML.Excel.XLWorkbook(Dosyalar(i))
+                Assert.Contains(Kitap.Worksheet(1).CellsUsed(), Function(c) c.GetString() = Beklenen)
+            End Using
+        Next
+    End Sub
+
 End Class
