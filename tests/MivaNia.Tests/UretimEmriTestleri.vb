@@ -143,5 +143,31 @@ Public Class UretimEmriTestleri
         Assert.True(frm.IsDisposed)
     End Sub
 
+    <Fact>
+    Public Sub Emir_SeriNumaralariEnYuksekSayactanDevamEderVeKaydedilir()
+        Dim K = EmirKur()
+        Dim Sirket = Benzersiz("").Substring(0, 2)
+        Dim OnEk = Sirket & "M1" & Date.Today.ToString("yyMMdd") & "123"
+        Sorgu("INSERT INTO {db}..TURTEMRSERINO (URTEMRID, SIRANO, SERINO) VALUES (0, 1, @p0)", OnEk & "0041")
+        Dim frm = EmriAc()
+        Hesapla(frm, K)
+        DiyalogdaYap(Of FrmSeriNoOlustur)(Sub(d)
+                                             d.txtSirketKodu.Text = Sirket
+                                             d.txtMakineKodu.Text = "M1"
+                                             d.txtUcHaneliKod.Text = "123"
+                                             d.btnOlustur.PerformClick()
+                                             If d.Visible Then d.Close()
+                                         End Sub)
+        Calistir(Sub()
+                     frm.XtraTabControl1.SelectedTabPage = frm.XtraTabPage4
+                     frm.btnSeriNoOlustur.PerformClick()
+                     Assert.Equal(OnEk & "0046", frm.GridViewSeriNo.GetRowCellValue(4, "SERINO"))
+                     frm.btnKaydet.PerformClick()
+                 End Sub)
+        Dim Id = CInt(Calistir(Function() frm.txtRefNo.Text))
+        Assert.Equal(5, CInt(Sorgu("SELECT COUNT(*) FROM {db}..TURTEMRSERINO WHERE URTEMRID = @p0", Id)))
+        Assert.Equal(5, Calistir(Function() frm.GridViewSeriNo.DataRowCount))
+        Calistir(Sub() frm.Close())
+    End Sub
 
 End Class
