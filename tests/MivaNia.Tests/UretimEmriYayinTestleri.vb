@@ -1,0 +1,143 @@
+Imports MivaNia
+
+''' <summary>
+''' Üretim Emri'nin yayınları ve çizelgeleri: kayıtlı bir emir (TURTEMR* satırları) ana menünün açtığı ekranda Eski ile
+''' açılır; depo talebi, satınalma talebi ve iş emri yayınlanır, ardından emrin silinmesi reddedilir.
+''' </summary>
+Public Class UretimEmriYayinTestleri
+
+    ''' <summary>Bir üretim emri fişi ekler, ekranı ana menüden (fiş tipi seçilerek) açar ve emri yükler.</summary>
+    Private Shared Function EmirAc(ByRef id As Integer, Optional satirlar As Action(Of Integer) = Nothing) As FrmUretimEmri
+        Dim No = Benzersiz("UE")
+        Sorgu("INSERT INTO {db}..TURTEMRFIS (URTFISTIPI, URTEMRNO, URTEMRTAR, URTEMRTERMINTAR, URTEMRANAURTTAR, URTEMRMAMDEPO, URTEMRMIKTAR, URTEMRMAMKOD, URTEMRRECKOD) VALUES (1, @p0, '20261201', '20261231', '20261201', 'MERKEZ', 10, @p0, @p0)", No)
+        Dim EmrId = CInt(Sorgu("SELECT URTEMRID FROM {db}..TURTEMRFIS WHERE URTEMRNO = @p0", No))
+        id = EmrId
+        If satirlar IsNot Nothing Then satirlar(EmrId)
+        DiyalogdaYap(Of ObredexForms.FrmUrtFisTipList)(Sub(d) d.btnSec.PerformClick())
+        Dim frm = Ac(Of FrmUretimEmri)("Üretim Emri")
+        Calistir(Sub() frm.Eski(EmrId))
+        Return frm
+    End Function
+
+    ''' <summary>Emrin silinmesini dener ve kodun ret mesajını bekler.</summary>
+    Private Shared Sub SilmeReddedilir(frm As FrmUretimEmri, mesaj As String)
+        Cevapla(DialogResult.Yes)
+        Calistir(Sub() frm.btnSil.PerformClick())
+        Assert.Equal(mesaj, Mesajlar.Last)
+        Calistir(Sub() frm.Close())
+    End Sub
+
+    <Fact>
+    Public Sub DepoTalebi_SeciliSatirYayinlanirKilitlenirEmirSilinemez()
+        Dim Id As Integer
+        Dim frm = EmirAc(Id, Sub(e) Sorgu("INSERT INTO {db}..TURTEMRIHT (URTEMRIHTEMRID, URTEMRIHTRECKOD, URTEMRIHTSTKKOD, URTEMRIHTSTKCINS, URTEMRIHTSTKBRM, URTEMRIHTMIKTAR, URTEMRIHTANADEPO, URTEMRIHTKARDEPO) VALUES (@p0, 'R1', 'VIDA', 'Vida', 'AD', 5, 'MERKEZ', 'URETIM')", e))
+        Cevapla(DialogResult.Yes)
+        Calistir(Sub()
+                     frm.GridViewDepodanTuketilecekler.SelectRow(0)
+                     frm.btnDepoTalepleriniYayinla.PerformClick()
+                     Assert.Equal("Depo Talepleri Başarıyla Yayınlandı ...", Mesajlar.Last)
+                     Assert.NotEqual("0", frm.txtDepTalFisRefNo.Text)
+                     ' Yayınlanan satır kilitlidir: seçimi kaldırılamaz.
+                     Assert.Equal("1", frm.GridViewDepodanTuketilecekler.GetRowCellValue(0, "STKHARGCFLAG").ToString)
+                     frm.GridViewDepodanTuketilecekler.UnselectRow(0)
+                     Assert.True(frm.GridViewDepodanTuketilecekler.IsRowSelected(0))
+                 End Sub)
+        Assert.Equal(1, CInt(Sorgu("SELECT COUNT(*) FROM {db}..TDEPTALHAR WHERE TALHARKAYNAKREF = @p0", Id)))
+        Assert.Equal(CInt(Sorgu("SELECT URTEMRDEPTALREFNO FROM {db}..TURTEMRFIS WHERE URTEMRID = @p0", Id)), CInt(Sorgu("SELECT MAX(TALHARFISID) FROM {db}..TDEPTALHAR WHERE TALHARKAYNAKREF = @p0", Id)))
+        SilmeReddedilir(frm, "Depo Talepleri Yayınlanmış Üretim Emri Silinemez ...")
+    End Sub
+
+    <Fact>
+    Public Sub SatinalmaTalebi_SeciliSatirYayinlanirEmirSilinemez()
+        Dim Id As Integer
+        Dim TakipNo = Benzersiz("T")
+        Dim frm = EmirAc(Id, Sub(e) Sorgu("INSERT INTO {db}..TURTEMRSATTALEP (URTEMRTALEMRID, URTEMRTALTAKIPNO, URTEMRTALSTKKOD, URTEMRTALSTKCINS, URTEMRTALSTKBRM, URTEMRTALMIKTAR, URTEMRTALDEPOKOD) VALUES (@p0, @p1, 'SAC', 'Sac', 'KG', 7, 'MERKEZ')", e, TakipNo))
+        Cevapla(DialogResult.Yes)
+        DiyalogdaYap(Of ObredexSatinAlmaForms.FrmSatTalepGirisTop)(Sub(d) d.btnKaydet.PerformClick())
+        Calistir(Sub()
+                     Dim Liste = frm.UserTopluTalep1.GridViewSatTalepTop
+                     Liste.SelectRow(0)
+                     frm.btnSatinalmaOnayaGonder.PerformClick()
+                     Assert.Equal("Satınalma Talepleri Başarıyla Yayınlandı ...", Mesajlar.Last)
+                     Assert.Equal("1", Liste.GetRowCellValue(0, "CHECKED").ToString)
+                     Liste.UnselectRow(0)
+                     Assert.True(Liste.IsRowSelected(0))
+                 End Sub)
+        Assert.Equal(7D, CDec(Sorgu("SELECT TALMIKTAR FROM {db}..SATTALEP WHERE TALTAKIPNO = @p0 AND TALKAYNAKID = @p1", TakipNo, Id)))
+        SilmeReddedilir(frm, "Satınalma Talepleri Yayınlanmış Üretim Emri Silinemez ...")
+    End Sub
+
+    <Fact>
+    Public Sub IsEmri_SeciliOperasyonYayinlanirListelenirSilinemez()
+        Dim Id As Integer
+        Dim Istasyon = IstasyonEkle()
+        Dim frm = EmirAc(Id, Sub(e)
+                                 For Each Sira In {1, 2}
+                                     Sorgu("INSERT INTO {db}..TURTEMRISOPR (URTEMRISOPREMRID, URTEMRISOPRTAKIPNO, URTEMRISOPRRECKOD, URTEMRISOPRUSTRECKOD, URTEMRISOPRBILKOD, URTEMRISOPRBILCINS, URTEMRISOPRBILBRM, URTEMRISOPRMIKTAR, URTEMRISOPRISTASYON, URTEMRISOPROPERASYON, URTEMRISOPRSURE, URTEMRISOPRSIRANO, URTEMRISOPRISEMRNO) VALUES (@p0, @p1, 'R1', '', 'GOVDE', 'Gövde', 'AD', 10, @p2, 'KESIM', '01:00', @p3, '')", e, Benzersiz("OP"), Istasyon, Sira)
+                                 Next
+                             End Sub)
+        Cevapla(DialogResult.Yes)
+        Calistir(Sub()
+                     frm.txtIsEmriFisTipi.EditValue = 1
+                     frm.GridViewIsemri.SelectRow(0)
+                     frm.btnIsEmriYayinla.PerformClick()
+                     Assert.Equal("İş Emirleri Başarıyla Yayınlandı ...", Mesajlar.Last)
+                     Assert.Equal("1", frm.GridViewIsemri.GetRowCellValue(0, "CHECKED").ToString)
+                     Assert.Equal("0", frm.GridViewIsemri.GetRowCellValue(1, "CHECKED").ToString)
+                     ' İş Emirleri sekmesi emrin iş emrini listeler.
+                     Assert.Equal(frm.txtIsEmriRefNo.Text, frm.UserIsEmriList1.GridViewIsEmriList.GetRowCellValue(0, "URTISID").ToString)
+                 End Sub)
+        Assert.Equal(1, CInt(Sorgu("SELECT COUNT(*) FROM {db}..TURTISHAR WHERE URTISHARURTEMRID = @p0", Id)))
+        Assert.Equal(CInt(Sorgu("SELECT URTEMRISEMRIREFNO FROM {db}..TURTEMRFIS WHERE URTEMRID = @p0", Id)), CInt(Sorgu("SELECT URTISHARFISID FROM {db}..TURTISHAR WHERE URTISHARURTEMRID = @p0", Id)))
+        ' Operasyon Ekle: odaktaki operasyonun ardına yeni bir operasyon eklenir.
+        Dim Rota = Benzersiz("R")
+        Sorgu("INSERT INTO {db}..TURTROTA (URTROTAKOD, URTROTAACIKLAMA, URTROTAVARSAYILANIST) VALUES (@p0, 'Boya', @p1)", Rota, Istasyon)
+        DiyalogdaYap(Of FrmUretimEmriOperasyonEkle)(Sub(d)
+                                                        d.txtOperasyonKodu.Text = Rota
+                                                        Cevapla(DialogResult.Yes)
+                                                        d.BeginInvoke(New MethodInvoker(AddressOf d.btnKaydet.PerformClick))
+                                                    End Sub)
+        Calistir(Sub()
+                     frm.GridViewIsemri.FocusedRowHandle = 1
+                     frm.btnOperasyonEkle.PerformClick()
+                     Assert.Equal("İş Emri Başarıyla Eklendi ...", Mesajlar.Last)
+                     Satir(frm.GridViewIsemri, "URTISHAROPERASYON", Rota)
+                 End Sub)
+        ' Yayınlanmış operasyon silinemez.
+        Cevapla(DialogResult.Yes)
+        Calistir(Sub()
+                     frm.GridViewIsemri.FocusedRowHandle = 0
+                     frm.btnOperasyonSil.PerformClick()
+                 End Sub)
+        Assert.Contains("Yayınlanmış Operasyon Bulunmaktadır!", Mesajlar.Last)
+        SilmeReddedilir(frm, "İş Emirleri Yayınlanmış Üretim Emri Silinemez ...")
+    End Sub
+
+    <Fact>
+    Public Sub Gantt_TeorikPlanIstasyonTakvimindeHesaplanirGerceklesenYuklenir()
+        Dim Id As Integer
+        Dim Istasyon = IstasyonEkle()
+        Dim Stok = Benzersiz("M")
+        Dim frm = EmirAc(Id, Sub(e)
+                                 Sorgu("INSERT INTO {db}..TURTRECKART (URTRECKOD, URTRECMAMKOD, URTRECCALFLAG) VALUES (@p0, @p0, 1)", Stok)
+                                 Sorgu("INSERT INTO {db}..TURTRECDETAY (URTRECKOD, URTRECSTKKOD, URTRECOPR, URTRECOPRSURE, URTRECSETUPSURE, URTRECISTASYON) VALUES (@p0, @p0, 'KESIM', '30', '0', @p1)", Stok, Istasyon)
+                                 Sorgu("INSERT INTO {db}..TURTEMRHAR (URTEMRHARFISID, URTEMRHARRECKEY, URTEMRHARRECPARENT, URTEMRHARSATIRTIP, URTEMRHARSTKKOD, URTEMRHARSTKCINS, URTEMRHARMIKTAR) VALUES (@p0, 0, 1, 2, @p1, 'Mamul', 2)", e, Stok)
+                             End Sub)
+        Calistir(Sub()
+                     frm.btnGanttGetir.PerformClick()
+                     Dim Plan = DirectCast(frm.GanttControl1.DataSource, DataView)
+                     Dim Kok = Plan.Cast(Of DataRowView).Single(Function(r) r("DURUM").ToString = "ROOT")
+                     Dim Opr = Plan.Cast(Of DataRowView).Single(Function(r) r("DURUM").ToString = "OPERASYON")
+                     Assert.Equal(Kok("GANTTID"), Opr("USTID"))
+                     Assert.Equal(Istasyon & " Adı", Opr("KAYNAK").ToString)
+                     Assert.True(CDate(Opr("BITTAR")) > CDate(Opr("BASTAR")))
+                     Assert.True(CDate(Kok("BITTAR")) >= CDate(Opr("BITTAR")))
+                     frm.btnTumunuDaraltGant.PerformClick()
+                     frm.btnTümünüGenisletGant.PerformClick()
+                     frm.btnGerceklesenGanttYenile.PerformClick()
+                     Assert.DoesNotContain("alınamadı", frm.lblGerceklesenGanttOzet.Text)
+                     frm.Close()
+                 End Sub)
+    End Sub
+
+End Class
