@@ -459,7 +459,10 @@ VALUES (@TAR, @KONU, @REFNO, @KYTKOD, @KULKOD, @TAKIPNO, @ACIK1, @ACIK2, @ACIK3,
             Sorgu.Parameters.AddWithValue("@FISID", FisId)
             Sorgu.Parameters.AddWithValue("@OPRID", OprId)
             Sorgu.Parameters.AddWithValue("@BASTAR", TarihCoz(BasTar))
-            Sorgu.Parameters.AddWithValue("@BITTAR", TarihCoz(BitTar))
+            ' Kapamanın satırı tarihi saatsiz tutar: saatsiz bitiş o günün sonuna dek sayılır.
+            Dim Bitis = TarihCoz(BitTar)
+            If Bitis.TimeOfDay = TimeSpan.Zero Then Bitis = Bitis.AddDays(1).AddSeconds(-1)
+            Sorgu.Parameters.AddWithValue("@BITTAR", Bitis)
             Sorgu.Parameters.AddWithValue("@KAYNAK", CInt(Moduller.Uretim))
             Sorgu.CommandText = "SELECT T1.URTISHAROPRTAKIPNO, ISNULL(T2.URTISNO,'') AS URTISNO, T2.URTISTAR FROM " & SirketName & "..TURTISHAR T1 WITH(NOLOCK)
 INNER JOIN " & SirketName & "..TURTISFIS T2 WITH(NOLOCK) ON T1.URTISHARFISID=T2.URTISID WHERE T1.URTISHARFISID=@FISID AND T1.URTISHAROPRID=@OPRID"
