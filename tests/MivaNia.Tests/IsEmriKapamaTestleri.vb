@@ -87,4 +87,22 @@ URTISHARSTKBRM, URTISHARMIKTAR, URTISHARISTASYON, URTISHAROPERASYON, URTISHARDEP
         Assert.Equal(0, CInt(Sorgu("SELECT COUNT(*) FROM {db}..TMAKINEAKT WHERE MAKAKTOPRID=@p0", OprId)))
     End Sub
 
+    <Fact>
+    Public Sub Kapama_KalandanFazlaMiktarReddedilir()
+        Dim Takip = IsEmriYayinla()
+        Dim frm = KapamaAc(Takip)
+        Calistir(Sub()
+                     Dim g = frm.GridViewIsEmri
+                     g.SetRowCellValue(0, "URTISHARBASTAR", #12/01/2026 08:00#)
+                     g.SetRowCellValue(0, "URTISHARBITTAR", #12/01/2026 12:00#)
+                     g.SetRowCellValue(0, "URTISHAROPERATORKOD", "OPR1")
+                     g.SetRowCellValue(0, "URTISHARKAPMIKTAR", 11)
+                     Cevapla(DialogResult.Yes)
+                     frm.btnKaydet.PerformClick()
+                     Assert.Equal("Kapatılacak Miktar Kalan Miktardan Büyük Olamaz ...", Mesajlar.Last)
+                     Assert.Equal("0", frm.txtId.Text)
+                 End Sub)
+        Calistir(Sub() frm.Close())
+    End Sub
+
 End Class
