@@ -105,4 +105,20 @@ URTISHARSTKBRM, URTISHARMIKTAR, URTISHARISTASYON, URTISHAROPERASYON, URTISHARDEP
         Calistir(Sub() frm.Close())
     End Sub
 
+    <Fact>
+    Public Sub Liste_IsEmriYayindanKaldirilir()
+        Dim Takip = IsEmriYayinla()
+        Dim frm = Ac(Of FrmIsEmriHarList)("Açık İş Emri Listesi")
+        Cevapla(DialogResult.Yes)
+        Calistir(Sub()
+                     Dim Liste = frm.UserIsEmriHarList1.GridViewIsEmirleri
+                     Liste.ClearSelection()
+                     Liste.SelectRow(Satir(Liste, "URTISHAROPRTAKIPNO", Takip))
+                     frm.btnIsEmriYayindanKaldir.PerformClick()
+                     Assert.Equal("Seçili İş Emirlerini Yayından Kaldırıldı ... ", Mesajlar.Last)
+                     frm.Close()
+                 End Sub)
+        Assert.Equal(0, CInt(Sorgu("SELECT COUNT(*) FROM {db}..TURTISHAR WHERE URTISHAROPRTAKIPNO = @p0", Takip)))
+    End Sub
+
 End Class
