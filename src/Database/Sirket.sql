@@ -818,7 +818,8 @@ WITH RECURSIVE D AS (
   FROM AGAC t
   JOIN D u ON u.URTRECDETID = t.detid
   JOIN D c ON (c.rk = u.rk AND c.URTRECKEY = u.URTRECPARENT AND c.URTRECDETID <> u.URTRECDETID)
-           OR (u.URTRECSATIRTIP = 2 AND u.sk <> u.rk AND c.rk = u.sk AND c.URTRECKEY = 0 AND c.URTRECPARENT <> 0)
+           OR (u.URTRECSATIRTIP = 2 AND u.sk <> u.rk AND c.rk = u.sk AND c.URTRECKEY = 0 AND c.URTRECPARENT <> 0
+               AND NOT EXISTS (SELECT 1 FROM D x WHERE x.rk = u.rk AND x.URTRECKEY = u.URTRECPARENT AND x.URTRECDETID <> u.URTRECDETID))
   WHERE NOT c.URTRECDETID = ANY (t.yol_det)
 )
 SELECT array_to_string(a.yol, '.')::varchar,

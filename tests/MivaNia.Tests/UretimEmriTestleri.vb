@@ -4,8 +4,8 @@ Imports MivaNia
 Public Class UretimEmriTestleri
 
     ''' <summary>
-    ''' Mamul reçetesi: kendi satırı (operasyon OP3), 1 adet yarı mamul alt reçetesi (operasyonları OP1;OP2; altında 2 hammadde)
-    ''' ve stoğu olmayan 4 adet diğer hammadde. Hammaddenin birinci depoda 3, ikincide 10 stoğu vardır.
+    ''' Mamul reçetesi: kendi satırı (operasyon OP3), 1 adet yarı mamul alt reçetesi (operasyonları OP1;OP2; altında 2 hammadde,
+    ''' Reçete Tanımları'nın kaydettiği gibi hem mamul reçetesinde hem alt reçete kartında) ve stoğu olmayan 4 adet diğer hammadde. Hammaddenin birinci depoda 3, ikincide 10 stoğu vardır.
     ''' Kodları sırayla döner: hammadde, yarı mamul, mamul, diğer, depo 1, depo 2.
     ''' </summary>
     Private Function EmirKur() As String()
@@ -19,7 +19,7 @@ Public Class UretimEmriTestleri
                (@p0, 'Tabla', 2, 1, @p0, @p2, 'ADET', 1), (@p1, 'Masa', 1, 1, @p1, @p3, 'ADET', 1)", Yari, Mamul, Yari & " Adı", Mamul & " Adı")
         Sorgu("INSERT INTO {db}..TURTRECDETAY (URTRECKOD, URTRECKEY, URTRECPARENT, URTRECSATIRTIP, URTRECSTKKOD, URTRECSTKCINS, URTRECSTKBRM, URTRECMIKTAR, URTRECOPR) VALUES
                (@p1, 0, 0, 1, @p1, 'Tabla', 'ADET', 1, ''), (@p1, 0, 1, 1, @p0, 'Sunta', 'ADET', 2, ''),
-               (@p2, 0, 0, 1, @p2, 'Masa', 'ADET', 1, 'OP3'), (@p2, 0, 1, 2, @p1, 'Tabla', 'ADET', 1, 'OP1;OP2'), (@p2, 0, 2, 1, @p3, 'Vida', 'ADET', 4, '')", Ham, Yari, Mamul, Diger)
+               (@p2, 0, 0, 1, @p2, 'Masa', 'ADET', 1, 'OP3'), (@p2, 0, 1, 2, @p1, 'Tabla', 'ADET', 1, 'OP1;OP2'), (@p2, 1, 2, 1, @p0, 'Sunta', 'ADET', 2, ''), (@p2, 0, 3, 1, @p3, 'Vida', 'ADET', 4, '')", Ham, Yari, Mamul, Diger)
         Return {Ham, Yari, Mamul, Diger, D1, D2}
     End Function
 
@@ -73,6 +73,7 @@ Public Class UretimEmriTestleri
                      Assert.Equal(20D, CDec(Talep.GetRowCellValue(Satir(Talep, "TALSTKKOD", K(3)), "TALMIKTAR")))
                      Dim Mrp = frm.GridViewMRP
                      Assert.Equal(13D, CDec(Mrp.GetRowCellValue(Satir(Mrp, "URTEMRMRPSTKKOD", K(0)), "URTEMRMRPDEPBAKIYE")))
+                     Assert.Equal(10D, CDec(Mrp.GetRowCellValue(Satir(Mrp, "URTEMRMRPSTKKOD", K(0)), "URTEMRMRPRECMIKTAR")))
                      Dim Is1 = frm.GridViewIsemri
                      Assert.Equal(3, Is1.DataRowCount)
                      Assert.Equal("OP3|10,OP1|10,OP2|20", String.Join(",", Enumerable.Range(0, 3).Select(Function(i) Is1.GetRowCellValue(i, "URTISHAROPERASYON") & "|" & Is1.GetRowCellValue(i, "URTISHARSIRANO"))))
