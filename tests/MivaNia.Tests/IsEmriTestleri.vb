@@ -9,7 +9,7 @@ Public Class IsEmriTestleri
         Sorgu("INSERT INTO {db}..TURTEMRFIS (URTFISTIPI, URTEMRNO, URTEMRTAR, URTEMRTERMINTAR, URTEMRMAMKOD, URTEMRMAMDEPO, URTEMRMIKTAR) VALUES (1, @p0, '20261201', '20261220', @p1, 'MERKEZ', 10)", No, stok)
         Dim Id = Sorgu("SELECT URTEMRID FROM {db}..TURTEMRFIS WHERE URTEMRNO = @p0", No)
         For Each Kod In {opr, "KAYNAK"}
-            Sorgu("INSERT INTO {db}..TURTEMROPR (URTOPREMRID, URTOPRRECKEY, URTOPRPARENT, URTOPRKOD, URTOPRSONRAKIKOD, URTOPRRECKOD, URTOPRSTKKOD, URTOPRSTKCINS, URTOPRSTKBRM, URTOPRMIKTAR, URTMRPTIPI) VALUES (@p0, 2, 1, @p1, 'BOYA', 'REC1', @p2, 'Vida', 'ADET', 10, @p3)", Id, Kod, stok, mrpTipi)
+            Sorgu("INSERT INTO {db}..TURTEMRISOPR (URTEMRISOPREMRID, URTEMRISOPROPERASYON, URTEMRISOPRSONOPERASYON, URTEMRISOPRRECKOD, URTEMRISOPRBILKOD, URTEMRISOPRBILCINS, URTEMRISOPRBILBRM, URTEMRISOPRMIKTAR, URTEMRISOPRMRPTIPI) VALUES (@p0, @p1, 'BOYA', 'REC1', @p2, 'Vida', 'ADET', 10, @p3)", Id, Kod, stok, mrpTipi)
         Next
         Return No
     End Function
@@ -17,42 +17,6 @@ Public Class IsEmriTestleri
     ''' <summary>Verilen operasyondan 4 birimlik bir iş emri satırı ekler (verilmiş miktar).</summary>
     Private Shared Sub IsEmriSatiriEkle(fisId As Object, stok As String, opr As String)
         Sorgu("INSERT INTO {db}..TURTISHAR (URTISHARFISID, URTISHAROPRID, URTISHARURTEMRID, URTISHAROPERASYON, URTISHARSTKKOD, URTISHARSTKCINS, URTISHARMIKTAR) SELECT @p0, URTOPRID, URTOPREMRID, URTOPRKOD, URTOPRSTKKOD, URTOPRSTKCINS, 4 FROM {db}..TURTEMROPR WHERE URTOPRSTKKOD = @p1 AND URTOPRKOD = @p2", fisId, stok, opr)
-    End Sub
-
-    <Fact>
-    Public Sub Operasyonlar_VerilenMiktarlaListelenirSecilenlerIsEmriKanalinaGider()
-        Dim Stok = Benzersiz("S"), Opr = Benzersiz("OP")
-        Dim No = EmirEkle(Stok, Opr, 0)
-        IsEmriSatiriEkle(0, Stok, Opr)
-        Dim frm = Ac(Of FrmUretimEmriOperasyon)("Üretim Emri Operasyon Listesi")
-        Dim EmirId As String = Nothing
-        DiyalogdaYap(Of FrmUretimEmri)(Sub(d)
-                                          EmirId = d.txtRefNo.Text
-                                          d.Close()
-                                      End Sub)
-        Cevapla(DialogResult.No, DialogResult.Yes)
-        Calistir(Sub()
-                     Dim v = frm.GridView1
-                     frm.BarButtonItem1.PerformClick()
-                     Assert.Equal(v.DataRowCount, v.SelectedRowsCount)
-                     frm.BarButtonItem2.PerformClick()
-                     Assert.Equal(0, v.SelectedRowsCount)
-                     Assert.Equal(4D, CDec(v.GetRowCellValue(Satir(v, "URTOPRKOD", Opr), "ISMIKTAR")))
-                     v.SelectRow(Satir(v, "URTOPRKOD", Opr))
-                     frm.btnIsEmri.PerformClick()
-                     Assert.Equal("Bekliyor", v.GetRowCellDisplayText(Satir(v, "URTOPRKOD", Opr), "URTMRPTIPI"))
-                     v.SelectRow(Satir(v, "URTOPRKOD", Opr))
-                     frm.btnIsEmri.PerformClick()
-                     Assert.Equal("İş Emri MRP", v.GetRowCellDisplayText(Satir(v, "URTOPRKOD", Opr), "URTMRPTIPI"))
-                     v.FocusedRowHandle = Satir(v, "URTOPRKOD", Opr)
-                     frm.BarButtonItem3.PerformClick()
-                 End Sub)
-        Assert.Equal("İş Emri MRP Göndermek İstediğinizden Emin misiniz ...", Mesajlar.Last)
-        Assert.Equal(2, CInt(Sorgu("SELECT URTMRPTIPI FROM {db}..TURTEMROPR WHERE URTOPRSTKKOD = @p0 AND URTOPRKOD = @p1", Stok, Opr)))
-        Assert.Equal(0, CInt(Sorgu("SELECT URTMRPTIPI FROM {db}..TURTEMROPR WHERE URTOPRSTKKOD = @p0 AND URTOPRKOD = 'KAYNAK'", Stok)))
-        Assert.Equal(Sorgu("SELECT URTEMRID FROM {db}..TURTEMRFIS WHERE URTEMRNO = @p0", No).ToString, EmirId)
-        Calistir(Sub() frm.BarButtonItem6.PerformClick())
-        Assert.True(frm.IsDisposed)
     End Sub
 
     <Fact>

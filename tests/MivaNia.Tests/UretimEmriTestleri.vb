@@ -122,6 +122,57 @@ Public Class UretimEmriTestleri
     End Sub
 
     <Fact>
+    Public Sub Emir_KaydedilenOperasyonlarListelenirIsEmriKanalinaGiderIsEmriMrpdeListelenir()
+        Dim K = EmirKur()
+        Dim frm = EmriAc()
+        Hesapla(frm, K)
+        Calistir(Sub() frm.btnKaydet.PerformClick())
+        Dim Id = Calistir(Function() frm.txtRefNo.Text)
+        Calistir(Sub() frm.Close())
+        Dim Op1 = Sorgu("SELECT URTEMRISOPRID FROM {db}..TURTEMRISOPR WHERE URTEMRISOPREMRID = @p0 AND URTEMRISOPROPERASYON = 'OP1'", CInt(Id)).ToString
+        ' Yayınlanmış iş emri satırı operasyonun numarasını taşır; OP1'in 2 adedi verilmiştir.
+        Sorgu("INSERT INTO {db}..TURTISHAR (URTISHAROPRID, URTISHARURTEMRID, URTISHAROPERASYON, URTISHARSTKKOD, URTISHARMIKTAR) VALUES (@p0, @p1, 'OP1', @p2, 2)", CInt(Op1), CInt(Id), K(1))
+        Dim opr = Ac(Of FrmUretimEmriOperasyon)("Üretim Emri Operasyon Listesi")
+        Dim EmirId As String = Nothing
+        DiyalogdaYap(Of FrmUretimEmri)(Sub(d)
+                                          EmirId = d.txtRefNo.Text
+                                          d.Close()
+                                      End Sub)
+        Cevapla(DialogResult.No, DialogResult.Yes)
+        Calistir(Sub()
+                     Dim v = opr.GridView1
+                     opr.BarButtonItem1.PerformClick()
+                     Assert.Equal(v.DataRowCount, v.SelectedRowsCount)
+                     opr.BarButtonItem2.PerformClick()
+                     Assert.Equal(0, v.SelectedRowsCount)
+                     Dim Satirlar = Enumerable.Range(0, v.DataRowCount).Where(Function(i) v.GetRowCellValue(i, "URTOPREMRID").ToString = Id).ToList
+                     Assert.Equal("OP1,OP2,OP3", String.Join(",", Satirlar.Select(Function(i) v.GetRowCellValue(i, "URTOPRKOD")).OrderBy(Function(o) o)))
+                     Assert.Equal("OP1", v.GetRowCellValue(Satir(v, "URTOPRID", Op1), "URTOPRKOD"))
+                     Assert.Equal(2D, CDec(v.GetRowCellValue(Satir(v, "URTOPRID", Op1), "ISMIKTAR")))
+                     Satirlar.ForEach(Sub(i) v.SelectRow(i))
+                     opr.btnIsEmri.PerformClick()
+                     Assert.Equal("Bekliyor", v.GetRowCellDisplayText(Satir(v, "URTOPRID", Op1), "URTMRPTIPI"))
+                     opr.btnIsEmri.PerformClick()
+                     Assert.Equal("İş Emri MRP", v.GetRowCellDisplayText(Satir(v, "URTOPRID", Op1), "URTMRPTIPI"))
+                     v.FocusedRowHandle = Satir(v, "URTOPRID", Op1)
+                     opr.BarButtonItem3.PerformClick()
+                     opr.BarButtonItem6.PerformClick()
+                 End Sub)
+        Assert.Equal(Id, EmirId)
+        Assert.Equal(3, CInt(Sorgu("SELECT COUNT(*) FROM {db}..TURTEMROPR WHERE URTOPREMRID = @p0 AND URTMRPTIPI = 2", CInt(Id))))
+        Dim mrp = Ac(Of FrmOnIsEmri)("İş Emri MRP")
+        Calistir(Sub()
+                     mrp.GridView3.SelectRow(Satir(mrp.GridView3, "URTEMRID", Id))
+                     mrp.SimpleButton1.PerformClick()
+                     Dim v = mrp.GridView1
+                     Assert.Equal(3, v.DataRowCount)
+                     Assert.Equal(3D, CDec(v.GetRowCellValue(Satir(v, "URTOPRID", Op1), "ISKALMIKTAR")))
+                     Assert.Equal(5D, CDec(v.GetRowCellValue(Satir(v, "URTOPRKOD", "OP3"), "ISKALMIKTAR")))
+                     mrp.Close()
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Emir_ReceteYokkenHesaplanmazPasifReceteAlinmazKaydedilmemisEkranSorar()
         Dim K = EmirKur()
         Sorgu("UPDATE {db}..TURTRECKART SET URTRECCALFLAG = 0 WHERE URTRECKOD = @p0", K(1))
