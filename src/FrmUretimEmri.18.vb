@@ -293,12 +293,19 @@ Partial Public Class FrmUretimEmri
                 SatirEkle(komut, "TURTEMRFIS", Alanlar, Degerler)
                 komut.CommandText = "SELECT SCOPE_IDENTITY()"
                 Id = CInt(komut.ExecuteScalar())
+                ' Kayıt bilgisi (SIRKETLOG, modül 7, konu 2, kayıt tipi 3): ilk ve son kaydeden; sonraki kayıtlar sonu günceller.
+                SatirEkle(komut, "SIRKETLOG", {"SIRLOGMODUL", "SIRLOGKONU", "SIRLOGKYTTIPI", "SIRLOGKYTREFNO", "SIRLOGILKKULKOD", "SIRLOGILKTAR", "SIRLOGSONKULKOD", "SIRLOGSONTAR"},
+                          {CInt(Moduller.ÜretimEmri), 2, 3, Id, Islemler.KulKod, Now, Islemler.KulKod, Now})
             Else
                 komut.CommandText = "UPDATE " & Islemler.SirketName & "..TURTEMRFIS SET " & String.Join(",", Alanlar.Select(Function(a, i) a & "=@p" & i)) & " WHERE URTEMRID=@Id"
                 For i = 0 To Alanlar.Length - 1
                     komut.Parameters.AddWithValue("@p" & i, Degerler(i))
                 Next
                 komut.Parameters.AddWithValue("@Id", Id)
+                komut.ExecuteNonQuery()
+                komut.Parameters.AddWithValue("@Kul", Islemler.KulKod)
+                komut.Parameters.AddWithValue("@Tar", Now)
+                komut.CommandText = "UPDATE " & Islemler.SirketName & "..SIRKETLOG SET SIRLOGSONKULKOD=@Kul, SIRLOGSONTAR=@Tar WHERE SIRLOGMODUL=7 AND SIRLOGKONU=2 AND SIRLOGKYTTIPI=3 AND SIRLOGKYTREFNO=@Id"
                 komut.ExecuteNonQuery()
             End If
             komut.Parameters.Clear()

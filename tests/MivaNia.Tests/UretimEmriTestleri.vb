@@ -89,14 +89,17 @@ Public Class UretimEmriTestleri
         Assert.True(frm.IsDisposed)
 
         Dim Ikinci = EmriAc()
+        Dim Ekleyen As String = Nothing
         DiyalogdaYap(Of FrmUretimEmirList)(Sub(d)
                                               Dim v = d.UserUretimEmirList1.GridViewUretimEmri
                                               v.FocusedRowHandle = Satir(v, "URTEMRID", Id.ToString)
+                                              Ekleyen = v.GetRowCellValue(v.FocusedRowHandle, "EKLEYEN").ToString
                                               d.UserUretimEmirList1.GridControl1.PerformDoubleClick()
                                           End Sub)
         Calistir(Sub()
                      Ikinci.btnListe.PerformClick()
                      Assert.Equal(Id.ToString, Ikinci.txtRefNo.Text)
+                     Assert.Equal(ObredexCommon.Islemler.KulKod, Ekleyen)
                      Assert.Equal(K(2), Ikinci.txtRecKod.Text)
                      Assert.Equal(5D, CDec(Ikinci.txtMiktar.EditValue))
                      Dim Ham = Ikinci.TreeListUretimEmri.Nodes.Single.Nodes(0).Nodes.Single
