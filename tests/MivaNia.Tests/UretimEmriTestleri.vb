@@ -131,6 +131,9 @@ Public Class UretimEmriTestleri
         Hesapla(frm, K)
         Calistir(Sub() frm.btnKaydet.PerformClick())
         Dim Id = Calistir(Function() frm.txtRefNo.Text)
+        Calistir(Sub() frm.btnKaydet.PerformClick())
+        Assert.Equal(Id, Calistir(Function() frm.txtRefNo.Text))
+        Assert.Equal(1, CInt(Sorgu("SELECT COUNT(*) FROM {db}..SIRKETLOG WHERE SIRLOGMODUL = 7 AND SIRLOGKYTREFNO = @p0 AND SIRLOGSONTAR > SIRLOGILKTAR", CInt(Id))))
         Calistir(Sub() frm.Close())
         Dim Op1 = Sorgu("SELECT URTEMRISOPRID FROM {db}..TURTEMRISOPR WHERE URTEMRISOPREMRID = @p0 AND URTEMRISOPROPERASYON = 'OP1'", CInt(Id)).ToString
         ' Yayınlanmış iş emri satırı operasyonun numarasını taşır; OP1'in 2 adedi verilmiştir.
