@@ -48,7 +48,7 @@ Public Module Baslangic
 
     ''' <summary>Göreli klasörü programın klasörüne bağlar, sonuna ayraç ekler ve klasörü oluşturur.</summary>
     Private Function Klasor(yol As String) As String
-        Dim Tam = IO.Path.Combine(Application.StartupPath, yol)
+        Dim Tam = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, yol)
         IO.Directory.CreateDirectory(Tam)
         Return Tam.TrimEnd("\"c, "/"c) & "\"
     End Function

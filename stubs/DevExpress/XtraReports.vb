@@ -1,6 +1,8 @@
-' Stand-in for DevExpress (DevExpress.XtraReports, XtraPrinting, Drawing): no report engine. A report keeps its bands,
-' controls and parameters; LoadLayout reads the parameters of a .repx file if there is one; the preview is a window
-' listing the parameters, each data row's bound label texts and the data rows; Print prints those lines as text.
+' Stand-in for DevExpress (DevExpress.XtraReports, XtraPrinting, Drawing, DataAccess.Sql): no report engine. A report
+' keeps its bands, controls and parameters; LoadLayout reads the parameters of a .repx file if there is one, and its
+' bands of labels and its SQL data source (queries and their parameters, not run) when it has them; the preview is a
+' window listing the parameters, the header's and each data row's bound label texts and the data rows; Print prints
+' those lines as text.
 Imports System.ComponentModel
 Imports System.Collections.ObjectModel
 Imports System.Drawing.Printing
@@ -121,6 +123,29 @@ Namespace DevExpress.XtraPrinting.Drawing
 
     Public Class Watermark
         Public Property Id As String = ""
+    End Class
+
+End Namespace
+
+Namespace DevExpress.DataAccess.Sql
+
+    Public Class QueryParameter
+        Public Property Name As String = ""
+        Public Property Value As Object
+    End Class
+
+    ''' <summary>A query given as SQL text, with its parameters.</summary>
+    Public Class CustomSqlQuery
+        Public Property Name As String = ""
+        Public Property Sql As String = ""
+        Public ReadOnly Property Parameters As New List(Of QueryParameter)
+    End Class
+
+    ''' <summary>A report's SQL data source as its layout saves it; whoever holds the connection runs the queries.</summary>
+    Public Class SqlDataSource
+        Inherits Component
+        Public Property Name As String = ""
+        Public ReadOnly Property Queries As New List(Of CustomSqlQuery)
     End Class
 
 End Namespace
@@ -306,6 +331,10 @@ Namespace DevExpress.XtraReports.UI
         Inherits Band
     End Class
 
+    Public Class ReportHeaderBand
+        Inherits Band
+    End Class
+
     Public Class BandCollection
         Inherits Collection(Of Band)
 
@@ -364,6 +393,35 @@ Namespace DevExpress.XtraReports.UI
                     If el.Attribute("Description") IsNot Nothing Then p.Description = el.Attribute("Description").Value
                     If p.Value Is Nothing AndAlso el.Attribute("ValueInfo") IsNot Nothing Then p.Value = el.Attribute("ValueInfo").Value
                 Next
+                Dim bandList = doc.Root.Element("Bands")
+                If bandList IsNot Nothing Then
+                    Bands.Clear()
+                    For Each b In bandList.Elements()
+                        Dim band As Band = If(b.Attribute("ControlType")?.Value = "ReportHeaderBand", New ReportHeaderBand,
+                                              If(b.Attribute("ControlType")?.Value = "DetailBand", New DetailBand, New Band))
+                        band.Name = If(b.Attribute("Name")?.Value, "")
+                        For Each c In b.Elements("Controls").Elements()
+                            Dim label As New XRLabel With {.Name = If(c.Attribute("Name")?.Value, ""), .Text = If(c.Attribute("Text")?.Value, "")}
+                            For Each x In c.Elements("ExpressionBindings").Elements()
+                                label.ExpressionBindings.Add(New ExpressionBinding(x.Attribute("EventName")?.Value, x.Attribute("PropertyName")?.Value, x.Attribute("Expression")?.Value))
+                            Next
+                            band.Controls.Add(label)
+                        Next
+                        Bands.Add(band)
+                    Next
+                End If
+                Dim sqlSource = doc.Descendants("SqlDataSource").FirstOrDefault()
+                If sqlSource IsNot Nothing Then
+                    Dim source As New DevExpress.DataAccess.Sql.SqlDataSource With {.Name = If(sqlSource.Attribute("Name")?.Value, "")}
+                    For Each q In sqlSource.Elements("Query")
+                        Dim query As New DevExpress.DataAccess.Sql.CustomSqlQuery With {.Name = If(q.Attribute("Name")?.Value, ""), .Sql = If(q.Element("Sql")?.Value, "")}
+                        For Each x In q.Elements("Parameter")
+                            query.Parameters.Add(New DevExpress.DataAccess.Sql.QueryParameter With {.Name = If(x.Attribute("Name")?.Value, ""), .Value = x.Value})
+                        Next
+                        source.Queries.Add(query)
+                    Next
+                    DataSource = source
+                End If
             Catch
             End Try
         End Sub
@@ -426,12 +484,17 @@ Namespace DevExpress.XtraReports.UI
             Return New List(Of Object)
         End Function
 
-        ''' <summary>The parameters, then per data row the texts of the detail band's controls, then the subreports' lines.</summary>
+        ''' <summary>The parameters, the report header's texts for the first data row, then per data row the texts of the detail band's controls, then the subreports' lines.</summary>
         Friend Function Lines() As List(Of String)
             Dim list As New List(Of String)
             For Each p In Parameters
                 list.Add(If(p.Description <> "", p.Description, p.Name) & ": " & Convert.ToString(p.Value))
             Next
+            Dim header = Bands.OfType(Of ReportHeaderBand)().SelectMany(Function(b) b.Controls).ToList()
+            If header.Count > 0 Then
+                Dim first = Rows().Cast(Of Object)().FirstOrDefault()
+                list.Add(String.Join(" | ", header.Select(Function(c) c.TextFor(first)).Where(Function(t) t <> "")))
+            End If
             Dim detail = Bands.OfType(Of DetailBand)().SelectMany(Function(b) b.Controls).ToList()
             Dim labels = detail.Where(Function(c) Not TypeOf c Is XRSubreport AndAlso Not TypeOf c Is XRPdfContent).ToList()
             For Each row In Rows()

@@ -388,4 +388,25 @@ Public Class ReceteTanimTestleri
         Next
     End Sub
 
+    <Fact>
+    Public Sub Yazdir_DizaynSecilirOnizlemedeReceteninSatirlariGorulur()
+        Dim S = Stoklar("MAM", "HAM")
+        Dim Kod = ReceteKur(S(0), S(1))
+        Dim frm = Ac(Of FrmRecete)("Reçete Tanımları")
+        DiyalogdaYap(Of ObredexForms.FrmListDizaynTip)(Sub(d)
+                                                          d.GridView1.FocusedRowHandle = Satir(d.GridView1, "DIZDOSYA", "RprRecete.repx")
+                                                          d.btnSec.PerformClick()
+                                                      End Sub)
+        Calistir(Sub()
+                     frm.EskiRecete(Kod)
+                     frm.btnYazdir.PerformClick()
+                     Dim Onizleme = Application.OpenForms.OfType(Of Form).Last
+                     Dim Metin = Onizleme.Controls("txtRapor").Text
+                     Assert.Contains(Kod & " | Masa", Metin)
+                     Assert.Contains(S(1) & " | Sunta", Metin)
+                     Assert.Equal(2, Onizleme.Controls.OfType(Of DataGridView).Single.Rows.Count)
+                     Onizleme.Close() : frm.Close()
+                 End Sub)
+    End Sub
+
 End Class
