@@ -1,5 +1,6 @@
 ' Stand-in for DevExpress (DevExpress.Utils, DevExpress.LookAndFeel, DevExpress.Data): the appearance,
-' format and enum types the forms set. Plain values; the controls read the few that matter.
+' format and enum types the forms set. Plain values; the controls read the few that matter. The grid's and the tree's
+' print preview and column chooser are plain windows.
 
 Namespace DevExpress.Utils
 
@@ -173,6 +174,34 @@ Namespace DevExpress.Utils
         End Sub
         Public ReadOnly Property Key As Keys
     End Class
+
+    ''' <summary>The plain windows of the grid and the tree: print preview and column chooser.</summary>
+    Friend Module Pencereler
+
+        ''' <summary>Print preview: a window with the given column captions and rows as texts.</summary>
+        Friend Sub OnizlemeGoster(basliklar As IEnumerable(Of String), satirlar As IEnumerable(Of Object()))
+            Dim g As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .Name = "gridRapor"}
+            For Each b In basliklar : g.Columns.Add(b, b) : Next
+            If g.Columns.Count > 0 Then
+                For Each r In satirlar : g.Rows.Add(r) : Next
+            End If
+            Dim f As New Form With {.Text = "Baskı Önizleme", .Size = New Size(900, 650), .StartPosition = FormStartPosition.CenterScreen}
+            f.Controls.Add(g)
+            f.Show()
+        End Sub
+
+        ''' <summary>Column chooser: a window listing the columns (GridColumn or TreeListColumn) by caption; ticking one shows or hides it.</summary>
+        Friend Sub SutunSecimiGoster(sahip As Control, sutunlar As IEnumerable(Of Object))
+            Dim liste As New CheckedListBox With {.Dock = DockStyle.Fill, .CheckOnClick = True, .DisplayMember = "Caption"}
+            For Each c In sutunlar
+                If c.OptionsColumn.ShowInCustomizationForm Then liste.Items.Add(c, CBool(c.Visible))
+            Next
+            AddHandler liste.ItemCheck, Sub(s, e) liste.Items(e.Index).Visible = (e.NewValue = CheckState.Checked)
+            Dim f As New Form With {.Text = "Sütun Seçimi", .Size = New Size(240, 360), .FormBorderStyle = FormBorderStyle.SizableToolWindow, .StartPosition = FormStartPosition.CenterParent}
+            f.Controls.Add(liste)
+            f.Show(sahip.FindForm())
+        End Sub
+    End Module
 
 End Namespace
 

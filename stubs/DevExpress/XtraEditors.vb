@@ -1021,6 +1021,11 @@ Namespace DevExpress.XtraEditors
                 TabStop = value
             End Set
         End Property
+
+        ''' <summary>Clicks the button as the mouse does, also one that takes no focus (AllowFocus = False).</summary>
+        Public Shadows Sub PerformClick()
+            If Visible AndAlso Enabled Then OnClick(EventArgs.Empty)
+        End Sub
     End Class
 
     Public Class ListBoxControl

@@ -68,28 +68,13 @@ Namespace DevExpress.XtraGantt
         Public Property ShowHorzLines As Boolean = True
     End Class
 
-    ''' <summary>A task: a tree node of the gantt control, or the task view of a node the tree made.</summary>
+    ''' <summary>A task: a node of the gantt control's tree.</summary>
     Public Class GanttControlNode
         Inherits TreeListNode
-        Private ReadOnly _node As TreeListNode
 
         Friend Sub New(tree As TreeList, id As Integer, row As Object)
             MyBase.New(tree, id, row)
         End Sub
-
-        Friend Sub New(tree As TreeList, node As TreeListNode, row As Object)
-            MyBase.New(tree, node.Id, row)
-            _node = node
-        End Sub
-
-        Public Shadows Property Expanded As Boolean
-            Get
-                Return If(_node Is Nothing, MyBase.Expanded, _node.Expanded)
-            End Get
-            Set(value As Boolean)
-                If _node Is Nothing Then MyBase.Expanded = value Else _node.Expanded = value
-            End Set
-        End Property
     End Class
 
     Public Class CustomTaskDisplayTextEventArgs
@@ -190,7 +175,6 @@ Namespace DevExpress.XtraGantt
 
         Private ReadOnly _chart As New GanttChart
         Private ReadOnly _tip As New ToolTip
-        Private ReadOnly _nodes As New Dictionary(Of TreeListNode, GanttControlNode)
         Private _tipNode As TreeListNode
         Private _from, _to As Date?
         Private _splitter As Integer
@@ -260,14 +244,9 @@ Namespace DevExpress.XtraGantt
             _chart.Invalidate()
         End Sub
 
-        Private Function GanttNode(node As TreeListNode) As GanttControlNode
-            If TypeOf node Is GanttControlNode Then Return DirectCast(node, GanttControlNode)
-            Dim g As GanttControlNode = Nothing
-            If Not _nodes.TryGetValue(node, g) Then
-                g = New GanttControlNode(Me, node, GetDataRecordByNode(node))
-                _nodes(node) = g
-            End If
-            Return g
+        ''' <summary>The tree's nodes are tasks.</summary>
+        Friend Overrides Function YeniDugum(id As Integer, row As Object) As TreeListNode
+            Return New GanttControlNode(Me, id, row)
         End Function
 
         Private Shared Function AsDate(value As Object) As Date?
@@ -322,7 +301,7 @@ Namespace DevExpress.XtraGantt
             Dim cache As New GraphicsCache(e.Graphics)
             e.Graphics.DrawString(rg.Start.ToString("dd.MM.yyyy HH:mm") & "  —  " & rg.Finish.ToString("dd.MM.yyyy HH:mm"), SystemFonts.DefaultFont, SystemBrushes.GrayText, 4, 4)
             For Each row In ShownRows()
-                Dim node = GanttNode(row.Key)
+                Dim node = DirectCast(row.Key, GanttControlNode)
                 Dim r = row.Value
                 If OptionsView.ShowHorzLines Then e.Graphics.DrawLine(SystemPens.ControlLight, 0, r.Bottom - 1, _chart.Width, r.Bottom - 1)
                 Dim start = AsDate(node.GetValue(ChartMappings.StartDateFieldName)), finish = AsDate(node.GetValue(ChartMappings.FinishDateFieldName))
@@ -352,7 +331,7 @@ Namespace DevExpress.XtraGantt
                 _tip.SetToolTip(_chart, Nothing)
                 Return
             End If
-            Dim node = GanttNode(over)
+            Dim node = DirectCast(over, GanttControlNode)
             Dim args As New GanttTaskToolTipShowingEventArgs(node, Convert.ToString(node.GetValue(ChartMappings.TextFieldName)))
             RaiseEvent TaskToolTipShowing(Me, args)
             _tip.SetToolTip(_chart, args.Text)

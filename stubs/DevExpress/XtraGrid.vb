@@ -21,6 +21,7 @@ Namespace DevExpress.XtraGrid
         Friend Initializing As Boolean
         Private _mainView As BaseView
         Private _dataSource As Object
+        Private _detay As GridControl
 
         Public Sub New()
             Grid.Dock = DockStyle.Fill
@@ -107,17 +108,21 @@ Namespace DevExpress.XtraGrid
 
         ''' <summary>Print preview: a window with the main view's visible columns and rows as display texts.</summary>
         Public Sub ShowPrintPreview()
-            Dim g As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .Name = "gridRapor"}
             Dim cols = View.VisibleColumns.ToList()
-            For Each c In cols : g.Columns.Add(c.Name, c.HeaderText) : Next
-            If cols.Count > 0 Then
-                For r = 0 To View.DataRowCount - 1
-                    g.Rows.Add(cols.Select(Function(c) CObj(View.GetRowCellDisplayText(r, c))).ToArray())
-                Next
+            OnizlemeGoster(cols.Select(Function(c) c.HeaderText), Enumerable.Range(0, View.DataRowCount).Select(Function(r) cols.Select(Function(c) CObj(View.GetRowCellDisplayText(r, c))).ToArray()))
+        End Sub
+
+        ''' <summary>The first detail level shows the focused master row's child rows (by its RelationName) in a grid below.</summary>
+        Friend Sub DetayGoster()
+            Dim level = LevelTree.Nodes.FirstOrDefault(Function(n) n.LevelTemplate IsNot Nothing)
+            If level Is Nothing Then Return
+            If _detay Is Nothing Then
+                _detay = New GridControl With {.Dock = DockStyle.Bottom, .Height = Math.Max(Height \ 3, 100)}
+                Controls.Add(_detay)
+                _detay.MainView = level.LevelTemplate
             End If
-            Dim f As New Form With {.Text = "Baskı Önizleme", .Size = New Size(900, 650), .StartPosition = FormStartPosition.CenterScreen}
-            f.Controls.Add(g)
-            f.Show()
+            Dim row = TryCast(View.GetRow(View.FocusedRowHandle), DataRowView)
+            _detay.DataSource = If(row IsNot Nothing AndAlso row.Row.Table.ChildRelations.Contains(level.RelationName), row.CreateChildView(level.RelationName), Nothing)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -140,7 +145,7 @@ Namespace DevExpress.XtraGrid
         End Sub
     End Class
 
-    ''' <summary>A detail level (master-detail is not shown by the stand-in).</summary>
+    ''' <summary>A detail level: the view that shows a master row's child rows of the relation.</summary>
     Public Class GridLevelNode
         Public Property LevelTemplate As BaseView
         Public Property RelationName As String
@@ -789,6 +794,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Function
 
         Private Sub RaiseFocusChanged(prev As Integer)
+            If GridControl?.MainView Is Me Then GridControl.DetayGoster()
             RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(prev, _focused))
             RaiseEvent FocusedRowObjectChanged(Me, New FocusedRowObjectChangedEventArgs(_focused, GetRow(_focused)))
         End Sub
@@ -901,8 +907,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return True
         End Function
 
-        ''' <summary>The column chooser is not part of the stand-in.</summary>
+        ''' <summary>The column chooser: ticking a column shows or hides it.</summary>
         Public Sub ShowCustomization()
+            SutunSecimiGoster(GridControl, Columns)
         End Sub
 
         Public Sub ClearColumnsFilter()

@@ -270,6 +270,14 @@ Namespace DevExpress.XtraTab
             If page IsNot Nothing AndAlso Not page.PageVisible Then page.TakeOut(Me)
         End Sub
 
+        ''' <summary>Holds the hidden pages beside the tab control: they stay on its form, without a header.</summary>
+        Friend ReadOnly GizliSayfalar As New TabControl With {.Visible = False}
+
+        Protected Overrides Sub OnParentChanged(e As EventArgs)
+            MyBase.OnParentChanged(e)
+            Parent?.Controls.Add(GizliSayfalar)
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
@@ -285,11 +293,11 @@ Namespace DevExpress.XtraTab
         Public ReadOnly Property Header As New AppearanceObject
     End Class
 
-    ''' <summary>A tab page; PageVisible = False takes it out of its tab control, True puts it back at its place.</summary>
+    ''' <summary>A tab page; PageVisible = False moves it to its tab control's hidden pages, True puts it back at its place.</summary>
     Public Class XtraTabPage
         Inherits TabPage
         Private _visible As Boolean = True
-        Private _owner As TabControl
+        Private _owner As XtraTabControl
         Private _index As Integer
 
         Public ReadOnly Property ImageOptions As New XtraTabPageImageOptions
@@ -302,18 +310,19 @@ Namespace DevExpress.XtraTab
             Set(value As Boolean)
                 _visible = value
                 If Not value Then
-                    TakeOut(TryCast(Parent, TabControl))
-                ElseIf _owner IsNot Nothing AndAlso Parent Is Nothing Then
+                    TakeOut(TryCast(Parent, XtraTabControl))
+                ElseIf _owner IsNot Nothing AndAlso Parent IsNot _owner Then
                     _owner.TabPages.Insert(Math.Min(_index, _owner.TabPages.Count), Me)
                 End If
             End Set
         End Property
 
-        Friend Sub TakeOut(owner As TabControl)
+        Friend Sub TakeOut(owner As XtraTabControl)
             If owner Is Nothing Then Return
             _owner = owner
             _index = owner.TabPages.IndexOf(Me)
             owner.TabPages.Remove(Me)
+            owner.GizliSayfalar.TabPages.Add(Me)
         End Sub
     End Class
 

@@ -401,7 +401,7 @@ Namespace DevExpress.XtraTreeList
                     satir(Columns(i).FieldName) = degerler(i)
                 Next
             End If
-            Dim yeni As New TreeListNode(Me, _sonId, satir)
+            Dim yeni = YeniDugum(_sonId, satir)
             _sonId += 1
             If parentNode Is Nothing Then Nodes.Ekle(yeni) Else parentNode.Nodes.Ekle(yeni)
             Goster()
@@ -438,6 +438,11 @@ Namespace DevExpress.XtraTreeList
             Return TumDugumler()
         End Function
 
+        ''' <summary>A new node of a row (the Gantt control makes its own kind).</summary>
+        Friend Overridable Function YeniDugum(id As Integer, row As Object) As TreeListNode
+            Return New TreeListNode(Me, id, row)
+        End Function
+
         '--- display settings and commands without a stand-in view
 
         Public Sub BeginUpdate()
@@ -469,14 +474,20 @@ Namespace DevExpress.XtraTreeList
         Public Sub ClearFindFilter()
         End Sub
 
-        ''' <summary>The column chooser, print preview and printing are not part of the stand-in.</summary>
+        ''' <summary>The column chooser: ticking a column shows or hides it.</summary>
         Public Sub ColumnsCustomization()
+            SutunSecimiGoster(Me, Columns)
         End Sub
 
+        ''' <summary>Print preview: a window with the visible columns and every node (in tree order) as display texts.</summary>
         Public Sub ShowPrintPreview()
+            Dim cols = GorunenSutunlar()
+            OnizlemeGoster(cols.Select(Function(c) c.Caption), TumDugumler().Select(Function(n) cols.Select(Function(c) Gosterim(c, n.GetValue(c.FieldName))).ToArray()))
         End Sub
 
+        ''' <summary>Printing shows the print preview.</summary>
         Public Sub PrintDialog()
+            ShowPrintPreview()
         End Sub
 
         Public Sub ExpandAll()
@@ -588,7 +599,7 @@ Namespace DevExpress.XtraTreeList
                 If yeni.ContainsKey(satir) Then Continue For
                 Dim node As TreeListNode = Nothing
                 If Not _dugumler.TryGetValue(satir, node) Then
-                    node = New TreeListNode(Me, _sonId, satir)
+                    node = YeniDugum(_sonId, satir)
                     _sonId += 1
                 End If
                 node.Nodes.Temizle()
@@ -950,14 +961,10 @@ Namespace DevExpress.XtraTreeList.Nodes
             End Get
         End Property
 
-        ''' <summary>Unbound nodes are removed; a bound tree rebuilds its nodes from its data source.</summary>
+        ''' <summary>Removes the nodes; a bound tree's rows stay in its data, and the tree shows them again at the data's next change.</summary>
         Public Sub Clear()
-            If TreeList.DataSource IsNot Nothing Then
-                TreeList.RefreshDataSource()
-            Else
-                Items.Clear()
-                TreeList.Goster()
-            End If
+            Items.Clear()
+            TreeList.Goster()
         End Sub
 
         Friend Sub Ekle(node As TreeListNode)

@@ -203,6 +203,45 @@ Public Class SerbestReceteTestleri
     End Sub
 
     <Fact>
+    Public Sub Serbest_LotSekmesiGizliykenHatasizAcilir()
+        Mesajlar.Clear()
+        Dim frm = Ac(Of FrmSerbestRecete)("Serbest Reçete")
+        Calistir(Sub()
+                     Assert.False(frm.XtraTabPage2.PageVisible)
+                     Assert.Empty(Mesajlar)
+                     frm.Close()
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Serbest_YeniTuketimAgaciniBosaltir()
+        Dim K = ReceteKur()
+        Dim frm = SerbestAc(K(2), 2)
+        Calistir(Sub()
+                     frm.BarButtonItem13.PerformClick()
+                     Assert.Equal(3, frm.treelistSerbestRecete.GetNodeList.Count)
+                     frm.BarButtonItem12.PerformClick()
+                     Assert.Empty(frm.treelistSerbestRecete.GetNodeList)
+                     frm.Close()
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Liste_SeciliFisinSatirlariGosterilir()
+        Dim No = Benzersiz("SR")
+        Sorgu("INSERT INTO {db}..TURTSRECFIS (URTSRECFISEVRAKNO) VALUES (@p0)", No)
+        Dim Id = CInt(Sorgu("SELECT URTSRECFISID FROM {db}..TURTSRECFIS WHERE URTSRECFISEVRAKNO = @p0", No))
+        Sorgu("INSERT INTO {db}..TURTSRECHAR (URTSRECHARFISID, URTSRECHARSTKKOD, URTSRECHARMIKTAR) VALUES (@p0, 'SUNTA', 3), (@p0, 'VIDA', 8)", Id)
+        Dim Liste = Ac(Of FrmListSerbestRecete)("Serbest Reçete Listesi")
+        Calistir(Sub()
+                     Liste.BarButtonItem1.PerformClick()
+                     Liste.GridSRecFis.FocusedRowHandle = Satir(Liste.GridSRecFis, "URTSRECFISID", Id.ToString)
+                     Assert.Equal("SUNTA,VIDA", String.Join(",", Enumerable.Range(0, Liste.GridSRecHar.DataRowCount).Select(Function(i) Liste.GridSRecHar.GetRowCellValue(i, "URTSRECHARSTKKOD"))))
+                     Liste.Close()
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Serbest_SifirMiktarVeDeposuzKayitReddedilir()
         Dim K = ReceteKur()
         Dim frm = SerbestAc(K(1), 0)

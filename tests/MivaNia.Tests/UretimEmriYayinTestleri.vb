@@ -134,7 +134,13 @@ Public Class UretimEmriYayinTestleri
                      Assert.True(CDate(Kok("BITTAR")) >= CDate(Opr("BITTAR")))
                      frm.btnTumunuDaraltGant.PerformClick()
                      frm.btnTümünüGenisletGant.PerformClick()
+                     ' Kaydedilmiş teorik plan: gerçekleşen çizelge onun üzerine kurulur.
+                     Sorgu("INSERT INTO {db}..TURTEMRGANTT (URTEMRGANTTEMRID, GANTTID, USTID, GOREVADI, BASTAR, BITTAR, SURE, DURUM, SIRALAMA) VALUES (@p0, 1, 0, 'Emir', @p1, @p2, 30, 'ROOT', 0)", Id, Kok("BASTAR"), Kok("BITTAR"))
+                     Mesajlar.Clear()
+                     frm.XtraTabControl1.SelectedTabPage = frm.tabGerceklesenGantt
                      frm.btnGerceklesenGanttYenile.PerformClick()
+                     Assert.Empty(Mesajlar)
+                     Assert.NotEmpty(frm.GanttControlGerceklesen.Nodes)
                      Assert.DoesNotContain("alınamadı", frm.lblGerceklesenGanttOzet.Text)
                      frm.Close()
                  End Sub)
