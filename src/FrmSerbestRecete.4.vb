@@ -209,7 +209,7 @@ Partial Public Class FrmSerbestRecete
             ' focused grid row's code. The grid row may only be deleted after that.
             Dim lst = treelistSerbestRecete.GetNodeList
             For Each Nod In lst
-                Dim Satirtipi As String = If(IsDBNull(Nod("URTRECSATIRTIP")), "", Nod("URTRECSATIRTIP"))
+                Dim Satirtipi As String = If(IsDBNull(Nod("URTSRECHARSATIRTIP")), "", Nod("URTSRECHARSATIRTIP"))
                 Dim Stokkod As String = If(IsDBNull(Nod("URTSRECHARSTKKOD")), "", Nod("URTSRECHARSTKKOD"))
                 If Satirtipi = 2 And Stokkod = GridView3.GetFocusedRowCellValue("URTSRECKOD") Then
                     Nod.Remove()
