@@ -250,6 +250,12 @@ Partial Public Class FrmSerbestRecete
                 mycom.ExecuteNonQuery()
                 mycom.CommandText = "DELETE FROM TURTSRECFIS WHERE URTSRECFISID=@FisId"
                 mycom.ExecuteNonQuery()
+                mycom.Parameters.AddWithValue("@GirId", CInt(Val(txtStkGirId.Text)))
+                mycom.Parameters.AddWithValue("@CikId", CInt(Val(txtStkCikId.Text)))
+                mycom.CommandText = "DELETE FROM STKHAR WHERE STKHARREFNO IN (@GirId,@CikId)"
+                mycom.ExecuteNonQuery()
+                mycom.CommandText = "DELETE FROM STKFIS WHERE STKFISREFNO IN (@GirId,@CikId)"
+                mycom.ExecuteNonQuery()
                 t.Commit()
                 Baglan.Close()
                 Yeni()

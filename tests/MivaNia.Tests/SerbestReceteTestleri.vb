@@ -173,6 +173,48 @@ Public Class SerbestReceteTestleri
     End Sub
 
     <Fact>
+    Public Sub Serbest_SilmeStokFisleriniDeSiler()
+        Dim K = ReceteKur()
+        Dim frm = SerbestAc(K(1), 1)
+        DiyalogdaYap(Of ObredexSatinAlmaForms.FrmSerbestEksikBakiye)(Sub(d) d.btnDevam.PerformClick())
+        Cevapla(DialogResult.Yes)
+        Calistir(Sub()
+                     frm.BarButtonItem13.PerformClick()
+                     frm.txtMamDepo.EditValue = "MERKEZ"
+                     frm.txtCikisDepo.EditValue = "MERKEZ"
+                     frm.txtMamFisTip.EditValue = 1
+                     frm.txtcikisFisTip.EditValue = 2
+                     frm.BarButtonItem2.PerformClick()
+                 End Sub)
+        Dim Fisler = Calistir(Function() {CInt(frm.txtStkGirId.Text), CInt(frm.txtStkCikId.Text)})
+        Cevapla(DialogResult.Yes)
+        Calistir(Sub() frm.btnSil.PerformClick())
+        Assert.Equal("", Calistir(Function() frm.txtId.Text))
+        Assert.Equal(0L, CLng(Sorgu("SELECT COUNT(*) FROM {db}..STKFIS WHERE STKFISREFNO IN (@p0, @p1)", Fisler(0), Fisler(1))))
+        Assert.Equal(0L, CLng(Sorgu("SELECT COUNT(*) FROM {db}..STKHAR WHERE STKHARREFNO IN (@p0, @p1)", Fisler(0), Fisler(1))))
+        Calistir(Sub() frm.Close())
+    End Sub
+
+    <Fact>
+    Public Sub Serbest_SatirSilReceteninDugumleriniAgactanCikarir()
+        Dim K = ReceteKur()
+        Dim frm = SerbestAc(K(2), 1)
+        Calistir(Sub()
+                     frm.GridView3.FocusedRowHandle = 1
+                     frm.GridView3.SetFocusedRowCellValue("URTSRECKOD", K(1))
+                     frm.GridView3.SetFocusedRowCellValue("URTSRECMIKTAR", 1)
+                     frm.BarButtonItem13.PerformClick()
+                     Assert.Equal(2, frm.treelistSerbestRecete.Nodes.Count)
+                     frm.GridView3.FocusedRowHandle = 1
+                     frm.BarButtonItem15.PerformClick()
+                     Dim Kok = frm.treelistSerbestRecete.Nodes.Single
+                     Assert.Equal(K(2), Kok("URTSRECHARSTKKOD"))
+                     Assert.Equal(3, frm.treelistSerbestRecete.GetNodeList.Count)
+                     frm.Close()
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Serbest_SiparisSecilirKartlarVeLotSekmesiAcilir()
         Dim K = ReceteKur()
         Dim Takip = Benzersiz("TK")
