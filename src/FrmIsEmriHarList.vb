@@ -1354,7 +1354,7 @@ WHERE SIPHARAKFLAG='" & ObredexCommon.Obredex.Enums.Satinalma.Fark1Tip.Acik & "'
 
         If arizaKaydi Then
             tabloAdi = SirketName & "..TARIZATAN"
-            islemKoduKolonu = "ARTANID"
+            islemKoduKolonu = "CAST(ARTANID AS NVARCHAR(50))"
             islemAciklamaKolonu = "ARTANACIKLAMA"
             basKolonu = "MAKAKTARZBASTAR"
             bitKolonu = "MAKAKTARZBITTAR"

@@ -37,10 +37,8 @@ URTISHARSTKBRM, URTISHARMIKTAR, URTISHARISTASYON, URTISHAROPERASYON, URTISHARDEP
                         End Function)
     End Function
 
-    <Fact>
-    Public Sub Kapama_DurusVeArizaIleKapatilirKapaliListedeGorunurGeriAlinir()
-        Dim Takip = IsEmriYayinla()
-        Dim frm = KapamaAc(Takip)
+    ''' <summary>Kapama ekranında 07:00-12:00 arasını 09:00-09:30 duruş ve 10:00-10:15 arızayla 10 adet kapatıp kaydeder.</summary>
+    Private Shared Sub DurusVeArizaIleKapat(frm As FrmIsEmriKapama, takip As String)
         Calistir(Sub()
                      Dim g = frm.GridViewIsEmri
                      g.FocusedRowHandle = 0
@@ -51,7 +49,7 @@ URTISHARSTKBRM, URTISHARMIKTAR, URTISHARISTASYON, URTISHAROPERASYON, URTISHARDEP
                      g.SetRowCellValue(0, "URTISHAROPERATORKOD", "OPR1")
                      g.SetRowCellValue(0, "URTISHARKAPMIKTAR", 10)
                      frm.txtDurus.PerformClick(frm.txtDurus.Properties.Buttons(0))
-                     frm.txtDurus.EditValue = "D" & Takip
+                     frm.txtDurus.EditValue = "D" & takip
                      frm.txtDurBasTar.EditValue = #12/01/2026 09:00#
                      frm.txtDurBitTar.EditValue = #12/01/2026 09:30#
                      Assert.Equal("00:30", frm.txtDurSure.Text)
@@ -68,6 +66,13 @@ URTISHARSTKBRM, URTISHARMIKTAR, URTISHARISTASYON, URTISHAROPERASYON, URTISHARDEP
                      frm.btnKaydet.PerformClick()
                      Assert.True(frm.txtId.Text <> "0", String.Join(" | ", Mesajlar))
                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Kapama_DurusVeArizaIleKapatilirKapaliListedeGorunurGeriAlinir()
+        Dim Takip = IsEmriYayinla()
+        Dim frm = KapamaAc(Takip)
+        DurusVeArizaIleKapat(frm, Takip)
         Dim OprId = Sorgu("SELECT URTISHAROPRID FROM {db}..TURTISHAR WHERE URTISHAROPRTAKIPNO=@p0 AND URTISHARFISID=@p1", Takip, CInt(frm.txtId.Text))
         Assert.Equal(6, CInt(Sorgu("SELECT COUNT(*) FROM {db}..TMAKINEAKT WHERE MAKAKTOPRID=@p0", OprId)))
         Calistir(Sub() frm.Close())
@@ -85,6 +90,34 @@ URTISHARSTKBRM, URTISHARMIKTAR, URTISHARISTASYON, URTISHAROPERASYON, URTISHARDEP
                      Kapali.Close()
                  End Sub)
         Assert.Equal(0, CInt(Sorgu("SELECT COUNT(*) FROM {db}..TMAKINEAKT WHERE MAKAKTOPRID=@p0", OprId)))
+    End Sub
+
+    <Fact>
+    Public Sub Kapama_DuzenlemeDurusVeArizayiKorurStokHareketiniTekrarlamaz()
+        Dim Takip = IsEmriYayinla()
+        Dim frm = KapamaAc(Takip)
+        DurusVeArizaIleKapat(frm, Takip)
+        Calistir(Sub() frm.Close())
+        Dim Kapali = Ac(Of FrmIsEmriHarList)("Kapalı İş Emri Listesi")
+        Dim Duzen = Calistir(Function()
+                                 Dim Liste = Kapali.UserIsEmriHarList1.GridViewIsEmirleri
+                                 Liste.ClearSelection()
+                                 Liste.SelectRow(Satir(Liste, "URTISHAROPRTAKIPNO", Takip))
+                                 Kapali.btnOprKapamaDuzenle.PerformClick()
+                                 Kapali.Close()
+                                 Return Application.OpenForms.OfType(Of FrmIsEmriKapama).Last
+                             End Function)
+        Calistir(Sub()
+                     Assert.Equal(1, Duzen.GridViewDuruslar.DataRowCount)
+                     Assert.Equal(1, Duzen.GridViewArizalar.DataRowCount)
+                     Duzen.GridViewIsEmri.SetRowCellValue(0, "URTISHARKAPMIKTAR", 10)
+                     Cevapla(DialogResult.Yes)
+                     Duzen.btnKaydet.PerformClick()
+                     Duzen.Close()
+                 End Sub)
+        Dim OprId = Sorgu("SELECT URTISHAROPRID FROM {db}..TURTISHAR WHERE URTISHAROPRTAKIPNO=@p0", Takip)
+        Assert.Equal(6, CInt(Sorgu("SELECT COUNT(*) FROM {db}..TMAKINEAKT WHERE MAKAKTOPRID=@p0", OprId)))
+        Assert.Equal(2, CInt(Sorgu("SELECT COUNT(*) FROM {db}..STKHAR WHERE STKHARACIKLAMA=@p0", Takip & " Takip Numaralı Operasyon İçin Oluşturulmuştur.")))
     End Sub
 
     <Fact>

@@ -134,7 +134,7 @@ VALUES('" & Con.DateToSting(itm.URTISTAR) & "','" & SqlMetin(itm.URTISNO) & "','
                             '" & SqlMetin(Hareket.URTISHARISEMRNO) & "','" & Con.DateToSting(Hareket.URTISHARTAR) & "','" & SqlMetin(Hareket.URTISHARDEPOKOD) & "','" & SqlMetin(Hareket.URTISHARRECKOD) & "',
                             '" & SqlMetin(Hareket.URTISHARUSTRECKOD) & "','" & SqlMetin(Hareket.URTISHARSTKKOD) & "','" & SqlMetin(Hareket.URTISHARSTKCINS) & "','" & SqlMetin(Hareket.URTISHARSTKBRM) & "','" & Con.DecimalToSting(Hareket.URTISHARMIKTAR) & "',
                             '" & SqlMetin(Hareket.URTISHARISTASYON) & "','" & SqlMetin(Hareket.URTISHAROPERATORKOD) & "','" & SqlMetin(Hareket.URTISHAROPERASYON) & "','" & SqlMetin(Hareket.URTISHARSONRAKIOPR) & "','" & SqlMetin(Hareket.URTISHARACIKLAMA) & "',
-                            '" & Con.DateToSting(Hareket.URTISHARBASTAR) & "','" & Con.DateToSting(Hareket.URTISHARBITTAR) & "','" & SqlMetin(Hareket.URTISHAREKSURE) & "','" & Hareket.URTISHARBASFLAG & "','" & SqlMetin(Hareket.URTISHARSURE) & "',
+                            '" & Con.DateToSting(Hareket.URTISHARBASTAR, True) & "','" & Con.DateToSting(Hareket.URTISHARBITTAR, True) & "','" & SqlMetin(Hareket.URTISHAREKSURE) & "','" & Hareket.URTISHARBASFLAG & "','" & SqlMetin(Hareket.URTISHARSURE) & "',
                             '" & Hareket.URTISHARRECKEY & "','" & Hareket.URTISHARPARENT & "')"
                             Command.ExecuteNonQuery()
 
@@ -327,7 +327,7 @@ VALUES('" & Con.DateToSting(itm.URTISTAR) & "','" & SqlMetin(itm.URTISNO) & "','
 
 
                     HesaplanacakStokFis.Add(New ObredexCommon.Obredex.Data.Eta.Models.ModelStokGrup.STKFIS With {
-                            .STKFISTAR = itm.URTISTAR,
+                            .STKFISTAR = itm.URTISTAR.Date,
                             .STKFISACIKLAMA1 = itm.URTISNO & " Nolu İş Emri Fişi İçin Oluşturulmuştur.",
                             .STKFISACIKLAMA2 = "",
                             .STKFISACIKLAMA3 = "",
@@ -348,7 +348,7 @@ VALUES('" & Con.DateToSting(itm.URTISTAR) & "','" & SqlMetin(itm.URTISNO) & "','
                             })
 
                     HesaplanacakStokFisYM.Add(New ObredexCommon.Obredex.Data.Eta.Models.ModelStokGrup.STKFIS With {
-                            .STKFISTAR = itm.URTISTAR,
+                            .STKFISTAR = itm.URTISTAR.Date,
                             .STKFISACIKLAMA1 = itm.URTISNO & " Nolu İş Emri Fişi İçin Oluşturulmuştur.",
                             .STKFISACIKLAMA2 = "",
                             .STKFISACIKLAMA3 = "",
@@ -459,10 +459,7 @@ VALUES (@TAR, @KONU, @REFNO, @KYTKOD, @KULKOD, @TAKIPNO, @ACIK1, @ACIK2, @ACIK3,
             Sorgu.Parameters.AddWithValue("@FISID", FisId)
             Sorgu.Parameters.AddWithValue("@OPRID", OprId)
             Sorgu.Parameters.AddWithValue("@BASTAR", TarihCoz(BasTar))
-            ' Kapamanın satırı tarihi saatsiz tutar: saatsiz bitiş o günün sonuna dek sayılır.
-            Dim Bitis = TarihCoz(BitTar)
-            If Bitis.TimeOfDay = TimeSpan.Zero Then Bitis = Bitis.AddDays(1).AddSeconds(-1)
-            Sorgu.Parameters.AddWithValue("@BITTAR", Bitis)
+            Sorgu.Parameters.AddWithValue("@BITTAR", TarihCoz(BitTar))
             Sorgu.Parameters.AddWithValue("@KAYNAK", CInt(Moduller.Uretim))
             Sorgu.CommandText = "SELECT T1.URTISHAROPRTAKIPNO, ISNULL(T2.URTISNO,'') AS URTISNO, T2.URTISTAR FROM " & SirketName & "..TURTISHAR T1 WITH(NOLOCK)
 INNER JOIN " & SirketName & "..TURTISFIS T2 WITH(NOLOCK) ON T1.URTISHARFISID=T2.URTISID WHERE T1.URTISHARFISID=@FISID AND T1.URTISHAROPRID=@OPRID"
