@@ -145,7 +145,7 @@ SELECT
                                 ORDER BY CASE WHEN ISNULL(T1.URTISHARSIRANO,0)<=0 THEN 2147483647 ELSE T1.URTISHARSIRANO END,T1.URTISHARID
                             ) as OncekiOperasyonKalanMiktar
                         FROM {ObredexCommon.Islemler.SirketName}..TURTISHAR T1 WITH(NOLOCK)
-                        JOIN #IsEmri_KalanMiktarlar KM ON KM.URTISHAROPRTAKIPNO = T1.URTISHAROPRTAKIPNO
+                        LEFT JOIN #IsEmri_KalanMiktarlar KM ON KM.URTISHAROPRTAKIPNO = T1.URTISHAROPRTAKIPNO
             	        LEFT JOIN {ObredexCommon.Islemler.SirketName}..TURTROTA T2 WITH(NOLOCK) ON(T1.URTISHAROPERASYON=T2.URTROTAKOD)
 ) AS CacheSource;
 

@@ -154,4 +154,16 @@ URTISHARSTKBRM, URTISHARMIKTAR, URTISHARISTASYON, URTISHAROPERASYON, URTISHARDEP
         Assert.Equal(0, CInt(Sorgu("SELECT COUNT(*) FROM {db}..TURTISHAR WHERE URTISHAROPRTAKIPNO = @p0", Takip)))
     End Sub
 
+    <Fact>
+    Public Sub Liste_IptalEdilenOperasyonKapaliListedeGorunur()
+        Dim Takip = IsEmriYayinla()
+        Sorgu("UPDATE {db}..TURTISHAR SET URTISHARIPTALFLAG = 1 WHERE URTISHAROPRTAKIPNO = @p0", Takip)
+        Dim frm = Ac(Of FrmIsEmriHarList)("Kapalı İş Emri Listesi")
+        Calistir(Sub()
+                     Dim Liste = frm.UserIsEmriHarList1.GridViewIsEmirleri
+                     Assert.Equal("Operasyon İptal Edildi", Liste.GetRowCellDisplayText(Satir(Liste, "URTISHAROPRTAKIPNO", Takip), "DURUM"))
+                     frm.Close()
+                 End Sub)
+    End Sub
+
 End Class
