@@ -5,4 +5,4 @@ cd "$TOP"
 export MONO_IOMAP=all
 dotnet build src/MivaNia.vbproj -v q -nologo
 cd src/bin/Debug/net48
-if [ -n "${DISPLAY:-}" ]; then mono MivaNia.exe; else xvfb-run -a mono MivaNia.exe; fi
+if [ -n "${DISPLAY:-}" ]; then LANG=tr_TR.UTF-8 mono MivaNia.exe; else LANG=tr_TR.UTF-8 xvfb-run -a mono MivaNia.exe; fi

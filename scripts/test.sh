@@ -4,4 +4,4 @@ source "$(dirname "$0")/services.sh"
 cd "$TOP"
 export MONO_IOMAP=all
 dotnet build MivaNia.sln -v q -nologo
-xvfb-run -a dotnet test tests/MivaNia.Tests/MivaNia.Tests.vbproj --no-build -v q -nologo --logger "trx;LogFileName=results.trx" "$@"
+LANG=tr_TR.UTF-8 xvfb-run -a dotnet test tests/MivaNia.Tests/MivaNia.Tests.vbproj --no-build -v q -nologo --logger "trx;LogFileName=results.trx" "$@"

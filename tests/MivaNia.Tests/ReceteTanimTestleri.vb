@@ -310,10 +310,12 @@ Public Class ReceteTanimTestleri
                      Assert.Equal(Kod, frm.txtreckod.Text)
                      frm.Close()
                  End Sub)
+        Sorgu("UPDATE {db}..TURTRECKART SET URTRECACIKLAMA2 = 'Vida kutusu' WHERE URTRECKOD = @p0", Kod)
         Dim Liste = Ac(Of FrmReceteList)("Reçete Listesi")
         Calistir(Sub()
-                     Liste.txtAra.Text = Kod
+                     Liste.txtAra.Text = Kod.ToLower & " masa vida kutusu"
                      Liste.txtAra.PerformKeyDown(Keys.Enter)
+                     Assert.Equal(1, Liste.GridViewReceteList.DataRowCount)
                      Liste.GridViewReceteList.FocusedRowHandle = 0
                      Liste.GridControl1.PerformDoubleClick()
                      Dim Kart = Application.OpenForms.OfType(Of FrmRecete).Last
