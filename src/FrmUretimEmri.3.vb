@@ -289,8 +289,8 @@ URTROTAKISAKOD FROM " & Islemler.SirketName & "..TURTROTA WITH(NOLOCK) ORDER BY 
                 txtAciklama.Text = DR("URTEMRACIKLAMA").ToString
                 txtEmirTipi.EditValue = CInt(DR("URTEMRTIP").ToString)
                 ' URTISTIPNO comes through a LEFT JOIN and is empty when the order has no linked
-                ' work order slip. That case maps to 0.
-                txtIsEmriFisTipi.EditValue = If(DR("URTISTIPNO").ToString = "", 0, CInt(DR("URTISTIPNO").ToString))
+                ' work order slip. That case takes the production parameters' default, as Yeni does.
+                txtIsEmriFisTipi.EditValue = If(DR("URTISTIPNO").ToString = "", Params.ParamList.Uretim.KIsEmriAcmaFisTipi, CInt(DR("URTISTIPNO").ToString))
                 ' Any non-zero value checks the box.
                 chkKarsila.Checked = CInt(DR("URTEMRKARSILA"))
                 txtDepTalFisRefNo.Text = CInt(DR("URTEMRDEPTALREFNO"))

@@ -48,22 +48,28 @@ Public Class UretimEmriYayinTestleri
     End Sub
 
     <Fact>
-    Public Sub SatinalmaTalebi_SeciliSatirYayinlanirEmirSilinemez()
+    Public Sub SatinalmaTalebi_TakipNosuzIkiSatirSiraylaYayinlanirEmirSilinemez()
         Dim Id As Integer
-        Dim TakipNo = Benzersiz("T")
-        Dim frm = EmirAc(Id, Sub(e) Sorgu("INSERT INTO {db}..TURTEMRSATTALEP (URTEMRTALEMRID, URTEMRTALTAKIPNO, URTEMRTALSTKKOD, URTEMRTALSTKCINS, URTEMRTALSTKBRM, URTEMRTALMIKTAR, URTEMRTALDEPOKOD) VALUES (@p0, @p1, 'SAC', 'Sac', 'KG', 7, 'MERKEZ')", e, TakipNo))
-        Cevapla(DialogResult.Yes)
-        DiyalogdaYap(Of ObredexSatinAlmaForms.FrmSatTalepGirisTop)(Sub(d) d.btnKaydet.PerformClick())
-        Calistir(Sub()
-                     Dim Liste = frm.UserTopluTalep1.GridViewSatTalepTop
-                     Liste.SelectRow(0)
-                     frm.btnSatinalmaOnayaGonder.PerformClick()
-                     Assert.Equal("Satınalma Talepleri Başarıyla Yayınlandı ...", Mesajlar.Last)
-                     Assert.Equal("1", Liste.GetRowCellValue(0, "CHECKED").ToString)
-                     Liste.UnselectRow(0)
-                     Assert.True(Liste.IsRowSelected(0))
-                 End Sub)
-        Assert.Equal(7D, CDec(Sorgu("SELECT TALMIKTAR FROM {db}..SATTALEP WHERE TALTAKIPNO = @p0 AND TALKAYNAKID = @p1", TakipNo, Id)))
+        ' Hesapla talep satırlarını takip numarasız yazar.
+        Dim frm = EmirAc(Id, Sub(e) Sorgu("INSERT INTO {db}..TURTEMRSATTALEP (URTEMRTALEMRID, URTEMRTALTAKIPNO, URTEMRTALSTKKOD, URTEMRTALSTKCINS, URTEMRTALSTKBRM, URTEMRTALMIKTAR, URTEMRTALDEPOKOD) VALUES (@p0, '', 'SAC', 'Sac', 'KG', 7, 'MERKEZ'), (@p0, '', 'VIDA', 'Vida', 'AD', 3, 'MERKEZ')", e))
+        Dim Liste = frm.UserTopluTalep1.GridViewSatTalepTop
+        For Each i In {0, 1}
+            Cevapla(DialogResult.Yes)
+            DiyalogdaYap(Of ObredexSatinAlmaForms.FrmSatTalepGirisTop)(Sub(d) d.btnKaydet.PerformClick())
+            Calistir(Sub()
+                         Liste.SelectRow(i)
+                         frm.btnSatinalmaOnayaGonder.PerformClick()
+                         Assert.Equal("Satınalma Talepleri Başarıyla Yayınlandı ...", Mesajlar.Last)
+                         ' Yalnız yayınlanan satırlar kilitlidir: seçimleri kaldırılamaz.
+                         Assert.Equal("1", Liste.GetRowCellValue(i, "CHECKED").ToString)
+                         Liste.UnselectRow(0)
+                         Liste.UnselectRow(1)
+                         Assert.True(Liste.IsRowSelected(0))
+                         Assert.Equal(i = 1, Liste.IsRowSelected(1))
+                     End Sub)
+        Next
+        Assert.Equal(7D, CDec(Sorgu("SELECT TALMIKTAR FROM {db}..SATTALEP WHERE TALSTKKOD = 'SAC' AND TALKAYNAKID = @p0", Id)))
+        Assert.Equal(3D, CDec(Sorgu("SELECT TALMIKTAR FROM {db}..SATTALEP WHERE TALSTKKOD = 'VIDA' AND TALKAYNAKID = @p0", Id)))
         SilmeReddedilir(frm, "Satınalma Talepleri Yayınlanmış Üretim Emri Silinemez ...")
     End Sub
 
@@ -78,7 +84,6 @@ Public Class UretimEmriYayinTestleri
                              End Sub)
         Cevapla(DialogResult.Yes)
         Calistir(Sub()
-                     frm.txtIsEmriFisTipi.EditValue = 1
                      frm.GridViewIsemri.SelectRow(0)
                      frm.btnIsEmriYayinla.PerformClick()
                      Assert.Equal("İş Emirleri Başarıyla Yayınlandı ...", Mesajlar.Last)
