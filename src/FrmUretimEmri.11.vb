@@ -415,7 +415,7 @@ Partial Public Class FrmUretimEmri
     End Sub
 
     ''' <summary>
-    ''' SATTALEP'e yayınlanmış talep satırları (CHECKED=1) kilitlenir: takip numaraları lockedRowsSatinalma'ya
+    ''' SATTALEP'e yayınlanmış talep satırları (CHECKED=1) kilitlenir: talep numaraları (TALID) lockedRowsSatinalma'ya
     ''' alınır ve satırlar seçili gösterilir.
     ''' </summary>
     Private Sub GridViewSatTalepTop_DataSourceChanged(sender As Object, e As EventArgs)
@@ -425,7 +425,7 @@ Partial Public Class FrmUretimEmri
             isInternalSelection = True
             For i = 0 To view.DataRowCount - 1
                 If view.GetRowCellValue(i, "CHECKED").ToString = "1" Then
-                    lockedRowsSatinalma.Add(view.GetRowCellValue(i, "TALTAKIPNO").ToString)
+                    lockedRowsSatinalma.Add(view.GetRowCellValue(i, "TALID").ToString)
                     view.SelectRow(i)
                 End If
             Next
@@ -442,7 +442,7 @@ Partial Public Class FrmUretimEmri
             Dim view = UserTopluTalep1.GridViewSatTalepTop
             isInternalSelection = True
             For i = 0 To view.DataRowCount - 1
-                If lockedRowsSatinalma.Contains(view.GetRowCellValue(i, "TALTAKIPNO").ToString) AndAlso Not view.IsRowSelected(i) Then view.SelectRow(i)
+                If lockedRowsSatinalma.Contains(view.GetRowCellValue(i, "TALID").ToString) AndAlso Not view.IsRowSelected(i) Then view.SelectRow(i)
             Next
         Catch ex As Exception
         Finally
@@ -452,7 +452,7 @@ Partial Public Class FrmUretimEmri
 
     Private Sub GridViewSatTalepTop_RowCellStyle(sender As Object, e As RowCellStyleEventArgs)
         Try
-            If e.RowHandle >= 0 AndAlso lockedRowsSatinalma.Contains(UserTopluTalep1.GridViewSatTalepTop.GetRowCellValue(e.RowHandle, "TALTAKIPNO").ToString) Then
+            If e.RowHandle >= 0 AndAlso lockedRowsSatinalma.Contains(UserTopluTalep1.GridViewSatTalepTop.GetRowCellValue(e.RowHandle, "TALID").ToString) Then
                 e.Appearance.BackColor = Color.Green
                 e.Appearance.ForeColor = Color.White
             End If
@@ -464,7 +464,7 @@ Partial Public Class FrmUretimEmri
     Private Sub GridView1_ShowingEditor(sender As Object, e As System.ComponentModel.CancelEventArgs)
         Try
             Dim view = UserTopluTalep1.GridViewSatTalepTop
-            If view.FocusedRowHandle >= 0 AndAlso lockedRowsSatinalma.Contains(view.GetRowCellValue(view.FocusedRowHandle, "TALTAKIPNO").ToString) Then e.Cancel = True
+            If view.FocusedRowHandle >= 0 AndAlso lockedRowsSatinalma.Contains(view.GetRowCellValue(view.FocusedRowHandle, "TALID").ToString) Then e.Cancel = True
         Catch ex As Exception
         End Try
     End Sub

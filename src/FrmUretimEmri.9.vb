@@ -436,7 +436,7 @@ Partial Public Class FrmUretimEmri
             Dim LTALEP As New List(Of ObredexCommon.Obredex.Data.PrileZo.Models.ModelSatinalmaGrup.TALEP)
             For Each i In view.GetSelectedRows()
                 Dim Deger = Function(alan As String) view.GetRowCellValue(i, alan).ToString.Trim
-                If lockedRowsSatinalma.Contains(Deger("TALTAKIPNO")) Then Continue For
+                If lockedRowsSatinalma.Contains(Deger("TALID")) Then Continue For
                 LTALEP.Add(New ObredexCommon.Obredex.Data.PrileZo.Models.ModelSatinalmaGrup.TALEP With {.TALTAR = Now, .TALTALEPTAR = Now, .TALSATONTAR = Now,
                     .TALTALEPEDEN = Islemler.KulKod, .TALKODTIP = 1, .TALSTKKOD = Deger("TALSTKKOD"), .TALSTKCINS = Deger("TALSTKCINS"), .TALSTKBRM = Deger("TALSTKBRM"),
                     .TALMIKTAR = CDec(view.GetRowCellValue(i, "TALMIKTAR")), .TALDEPO = Deger("TALDEPO"), .TALCARKOD = Deger("TALCARKOD"), .TALCARUNVAN = Deger("TALCARUNVAN"),
@@ -462,19 +462,19 @@ Partial Public Class FrmUretimEmri
             Try
                 Dim mng As New ManageUretim(komut, Islemler.MasterName, Islemler.KulKod, Islemler.SirketName)
                 For Each Talep In LTALEP
-                    ' Yazılan talep satırı takip numarası ve kaynağıyla bulunur; numarası emrin satırına işlenir.
+                    ' Yazılan talep satırı takip numarası, stoğu ve kaynağıyla bulunur; numarası emrin satırına işlenir.
                     komut.Parameters.Clear()
                     komut.Parameters.AddWithValue("@TakipNo", Talep.TALTAKIPNO)
                     komut.Parameters.AddWithValue("@EmrId", UretimEmriRefNo)
                     komut.Parameters.AddWithValue("@Kaynak", CInt(Moduller.ÜretimEmri))
-                    komut.CommandText = "SELECT TOP 1 TALID, TALNO FROM " & Islemler.SirketName & "..SATTALEP WHERE TALTAKIPNO=@TakipNo AND TALKAYNAKID=@EmrId AND TALKAYNAK=@Kaynak ORDER BY TALID DESC"
+                    komut.Parameters.AddWithValue("@StkKod", Talep.TALSTKKOD)
+                    komut.CommandText = "SELECT TOP 1 TALID, TALNO FROM " & Islemler.SirketName & "..SATTALEP WHERE TALTAKIPNO=@TakipNo AND TALSTKKOD=@StkKod AND TALKAYNAKID=@EmrId AND TALKAYNAK=@Kaynak ORDER BY TALID DESC"
                     Dim Yazilan As New DataTable
                     Call New SqlDataAdapter(komut).Fill(Yazilan)
                     If Yazilan.Rows.Count = 0 Then Continue For
                     komut.Parameters.AddWithValue("@TalId", Yazilan.Rows(0)("TALID"))
                     komut.Parameters.AddWithValue("@TalNo", Yazilan.Rows(0)("TALNO").ToString)
                     komut.CommandText = "UPDATE " & Islemler.SirketName & "..TURTEMRSATTALEP SET URTEMRTALTALID=@TalId, URTEMRTALTALNO=@TalNo WHERE URTEMRTALEMRID=@EmrId AND URTEMRTALTAKIPNO=@TakipNo AND URTEMRTALSTKKOD=@StkKod"
-                    komut.Parameters.AddWithValue("@StkKod", Talep.TALSTKKOD)
                     komut.ExecuteNonQuery()
                     komut.Parameters.Clear()
                     mng.InsertUrtLog(Now, UrtLogKonu.SatinalmaTalebiYayinla, Talep.TALSTKKOD, "", UretimEmriRefNo, CInt(Yazilan.Rows(0)("TALID")), Islemler.KulKod, Talep.TALSTKKOD & " Kodlu Stok İçin Satınalma Talebi Yayınlandı.", "", "", "", "", 0, 0, 0, 0, 0, Talep.TALTAKIPNO)
