@@ -119,6 +119,32 @@ Public Class UretimEmriYayinTestleri
     End Sub
 
     <Fact>
+    Public Sub IsEmri_IkiBilesenYayinlanirKendiNumaralariylaEmirKaydedilir()
+        Dim Id As Integer
+        Dim Istasyon = IstasyonEkle()
+        Dim frm = EmirAc(Id, Sub(e)
+                                 Sorgu("INSERT INTO {db}..TURTRECKART (URTRECKOD, URTRECMAMKOD, URTRECTIPI, URTRECCALFLAG) SELECT URTEMRRECKOD, URTEMRRECKOD, 1, 1 FROM {db}..TURTEMRFIS WHERE URTEMRID = @p0", e)
+                                 Sorgu("INSERT INTO {db}..TURTEMRHAR (URTEMRHARFISID, URTEMRHARRECKEY, URTEMRHARRECPARENT, URTEMRHARSATIRTIP, URTEMRHARSTKKOD, URTEMRHARSTKCINS, URTEMRHARMIKTAR) VALUES (@p0, 0, 0, 1, 'GOVDE', 'Gövde', 10)", e)
+                                 For Each Opr In {"GOVDE|10", "GOVDE|20", "KAPAK|10"}
+                                     Dim Stk = Opr.Split("|"c)(0), Sira = CInt(Opr.Split("|"c)(1))
+                                     Sorgu("INSERT INTO {db}..TURTEMRISOPR (URTEMRISOPREMRID, URTEMRISOPRRECKOD, URTEMRISOPRUSTRECKOD, URTEMRISOPRBILKOD, URTEMRISOPRBILCINS, URTEMRISOPRBILBRM, URTEMRISOPRMIKTAR, URTEMRISOPRISTASYON, URTEMRISOPROPERASYON, URTEMRISOPRSURE, URTEMRISOPRSIRANO, URTEMRISOPRISEMRNO) VALUES (@p0, @p1, '', @p1, @p1, 'AD', 10, @p2, 'KESIM', '01:00', @p3, '')", e, Stk, Istasyon, Sira)
+                                 Next
+                             End Sub)
+        Cevapla(DialogResult.Yes)
+        Calistir(Sub()
+                     For i = 0 To 2 : frm.GridViewIsemri.SelectRow(i) : Next
+                     frm.btnIsEmriYayinla.PerformClick()
+                     Assert.Equal("İş Emirleri Başarıyla Yayınlandı ...", Mesajlar.Last)
+                     frm.btnKaydet.PerformClick()
+                     Assert.Equal("Kayıt İşlemi Başarıyla Tamamlandı ...", Mesajlar.Last)
+                 End Sub)
+        ' Her bileşen kendi iş emri numarasıyla yayınlanır.
+        Assert.Equal(1, CInt(Sorgu("SELECT COUNT(DISTINCT URTISHARISEMRNO) FROM {db}..TURTISHAR WHERE URTISHARURTEMRID = @p0 AND URTISHARSTKKOD = 'GOVDE'", Id)))
+        Assert.Equal(2, CInt(Sorgu("SELECT COUNT(DISTINCT URTISHARISEMRNO) FROM {db}..TURTISHAR WHERE URTISHARURTEMRID = @p0", Id)))
+        Calistir(Sub() frm.Close())
+    End Sub
+
+    <Fact>
     Public Sub Gantt_TeorikPlanIstasyonTakvimindeHesaplanirGerceklesenYuklenir()
         Dim Id As Integer
         Dim Istasyon = IstasyonEkle()
