@@ -221,13 +221,17 @@ Partial Public Class FrmUretimEmri
         komut.Parameters.Clear()
     End Sub
 
-    Private Sub HarKaydet(komut As SqlCommand, id As Integer, nodes As TreeListNodes, ustNo As Integer, ustOge As String, ByRef sayac As Integer)
+    ''' <summary>
+    ''' Bileşen satırlarını yazar; satırın numarası (URTEMRHARRECPARENT) ağaçtaki düğümün Id'sidir (0'dan), üst numarası
+    ''' (URTEMRHARRECKEY) üst düğümün Id'si, kökte 0: teorik Gantt düğümlerini Id'leriyle numaralar, Plan/Gerçekleşen de
+    ''' plan satırlarını bu numaralarla bulur.
+    ''' </summary>
+    Private Sub HarKaydet(komut As SqlCommand, id As Integer, nodes As TreeListNodes, ustNo As Integer, ustOge As String)
         Dim Sira = 0
         For Each n As TreeListNode In nodes
             If Deger(n, "URTRECSTKKOD").ToString.Trim = "" Then Continue For
             Sira += 1
-            sayac += 1
-            Dim No = sayac
+            Dim No = n.Id
             Dim OgeNo As String = Deger(n, "URTEMRHAROGENO").ToString.Trim
             If OgeNo = "" Then OgeNo = If(ustOge = "", "", ustOge & ".") & Sira
             SatirEkle(komut, "TURTEMRHAR", {"URTEMRHARFISID", "URTEMRHARRECKEY", "URTEMRHARRECPARENT", "URTEMRHAROGENO", "URTEMRHARSATIRTIP", "URTEMRHARUSTKOD",
@@ -237,7 +241,7 @@ Partial Public Class FrmUretimEmri
                       Deger(n, "URTRECSTKBRM"), Deger(n, "URTRECSTKGRUP"), CDec(Deger(n, "URTRECRECMIKTAR", 0D)), CDec(Deger(n, "URTRECMIKTAR", 0D)),
                       CDec(Deger(n, "URTRECMIKTAR2", 0D)), CDec(Deger(n, "URTRECMIKTAR3", 0D)), CDec(Deger(n, "URTRECDEPMIKTAR", 0D)), CDec(Deger(n, "URTRECEN", 0D)),
                       CDec(Deger(n, "URTRECBOY", 0D)), CDec(Deger(n, "URTRECKALINLIK", 0D)), Deger(n, "URTRECKALITE"), Deger(n, "URTRECOPR"), Deger(n, "URTRECACIKLAMA")})
-            HarKaydet(komut, id, n.Nodes, No, OgeNo, sayac)
+            HarKaydet(komut, id, n.Nodes, No, OgeNo)
         Next
     End Sub
 
@@ -310,7 +314,7 @@ Partial Public Class FrmUretimEmri
             Next
             komut.Parameters.Clear()
 
-            HarKaydet(komut, Id, TreeListUretimEmri.Nodes, 0, "", 0)
+            HarKaydet(komut, Id, TreeListUretimEmri.Nodes, 0, "")
             For Each d As DataRow In dtDepoList.Rows
                 If d.RowState <> DataRowState.Deleted Then SatirEkle(komut, "TURTEMRDEP", {"URTEMRDEPEMRID", "URTEMRDEPDEPKOD", "URTEMRDEPDEPADI"}, {Id, Deger(d, "DEPKOD"), Deger(d, "DEPADI")})
             Next

@@ -1021,6 +1021,11 @@ Namespace DevExpress.XtraEditors
                 TabStop = value
             End Set
         End Property
+
+        ''' <summary>Clicks the button when it is enabled and shown, also when it takes no focus (AllowFocus False), as a mouse click does.</summary>
+        Public Shadows Sub PerformClick()
+            If Enabled AndAlso Visible Then OnClick(EventArgs.Empty)
+        End Sub
     End Class
 
     Public Class ListBoxControl

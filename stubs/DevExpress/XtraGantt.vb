@@ -235,6 +235,13 @@ Namespace DevExpress.XtraGantt
             End Set
         End Property
 
+        ''' <summary>The top-level tasks, as task nodes.</summary>
+        Public Shadows ReadOnly Property Nodes As List(Of GanttControlNode)
+            Get
+                Return MyBase.Nodes.Cast(Of TreeListNode).Select(AddressOf GanttNode).ToList()
+            End Get
+        End Property
+
         Public Sub SetTimelineVisibleRange(start As Date, finish As Date)
             _from = start
             _to = finish
@@ -296,7 +303,7 @@ Namespace DevExpress.XtraGantt
                                                            If n.Expanded Then ekle(n.Nodes)
                                                        Next
                                                    End Sub
-            ekle(Nodes)
+            ekle(MyBase.Nodes)
             Return list
         End Function
 

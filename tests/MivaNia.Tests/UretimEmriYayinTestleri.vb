@@ -171,4 +171,85 @@ Public Class UretimEmriYayinTestleri
                  End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Mamul (operasyonu Montaj) ve yarı mamulü (Kesim, Kaynak; altında 2 hammadde) hesaplanır, teorik Gantt'ı çizilip
+    ''' kaydedilir, iş emirleri yayınlanır; yarı mamulün ilk operasyonu 13:00-14:00 kapatılır (hammaddesi tüketilir) ve
+    ''' Plan/Gerçekleşen'de kendi plan satırında görünür.
+    ''' </summary>
+    <Fact>
+    Public Sub PlanGerceklesen_KapananOperasyonKendiPlanSatirinaOturur()
+        Dim Istasyon = IstasyonEkle()
+        Dim Mamul = Benzersiz("MAM"), Yari = Benzersiz("YAR"), Ham = Benzersiz("HAM"), Depo = Benzersiz("D")
+        Dim Op = {Benzersiz("OP"), Benzersiz("OP"), Benzersiz("OP")}
+        Sorgu("INSERT INTO {db}..TMAKINEMESAI (MAKMESMAKKOD, MAKMESBASSAAT, MAKMESBITSAAT) VALUES (@p0, '08:00', '17:00'); INSERT INTO {db}..TMAKINEOPR (MAKOPRMAKKOD, MAKOPROPRKOD) VALUES (@p0, 'OPR1')", Istasyon)
+        Sorgu("INSERT INTO {db}..DEPO (DEPKOD, DEPADI) VALUES (@p0, 'Üretim'); INSERT INTO {db}..STKHAR (STKHARSTKKOD, STKHARANADEPO, STKHARGCFLAG, STKHARMIKTAR) VALUES (@p1, @p0, 1, 100)", Depo, Ham)
+        For Each Kod In Op.Concat({Mamul, Yari, Ham})
+            Sorgu("INSERT INTO {db}..TURTROTA (URTROTAKOD, URTROTAACIKLAMA, URTROTADEPO) VALUES (@p0, @p1, @p2); INSERT INTO {db}..STKKART (STKKOD, STKCINSI, STKBIRIM) VALUES (@p0, @p1, 'ADET')", Kod, Kod & " Adı", Depo)
+        Next
+        Sorgu("INSERT INTO {db}..TURTRECKART (URTRECKOD, URTRECTIPI, URTRECCALFLAG, URTRECMAMKOD, URTRECMAMCINS, URTRECMAMBRM, URTRECMAMMIKTAR) VALUES (@p0, 2, 1, @p0, @p0, 'ADET', 1), (@p1, 1, 1, @p1, @p1, 'ADET', 1)", Yari, Mamul)
+        Sorgu("INSERT INTO {db}..TURTRECDETAY (URTRECKOD, URTRECKEY, URTRECPARENT, URTRECSATIRTIP, URTRECSTKKOD, URTRECSTKCINS, URTRECSTKBRM, URTRECMIKTAR, URTRECOPR, URTRECOPRSURE, URTRECSETUPSURE, URTRECISTASYON) VALUES
+               (@p0, 0, 0, 1, @p0, @p0, 'ADET', 1, @p3, '6;6', '0;0', @p5), (@p0, 0, 1, 1, @p2, @p2, 'ADET', 2, '', '', '', ''),
+               (@p1, 0, 0, 1, @p1, @p1, 'ADET', 1, @p4, '6', '0', @p6), (@p1, 0, 1, 2, @p0, @p0, 'ADET', 1, @p3, '6;6', '0;0', @p5)",
+              Yari, Mamul, Ham, Op(1) & ";" & Op(2), Op(0), Istasyon & ";" & Istasyon, Istasyon)
+        DiyalogdaYap(Of ObredexForms.FrmUrtFisTipList)(Sub(d)
+                                                          d.GridView1.FocusedRowHandle = Satir(d.GridView1, "URTGENFTNO", "1")
+                                                          d.btnSec.PerformClick()
+                                                      End Sub)
+        Dim frm = Ac(Of FrmUretimEmri)("Üretim Emri")
+        Calistir(Sub()
+                     frm.txtRecKod.Text = Mamul
+                     frm.txtRecKod.PerformKeyDown(Keys.Enter)
+                     frm.txtMiktar.EditValue = 5D
+                     frm.txtEvrakNo1.Text = Mamul
+                     frm.txtDepoSecim.EditValue = Depo
+                     frm.SimpleButton2.PerformClick()
+                     frm.btnHesapla.PerformClick()
+                     frm.btnGanttGetir.PerformClick()
+                     frm.btnKaydet.PerformClick()
+                     Assert.Equal("Kayıt İşlemi Başarıyla Tamamlandı ...", Mesajlar.Last)
+                 End Sub)
+        Cevapla(DialogResult.Yes)
+        Calistir(Sub()
+                     For i = 0 To frm.GridViewIsemri.DataRowCount - 1 : frm.GridViewIsemri.SelectRow(i) : Next
+                     frm.btnIsEmriYayinla.PerformClick()
+                     Assert.Equal("İş Emirleri Başarıyla Yayınlandı ...", Mesajlar.Last)
+                 End Sub)
+        Dim Takip = CStr(Sorgu("SELECT URTISHAROPRTAKIPNO FROM {db}..TURTISHAR WHERE URTISHARURTEMRID = @p0 AND URTISHAROPERASYON = @p1", CInt(Calistir(Function() frm.txtRefNo.Text)), Op(1)))
+
+        ' Açık İş Emri Listesi > Operasyon Kapat (kapama fiş tipi seçilir).
+        Dim Liste = Ac(Of FrmIsEmriHarList)("Açık İş Emri Listesi")
+        DiyalogdaYap(Of ObredexForms.FrmUrtFisTipList)(Sub(d) d.btnSec.PerformClick())
+        Dim Kapama = Calistir(Function()
+                                  Dim v = Liste.UserIsEmriHarList1.GridViewIsEmirleri
+                                  v.ClearSelection()
+                                  v.SelectRow(Satir(v, "URTISHAROPRTAKIPNO", Takip))
+                                  Liste.btnIsEmriKapama.PerformClick()
+                                  Liste.Close()
+                                  Return Application.OpenForms.OfType(Of FrmIsEmriKapama).Last
+                              End Function)
+        Cevapla(DialogResult.Yes)
+        Calistir(Sub()
+                     Dim g = Kapama.GridViewIsEmri
+                     g.FocusedRowHandle = 0
+                     g.SetRowCellValue(0, "URTISHARBASTAR", #12/01/2026 13:00#)
+                     g.SetRowCellValue(0, "URTISHARBITTAR", #12/01/2026 14:00#)
+                     g.SetRowCellValue(0, "URTISHAROPERATORKOD", "OPR1")
+                     g.SetRowCellValue(0, "URTISHARKAPMIKTAR", 5)
+                     Kapama.btnKaydet.PerformClick()
+                     Assert.True(Kapama.txtId.Text <> "0", String.Join(" | ", Mesajlar))
+                     Kapama.Close()
+                 End Sub)
+
+        Calistir(Sub()
+                     frm.XtraTabControl1.SelectedTabPage = frm.tabGerceklesenGantt
+                     frm.btnGerceklesenGanttYenile.PerformClick()
+                     Dim Satirlar = DirectCast(frm.GanttControlGerceklesen.DataSource, DataView).Cast(Of DataRowView).ToList
+                     Dim Kesim = Satirlar.Single(Function(r) r("SATIRTIPI").ToString = "OPERASYON" AndAlso r("STKKOD").ToString = Yari AndAlso r("GOREVADI").ToString = Op(1) & " Adı")
+                     Assert.Equal(#12/01/2026 13:00#, Kesim("GERCEKBASTAR"))
+                     Assert.Equal(#12/01/2026 14:00#, Kesim("GERCEKBITTAR"))
+                     Assert.DoesNotContain(Satirlar, Function(r) r("DURUMKOD").ToString = "PLAN_DISI")
+                     frm.Close()
+                 End Sub)
+    End Sub
+
 End Class
