@@ -577,16 +577,16 @@ VALUES (@TipNo,@Tar,@No,@No2,@Aciklama,@OzKod1,@OzKod2,@OzKod3,@KulKod,GETDATE()
                 ' Her bileşenin operasyonları kendi iş emri numarasıyla yayınlanır (sıra no'ları bileşen başına 10'dan başlar):
                 ' bileşenin daha önce yayınlanmış bir numarası varsa o, yoksa fişin numarası ve bileşenin listedeki sırası.
                 Dim Bilesen = Function(r As Integer) String.Join("|", {"RECKOD", "USTRECKOD", "STKKOD", "STKCINS", "STKBRM"}.Select(Function(a) Convert.ToString(GridViewIsemri.GetRowCellValue(r, "URTISHAR" & a)).Trim.ToUpperInvariant))
-                Dim TumSatirlar = Enumerable.Range(0, GridViewIsemri.DataRowCount).ToList
-                Dim Bilesenler = TumSatirlar.Select(Bilesen).Distinct.ToList
+                Dim Anahtarlar = Enumerable.Range(0, GridViewIsemri.DataRowCount).Select(Bilesen).ToList
+                Dim Bilesenler = Anahtarlar.Distinct.ToList
                 For Each i In Satirlar
                     Dim Deger = Function(alan As String) GridViewIsemri.GetRowCellValue(i, alan)
                     Dim OprId As Integer = CInt(Deger("URTISHAROPRID"))
                     Dim TakipNo As String = Deger("URTISHARTAKIPNO").ToString.Trim
                     If TakipNo = "" Then TakipNo = UretimEmriRefNo & "-" & OprId
                     Dim OprIsEmriNo As String = Deger("URTISHARISEMRNO").ToString.Trim
-                    If OprIsEmriNo = "" Then OprIsEmriNo = If(TumSatirlar.Where(Function(r) Bilesen(r) = Bilesen(i)).Select(Function(r) Convert.ToString(GridViewIsemri.GetRowCellValue(r, "URTISHARISEMRNO")).Trim).FirstOrDefault(Function(no) no <> ""),
-                                                              IsEmriNo & "-" & (Bilesenler.IndexOf(Bilesen(i)) + 1))
+                    If OprIsEmriNo = "" Then OprIsEmriNo = If(Enumerable.Range(0, Anahtarlar.Count).Where(Function(r) Anahtarlar(r) = Anahtarlar(i)).Select(Function(r) Convert.ToString(GridViewIsemri.GetRowCellValue(r, "URTISHARISEMRNO")).Trim).FirstOrDefault(Function(no) no <> ""),
+                                                              IsEmriNo & "-" & (Bilesenler.IndexOf(Anahtarlar(i)) + 1))
                     komut.Parameters.Clear()
                     komut.Parameters.AddWithValue("@FisId", IsEmriId)
                     komut.Parameters.AddWithValue("@OprId", OprId)
