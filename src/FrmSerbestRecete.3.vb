@@ -347,8 +347,9 @@ AND STKHARREFNO<>@RefNo"
                     Dim RecHarBoy As String = SRF.StringToDecimal(If(IsDBNull(node.Item("URTSRECHARBOY")), "", node.Item("URTSRECHARBOY")))
                     Dim RecHarKalınlık As String = SRF.StringToDecimal(If(IsDBNull(node.Item("URTSRECHARKALINLIK")), "", node.Item("URTSRECHARKALINLIK")))
 
-                    Dim RecHarKey As Integer = SRF.StringToInteger(If(IsDBNull(node.Item("URTSRECKEY")), "", node.Item("URTSRECKEY")))
-                    Dim RecHarParent As Integer = SRF.StringToInteger(If(IsDBNull(node.Item("URTSRECPARENT")), "", node.Item("URTSRECPARENT")))
+                    ' Anahtarlar "0", "0.1" gibi metindir (sütunlar da metin): sayıya çevrilmeden yazılır, yoksa tr-TR'de nokta binlik ayırıcı sayılıp "0.1" 1 olur.
+                    Dim RecHarKey As String = If(IsDBNull(node.Item("URTSRECKEY")), "", node.Item("URTSRECKEY"))
+                    Dim RecHarParent As String = If(IsDBNull(node.Item("URTSRECPARENT")), "", node.Item("URTSRECPARENT"))
 
                     cmd.Parameters.Clear()
                     cmd.CommandText = "

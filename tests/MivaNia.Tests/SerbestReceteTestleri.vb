@@ -173,6 +173,48 @@ Public Class SerbestReceteTestleri
     End Sub
 
     <Fact>
+    Public Sub Serbest_IkiReceteliFisListedenAcilipKaydedilinceAyniMalzemeleriCikarir()
+        Dim K = ReceteKur()
+        Dim frm = SerbestAc(K(2), 1)
+        Dim Cikan = Function(fis As Integer) String.Join(",", K.Select(Function(k1) CInt(Sorgu("SELECT ISNULL(SUM(STKHARMIKTAR), 0) FROM {db}..STKHAR WHERE STKHARREFNO = @p0 AND STKHARSTKKOD = @p1", fis, k1))))
+        DiyalogdaYap(Of ObredexSatinAlmaForms.FrmSerbestEksikBakiye)(Sub(d) d.btnDevam.PerformClick())
+        Cevapla(DialogResult.Yes)
+        Calistir(Sub()
+                     frm.GridView3.FocusedRowHandle = 1
+                     frm.GridView3.SetFocusedRowCellValue("URTSRECKOD", K(1))
+                     frm.GridView3.SetFocusedRowCellValue("URTSRECMIKTAR", 1)
+                     frm.BarButtonItem13.PerformClick()
+                     frm.txtMamDepo.EditValue = "MERKEZ"
+                     frm.txtCikisDepo.EditValue = "MERKEZ"
+                     frm.txtMamFisTip.EditValue = 1
+                     frm.txtcikisFisTip.EditValue = 2
+                     frm.BarButtonItem2.PerformClick()
+                 End Sub)
+        Dim Id = CInt(frm.txtId.Text)
+        Dim Once = Cikan(CInt(frm.txtStkCikId.Text))
+        Assert.Equal("3,2,0,8", Once)
+        Dim Liste = Ac(Of FrmListSerbestRecete)("Serbest Reçete Listesi")
+        DiyalogdaYap(Of ObredexSatinAlmaForms.FrmSerbestEksikBakiye)(Sub(d) d.btnDevam.PerformClick())
+        Cevapla(DialogResult.Yes)
+        Dim Acilan = Calistir(Function()
+                                  Liste.BarButtonItem1.PerformClick()
+                                  Liste.GridSRecFis.FocusedRowHandle = Satir(Liste.GridSRecFis, "URTSRECFISID", Id.ToString)
+                                  Liste.GridControl1.PerformDoubleClick()
+                                  Dim f = Application.OpenForms.OfType(Of FrmSerbestRecete).Last
+                                  Assert.Equal({K(2), K(1)}, f.treelistSerbestRecete.Nodes.Select(Function(n) n("URTSRECHARSTKKOD").ToString))
+                                  f.BarButtonItem2.PerformClick()
+                                  Return f
+                              End Function)
+        Assert.Equal(Once, Cikan(CInt(Calistir(Function() Acilan.txtStkCikId.Text))))
+        Assert.Equal(1L, CLng(Sorgu("SELECT COUNT(*) FROM {db}..TURTSRECHAR WHERE URTSRECHARFISID = @p0 AND URTSRECKEY = '1' AND URTSRECPARENT = '1.1' AND URTSRECHARSTKKOD = @p1", Id, K(0))))
+        Calistir(Sub()
+                     For Each f As Form In {Acilan, Liste, frm}
+                         f.Close()
+                     Next
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Serbest_SilmeStokFisleriniDeSiler()
         Dim K = ReceteKur()
         Dim frm = SerbestAc(K(1), 1)
