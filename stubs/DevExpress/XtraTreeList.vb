@@ -190,6 +190,9 @@ Namespace DevExpress.XtraTreeList
                                                If Not Duzenlenebilir OrElse Not col.OptionsColumn.AllowEdit OrElse col.OptionsColumn.ReadOnly Then e.Cancel = True
                                            End Sub
             AddHandler Grid.RowPostPaint, AddressOf SatirBasligi
+            AddHandler Grid.ColumnWidthChanged, Sub(s, e)
+                                                    If Not _syncing AndAlso Grid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None Then DirectCast(e.Column.Tag, TreeListColumn).GenislikAyarla(e.Column.Width)
+                                                End Sub
             AddHandler Grid.DataError, Sub(s, e) e.ThrowException = False
             AddHandler Grid.KeyDown, Sub(s, e) OnKeyDown(e)
             AddHandler Grid.EditingControlShowing, Sub(s, e)
@@ -465,6 +468,28 @@ Namespace DevExpress.XtraTreeList
             For Each c As DataGridViewColumn In Grid.Columns
                 DirectCast(c.Tag, TreeListColumn).GenislikAyarla(c.Width)
             Next
+        End Sub
+
+        ''' <summary>Writes each column's name, field, visibility, position and width to an XML file, as the grid does.</summary>
+        Public Sub SaveLayoutToXml(xmlFile As String)
+            Dim layout As New Xml.Linq.XElement("TreeListLayout",
+                Columns.Select(Function(c) New Xml.Linq.XElement("Column", New Xml.Linq.XAttribute("Name", If(c.Name, "")), New Xml.Linq.XAttribute("FieldName", c.FieldName),
+                                                                  New Xml.Linq.XAttribute("Visible", c.Visible), New Xml.Linq.XAttribute("VisibleIndex", c.VisibleIndex), New Xml.Linq.XAttribute("Width", c.Width))))
+            layout.Save(xmlFile)
+        End Sub
+
+        ''' <summary>Reads a file written by SaveLayoutToXml back onto the columns (matched by name, else field).</summary>
+        Public Sub RestoreLayoutFromXml(xmlFile As String)
+            Dim layout = Xml.Linq.XElement.Load(xmlFile)
+            BeginUpdate()
+            For Each x In layout.Elements("Column")
+                Dim name = CStr(x.Attribute("Name"))
+                Dim col = If(Columns.FirstOrDefault(Function(c) c.Name <> "" AndAlso c.Name = name), Columns.ColumnByFieldName(CStr(x.Attribute("FieldName"))))
+                If col Is Nothing Then Continue For
+                col.Width = CInt(x.Attribute("Width"))
+                col.VisibleIndex = If(CBool(x.Attribute("Visible")), CInt(x.Attribute("VisibleIndex")), -1)
+            Next
+            EndUpdate()
         End Sub
 
         ''' <summary>There is no filter row or find panel here, so there is no filter to clear.</summary>
