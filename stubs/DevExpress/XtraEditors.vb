@@ -1194,9 +1194,13 @@ Namespace DevExpress.XtraEditors
         End Function
 
         Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon, defaultButton As MessageBoxDefaultButton) As DialogResult
-            Using box As New XtraMessageBoxForm(text, caption, buttons, defaultButton)
-                Return box.ShowDialog(owner)
-            End Using
+            ' The box is disposed only once ShowDialog has returned: Mono's message loop has then let go of it. When an
+            ' exception ends the loop early, Mono keeps the box as its loop's form (a later drop-down takes its Handle as
+            ' owner), so it is left undisposed then; disposing it in a Using broke every drop-down after it.
+            Dim box As New XtraMessageBoxForm(text, caption, buttons, defaultButton)
+            Dim result = box.ShowDialog(owner)
+            box.Dispose()
+            Return result
         End Function
     End Class
 
