@@ -54,7 +54,7 @@ Partial Public Class FrmUretimEmri
             For Each Alan In {"ID", "PARENTID"}
                 Agac.Columns.Add(Alan, GetType(Integer))
             Next
-            For Each Alan In {"URTEMRHAROGENO", "URTRECSTKKOD", "URTRECSTKCINS", "URTRECSTKBRM", "URTRECOPR", "URTRECACIKLAMA", "URTRECKALITE", "URTRECSTKGRUP", "URTEMRHARUSTKOD", "URTRECISTASYON", "URTRECOPRSURE", "URTRECSETUPSURE"}
+            For Each Alan In {"URTEMRHAROGENO", "URTRECKOD", "URTRECSTKKOD", "URTRECSTKCINS", "URTRECSTKBRM", "URTRECOPR", "URTRECACIKLAMA", "URTRECKALITE", "URTRECSTKGRUP", "URTEMRHARUSTKOD", "URTRECISTASYON", "URTRECOPRSURE", "URTRECSETUPSURE"}
                 Agac.Columns.Add(Alan, GetType(String))
             Next
             Agac.Columns.Add("URTRECSATIRTIP", GetType(Integer))
@@ -105,7 +105,7 @@ Partial Public Class FrmUretimEmri
                 n("ID") = Agac.Rows.Count + 1
                 n("PARENTID") = If(Ust Is Nothing, 0, Ust("ID"))
                 n("URTEMRHAROGENO") = r("ID").ToString
-                For Each Alan In {"URTRECSTKKOD", "URTRECSTKCINS", "URTRECSTKBRM", "URTRECOPR", "URTRECACIKLAMA", "URTRECKALITE", "URTRECSTKGRUP", "URTRECISTASYON", "URTRECOPRSURE", "URTRECSETUPSURE", "URTRECSATIRTIP", "URTRECMIKTAR2", "URTRECMIKTAR3", "URTRECEN", "URTRECBOY", "URTRECKALINLIK"}
+                For Each Alan In {"URTRECKOD", "URTRECSTKKOD", "URTRECSTKCINS", "URTRECSTKBRM", "URTRECOPR", "URTRECACIKLAMA", "URTRECKALITE", "URTRECSTKGRUP", "URTRECISTASYON", "URTRECOPRSURE", "URTRECSETUPSURE", "URTRECSATIRTIP", "URTRECMIKTAR2", "URTRECMIKTAR3", "URTRECEN", "URTRECBOY", "URTRECKALINLIK"}
                     n(Alan) = If(IsDBNull(r(Alan)) AndAlso Agac.Columns(Alan).DataType Is GetType(Decimal), 0D, r(Alan))
                 Next
                 n("URTEMRHARUSTKOD") = r("USTRECKOD").ToString.Trim
@@ -163,12 +163,14 @@ Partial Public Class FrmUretimEmri
                 Dim Oprlar = n("URTRECOPR").ToString.Split(";"c).Select(Function(o) o.Trim).Where(Function(o) o <> "").ToArray
                 If (Uretilen OrElse Tip = 2) AndAlso Gerek - Karsila > 0 Then
                     Dim Ist = n("URTRECISTASYON").ToString.Split(";"c), Sure = n("URTRECOPRSURE").ToString.Split(";"c), Setup = n("URTRECSETUPSURE").ToString.Split(";"c)
+                    ' Mamulün operasyonları emrin reçetesini, alt reçeteler kendi reçetelerini (stok kodlarını) taşır.
+                    Dim RecKod As String = If(Uretilen, txtRecKod.Text.Trim, Stk)
                     For i = 0 To Oprlar.Length - 1
-                        Opr.Rows.Add(0, 0, 0, Stk, n("URTEMRHARUSTKOD"), "", "", Stk, n("URTRECSTKCINS"), n("URTRECSTKBRM"), Oprlar(i),
+                        Opr.Rows.Add(0, 0, 0, RecKod, n("URTEMRHARUSTKOD"), "", "", Stk, n("URTRECSTKCINS"), n("URTRECSTKBRM"), Oprlar(i),
                                      If(i < Oprlar.Length - 1, Oprlar(i + 1), ""), txtMamDepo.Text.Trim,
                                      If(i < Sure.Length, Sure(i).Trim, ""), If(i < Setup.Length, Setup(i).Trim, ""), If(i < Ist.Length, Ist(i).Trim, ""), "",
                                      Gerek - Karsila, BasTar, BasTar)
-                        Isler.Add(New MdlIsEmri With {.URTISHARRECKOD = Stk, .URTISHARUSTRECKOD = n("URTEMRHARUSTKOD"), .URTISHARSTKKOD = Stk,
+                        Isler.Add(New MdlIsEmri With {.URTISHARRECKOD = RecKod, .URTISHARUSTRECKOD = n("URTEMRHARUSTKOD"), .URTISHARSTKKOD = Stk,
                                   .URTISHARSTKCINS = n("URTRECSTKCINS").ToString, .URTISHARSTKBRM = n("URTRECSTKBRM").ToString})
                     Next
                 End If

@@ -171,9 +171,70 @@ Public Class UretimEmriTestleri
                      mrp.GridView3.SelectRow(Satir(mrp.GridView3, "URTEMRID", Id))
                      mrp.SimpleButton1.PerformClick()
                      Dim v = mrp.GridView1
-                     Assert.Equal(3, v.DataRowCount)
+                     ' OP2 yarı mamulün son operasyonudur, satırının altında operasyon yoktur: listelenmez.
+                     Assert.Equal(2, v.DataRowCount)
                      Assert.Equal(3D, CDec(v.GetRowCellValue(Satir(v, "URTOPRID", Op1), "ISKALMIKTAR")))
                      Assert.Equal(5D, CDec(v.GetRowCellValue(Satir(v, "URTOPRKOD", "OP3"), "ISKALMIKTAR")))
+                     mrp.Close()
+                 End Sub)
+    End Sub
+
+    ''' <summary>Hesaplanan ağaçta satınalınan malzeme (Vida), teorik Gantt'ta stok rezervindeki temin süresiyle satınalma satırıdır.</summary>
+    <Fact>
+    Public Sub Gantt_SatinalinanMalzemeTeminSuresiyleSatinalmaSatiridir()
+        Dim K = EmirKur()
+        Sorgu("INSERT INTO {db}..STKREZERV (STKREZSTKKOD, STKREZGIRSIPTEMGUN) VALUES (@p0, 3)", K(3))
+        Dim frm = EmriAc()
+        Hesapla(frm, K)
+        Calistir(Sub()
+                     frm.btnGanttGetir.PerformClick()
+                     Dim Vida = DirectCast(frm.GanttControl1.DataSource, DataView).Cast(Of DataRowView).Single(Function(r) r("GOREVADI").ToString.StartsWith("Vida"))
+                     Assert.Equal("SATINALMA", Vida("DURUM"))
+                     Assert.Equal("Vida (Satınalma: 3 Gün)", Vida("GOREVADI"))
+                     Assert.Equal("Temin", Vida("KAYNAK"))
+                     Assert.Equal(3 * 24 * 60, CDbl(Vida("SURE")))
+                     Assert.Equal(CDate(Vida("BASTAR")).AddDays(3), CDate(Vida("BITTAR")))
+                 End Sub)
+        Cevapla(DialogResult.Yes)
+        Calistir(Sub() frm.Close())
+    End Sub
+
+    ''' <summary>
+    ''' Mamulün iki operasyonu (OP3;OP4), yarı mamulün iki operasyonu (OP1;OP2): iş emri kanalına gönderilen operasyonlar
+    ''' İş Emri MRP'de sonraki operasyonu ya da satırının altında aynı reçete ve koddan operasyonu olanlar olarak listelenir.
+    ''' </summary>
+    <Fact>
+    Public Sub IsEmriMrp_OperasyonlarBilesenSatirlarininNumaralariylaSecilir()
+        Dim K = EmirKur()
+        Sorgu("UPDATE {db}..TURTRECDETAY SET URTRECOPR = 'OP3;OP4' WHERE URTRECKOD = @p0 AND URTRECSTKKOD = @p0", K(2))
+        Dim frm = EmriAc()
+        Hesapla(frm, K)
+        Calistir(Sub() frm.btnKaydet.PerformClick())
+        Dim Id = Calistir(Function() frm.txtRefNo.Text)
+        Calistir(Sub() frm.Close())
+        Dim opr = Ac(Of FrmUretimEmriOperasyon)("Üretim Emri Operasyon Listesi")
+        Cevapla(DialogResult.Yes)
+        Calistir(Sub()
+                     Dim v = opr.GridView1
+                     For i = 0 To v.DataRowCount - 1
+                         If v.GetRowCellValue(i, "URTOPREMRID").ToString = Id Then v.SelectRow(i)
+                     Next
+                     opr.btnIsEmri.PerformClick()
+                     opr.Close()
+                 End Sub)
+        Dim mrp = Ac(Of FrmOnIsEmri)("İş Emri MRP")
+        Calistir(Sub()
+                     mrp.GridView3.SelectRow(Satir(mrp.GridView3, "URTEMRID", Id))
+                     mrp.SimpleButton1.PerformClick()
+                     Dim v = mrp.GridView1
+                     Dim Kodlar = Function() String.Join(",", Enumerable.Range(0, mrp.GridView2.DataRowCount).Select(Function(i) mrp.GridView2.GetRowCellValue(i, "URTOPRKOD")))
+                     Assert.Equal("OP1,OP3,OP4", String.Join(",", Enumerable.Range(0, v.DataRowCount).Select(Function(i) v.GetRowCellValue(i, "URTOPRKOD")).OrderBy(Function(o) o)))
+                     ' Mamulün satırı kökte 0 numaralı, üst numarası 0'dır: kendi operasyonları satırının altında sayılır.
+                     v.FocusedRowHandle = Satir(v, "URTOPRKOD", "OP4")
+                     Assert.Equal("OP4", Kodlar())
+                     ' Yarı mamulün satırının altında operasyon yoktur.
+                     v.FocusedRowHandle = Satir(v, "URTOPRKOD", "OP1")
+                     Assert.Equal("", Kodlar())
                      mrp.Close()
                  End Sub)
     End Sub
