@@ -108,6 +108,15 @@ Public Class SerbestReceteTestleri
         Return frm
     End Function
 
+    ''' <summary>Mamul ve çıkış deposunu (MERKEZ), giriş ve çıkış fiş tiplerini seçip Kaydet'e basar (ekranın iş parçacığında).</summary>
+    Private Sub DepolariSecKaydet(frm As FrmSerbestRecete)
+        frm.txtMamDepo.EditValue = "MERKEZ"
+        frm.txtCikisDepo.EditValue = "MERKEZ"
+        frm.txtMamFisTip.EditValue = 1
+        frm.txtcikisFisTip.EditValue = 2
+        frm.BarButtonItem2.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub Serbest_HesaplanirKaydedilirListedenAcilirSilinir()
         Dim K = ReceteKur()
@@ -126,11 +135,7 @@ Public Class SerbestReceteTestleri
                      Assert.Equal(K(2), Kok("URTSRECHARSTKKOD"))
                      Assert.Equal(16D, CDec(Kok.Nodes.Single(Function(n) n("URTSRECHARSTKKOD").ToString = K(3))("URTSRECHARMIKTAR")))
                      Assert.Equal(4D, CDec(Kok.Nodes.Single(Function(n) n("URTSRECHARSTKKOD").ToString = K(1))("URTSRECHARMIKTAR")))
-                     frm.txtMamDepo.EditValue = "MERKEZ"
-                     frm.txtCikisDepo.EditValue = "MERKEZ"
-                     frm.txtMamFisTip.EditValue = 1
-                     frm.txtcikisFisTip.EditValue = 2
-                     frm.BarButtonItem2.PerformClick()
+                     DepolariSecKaydet(frm)
                  End Sub)
         Assert.Equal(2, Eksik)
         Dim Id = CInt(frm.txtId.Text)
@@ -184,11 +189,7 @@ Public Class SerbestReceteTestleri
                      frm.GridView3.SetFocusedRowCellValue("URTSRECKOD", K(1))
                      frm.GridView3.SetFocusedRowCellValue("URTSRECMIKTAR", 1)
                      frm.BarButtonItem13.PerformClick()
-                     frm.txtMamDepo.EditValue = "MERKEZ"
-                     frm.txtCikisDepo.EditValue = "MERKEZ"
-                     frm.txtMamFisTip.EditValue = 1
-                     frm.txtcikisFisTip.EditValue = 2
-                     frm.BarButtonItem2.PerformClick()
+                     DepolariSecKaydet(frm)
                  End Sub)
         Dim Id = CInt(frm.txtId.Text)
         Dim Once = Cikan(CInt(frm.txtStkCikId.Text))
@@ -222,11 +223,7 @@ Public Class SerbestReceteTestleri
         Cevapla(DialogResult.Yes)
         Calistir(Sub()
                      frm.BarButtonItem13.PerformClick()
-                     frm.txtMamDepo.EditValue = "MERKEZ"
-                     frm.txtCikisDepo.EditValue = "MERKEZ"
-                     frm.txtMamFisTip.EditValue = 1
-                     frm.txtcikisFisTip.EditValue = 2
-                     frm.BarButtonItem2.PerformClick()
+                     DepolariSecKaydet(frm)
                  End Sub)
         Dim Fisler = Calistir(Function() {CInt(frm.txtStkGirId.Text), CInt(frm.txtStkCikId.Text)})
         Cevapla(DialogResult.Yes)
