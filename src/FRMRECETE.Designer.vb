@@ -1315,7 +1315,7 @@ Partial Class FrmRecete
         Me.colURTRECSETUPSURE.Caption = "Hazırlık Süresi (Dk.)"
         Me.colURTRECSETUPSURE.FieldName = "URTRECSETUPSURE"
         Me.colURTRECSETUPSURE.Name = "colURTRECSETUPSURE"
-        Me.colURTRECSETUPSURE.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "URTROTASETUPSURE", "{0:n2}")})
+        Me.colURTRECSETUPSURE.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "URTRECSETUPSURE", "{0:n2}")})
         Me.colURTRECSETUPSURE.Visible = True
         Me.colURTRECSETUPSURE.VisibleIndex = 3
         Me.colURTRECSETUPSURE.Width = 67
