@@ -76,7 +76,7 @@ Partial Public Class FrmIsEmri
                 r = cmd.ExecuteReader()
                 If r.Read() Then
                     ' These conversions rely on late binding from string. An empty or non-numeric
-                    ' value throws, and the empty Catch then ends the whole loop.
+                    ' value throws, and the Catch then ends the whole loop.
                     Dim URTOPREMRID As Int32 = r("URTOPREMRID").ToString.Trim
                     Dim URTOPREMRHARID As Int32 = r("URTOPREMRHARID").ToString.Trim
                     Dim URTOPRID As Int32 = r("URTOPRID").ToString.Trim
@@ -103,6 +103,8 @@ Partial Public Class FrmIsEmri
             Next
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
     Dim Bekle As Boolean = False
@@ -168,11 +170,11 @@ Partial Public Class FrmIsEmri
             txtTarih.Focus()
 
             GridControl1.DataSource = ""
-            List.Clear()
+            If List IsNot Nothing Then List.Clear()
             Bekle = False
             GridDegisim = False
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
     Sub Yeni(ByVal IsEmri As List(Of ModelUretimGrup.TURTISHAR), ByVal FisTipNo As Integer)
@@ -203,6 +205,8 @@ Partial Public Class FrmIsEmri
             Dim DtArtik As New SqlClient.SqlDataAdapter()
             DtArtik.SelectCommand = cmd
             Dim Sayi As Integer = 0
+            DtHareket.Rows.Clear()
+            DtBilesen.Clear()
             For Each Fis In IsEmri
                 Dim Yeni As DataRow = DtHareket.NewRow
                 Yeni.Item("URTISHAROPERASYON") = Fis.URTISHAROPERASYON
@@ -251,6 +255,7 @@ and URTOPREMRID=@EmrId"
             ' A DataTable can belong to only one DataSet. Tables.Add throws if DtHareket already
             ' belongs to one, and Tables("Fis") finds it again by the name given when the field
             ' was created.
+            If DtHareket.DataSet IsNot Nothing Then DtHareket.DataSet.Tables.Remove(DtHareket)
             Ds.Tables.Add(DtHareket)
             GridControl1.DataSource = Ds.Tables("Fis")
             GridControl3.DataSource = DtBilesen
@@ -304,12 +309,12 @@ WHERE TURTISHAR.URTISHARFISID=TURTISFIS.URTISID AND URTISHARFISID=@FisId ORDER B
                 DtKIRIS.Fill(DtHareket)
                 GridControl1.DataSource = DtHareket
                 For RowHandle As Integer = 0 To GridView1.DataRowCount - 1
-                    ' Dates stored as the year-1900 default are shown as empty cells. A cell value
-                    ' that converts to an empty string makes CDate throw.
-                    If CDate(GridView1.GetRowCellValue(RowHandle, "URTISHARBASTAR").ToString).Year = 1900 Then
+                    ' Dates stored as the year-1900 default are shown as empty cells. Cells that do
+                    ' not hold a date are left as they are.
+                    If IsDate(GridView1.GetRowCellValue(RowHandle, "URTISHARBASTAR")) AndAlso CDate(GridView1.GetRowCellValue(RowHandle, "URTISHARBASTAR").ToString).Year = 1900 Then
                         GridView1.SetRowCellValue(RowHandle, "URTISHARBASTAR", Nothing)
                     End If
-                    If CDate(GridView1.GetRowCellValue(RowHandle, "URTISHARBITTAR").ToString).Year = 1900 Then
+                    If IsDate(GridView1.GetRowCellValue(RowHandle, "URTISHARBITTAR")) AndAlso CDate(GridView1.GetRowCellValue(RowHandle, "URTISHARBITTAR").ToString).Year = 1900 Then
                         GridView1.SetRowCellValue(RowHandle, "URTISHARBITTAR", Nothing)
                     End If
                 Next
