@@ -16,6 +16,9 @@ Partial Public Class FrmIsEmri
                 btnUretimEmirFisi.Enabled = True
 
                 ' Clearing first keeps only one preview control in the panel.
+                While DockPanel1_Container.Controls.Count > 0
+                    DockPanel1_Container.Controls(0).Dispose()
+                End While
                 DockPanel1_Container.Controls.Clear()
                 ' The drawing file is named after the row's stock code.
                 Dim view = New ObredexPreview.userObredexPreviewPdf("C:\PDMView\TFONPDM\PDF\" + GridView1.GetFocusedRowCellValue("URTISHARSTKKOD").ToString + ".pdf")
@@ -143,6 +146,8 @@ Partial Public Class FrmIsEmri
 
         Catch ex As Exception
 
+        Finally
+            YanBekle = False
         End Try
     End Sub
 
@@ -164,7 +169,8 @@ Partial Public Class FrmIsEmri
 
             Dim frm As New FrmDetayStk(GridView1.GetFocusedRowCellValue("URTISHARSTKKOD").ToString.Trim)
             frm.Show()
-        Catch
+        Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 
