@@ -147,7 +147,7 @@ Public Class FrmIsEmriHarList
             ObredexCommon.Obredex.Editors.HaneBoy.Column(colOPERASYONDEPOBAKIYE, ObredexCommon.Islemler.HaneBoy.Miktar)
             ObredexCommon.Obredex.Editors.HaneBoy.Column(colOPERASYONDEPOBAKIYEMRP, ObredexCommon.Islemler.HaneBoy.Miktar)
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -268,7 +268,7 @@ Public Class FrmIsEmriHarList
                         ' An empty or "0" reference counts as unset. Once the first row sets it,
                         ' any row with a different URTEMRID stops the action, e.g. rows from
                         ' orders 12 and 15 cannot share one fis.
-                        If Frm.txtUrtEmrRefNo.Text <> "" And Frm.txtUrtEmrRefNo.Text <> "0" And Not CDbl(Frm.txtUrtEmrRefNo.Text) = CDbl(URTEMRID) Then
+                        If Frm.txtUrtEmrRefNo.Text <> "" AndAlso Frm.txtUrtEmrRefNo.Text <> "0" AndAlso Not CDbl(Frm.txtUrtEmrRefNo.Text) = CDbl(URTEMRID) Then
                             Msg.Mesaj("Farklı Üretim Emirlerine Ait Operasyonları Tek Fişte Kapatılamaz ...", True)
                             UserIsEmriHarList1.GridViewIsEmirleri.FocusedRowHandle = selectedRowHandle
                             Exit Sub
@@ -736,7 +736,8 @@ Public Class FrmIsEmriHarList
             End If
 
         Catch ex As Exception
-
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
 
 
@@ -829,7 +830,8 @@ WHERE SIPHARAKFLAG='" & ObredexCommon.Obredex.Enums.Satinalma.Fark1Tip.Acik & "'
             ' Runs whether or not the user confirmed.
             UserIsEmriHarList1.IsEmriListesi(AkFlag)
         Catch ex As Exception
-
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -873,6 +875,8 @@ WHERE SIPHARAKFLAG='" & ObredexCommon.Obredex.Enums.Satinalma.Fark1Tip.Acik & "'
                 If URTDURUM = userIsEmriHarList.IsEmriDurum.OperasyonTamamlandi Then 'Tamamlandı
                     Msg.Hata("Tamamlanmış Bir Operasyon İçin Satınalma Talebi Oluşturulamaz ...")
                     UserIsEmriHarList1.GridViewIsEmirleri.FocusedRowHandle = selectedRowHandle
+                    tra.Rollback()
+                    If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Exit Sub
                 ElseIf URTDURUM = userIsEmriHarList.IsEmriDurum.OncekiOperasyonlarda Then
                     Msg.Mesaj("" & URTISHAROPRTAKIPNO & " Numaralı Operasyon, Operasyona Alınamaz Durumunda ...", True)
@@ -976,6 +980,11 @@ WHERE SIPHARAKFLAG='" & ObredexCommon.Obredex.Enums.Satinalma.Fark1Tip.Acik & "'
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
         Catch ex As Exception
+            Try
+                tra.Rollback()
+            Catch
+            End Try
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
 
@@ -1103,6 +1112,7 @@ WHERE SIPHARAKFLAG='" & ObredexCommon.Obredex.Enums.Satinalma.Fark1Tip.Acik & "'
                     If String.IsNullOrWhiteSpace(iptalNedeni) Then
                         ' A blank reason aborts before any row is touched.
                         Msg.Hata("İptal nedeni boş bırakılamaz!")
+                        frm.Dispose()
                         Exit Sub
                     End If
 
@@ -1182,6 +1192,8 @@ WHERE SIPHARAKFLAG='" & ObredexCommon.Obredex.Enums.Satinalma.Fark1Tip.Acik & "'
                     Next
                     ' Dispose
                     frm.Dispose()
+                Else
+                    frm.Dispose()
                 End If
 
                 If Baglan.State = 1 Then Baglan.Close()
@@ -1189,6 +1201,8 @@ WHERE SIPHARAKFLAG='" & ObredexCommon.Obredex.Enums.Satinalma.Fark1Tip.Acik & "'
             End If
 
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -1228,7 +1242,7 @@ WHERE SIPHARAKFLAG='" & ObredexCommon.Obredex.Enums.Satinalma.Fark1Tip.Acik & "'
                 URTISHARSTKBRM = UserIsEmriHarList1.GridViewIsEmirleri.GetRowCellValue(selectedRowHandle, "URTISHARSTKBRM")
                 URTISHAROPRTAKIPNO = UserIsEmriHarList1.GridViewIsEmirleri.GetRowCellValue(selectedRowHandle, "URTISHAROPRTAKIPNO")
                 URTISHARISEMRNO = UserIsEmriHarList1.GridViewIsEmirleri.GetRowCellValue(selectedRowHandle, "URTISHARISEMRNO")
-                URTISHARUSTRECKOD = UserIsEmriHarList1.GridViewIsEmirleri.GetFocusedRowCellValue("URTISHARUSTRECKOD")
+                URTISHARUSTRECKOD = UserIsEmriHarList1.GridViewIsEmirleri.GetRowCellValue(selectedRowHandle, "URTISHARUSTRECKOD")
                 URTISHAROPERASYON = UserIsEmriHarList1.GridViewIsEmirleri.GetRowCellValue(selectedRowHandle, "URTISHAROPERASYON")
                 URTISHARSONRAKIOPR = UserIsEmriHarList1.GridViewIsEmirleri.GetRowCellValue(selectedRowHandle, "URTISHARSONRAKIOPR")
                 URTISHARDEPOKOD = UserIsEmriHarList1.GridViewIsEmirleri.GetRowCellValue(selectedRowHandle, "URTISHARDEPOKOD")
