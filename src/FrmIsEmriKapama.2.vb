@@ -163,7 +163,7 @@ Partial Public Class FrmIsEmriKapama
             GridControl3.DataSource = dtArizalar
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
