@@ -256,7 +256,7 @@ Partial Public Class FrmIsEmriKapama
                     End If
                     ' In correction mode, earlier postings for this operation are reverted within
                     ' the same transaction. If the save fails, the reversal is undone too.
-                    If Duzeltme = True Then clsUrt.OperasyonGeriAl(FisIdSatir, CInt(GridUrtEmrId), CStr(GridBasTar), CStr(GridBitTar), Duzeltme)
+                    If Duzeltme = True AndAlso GridUrtEmrId <> "" Then clsUrt.OperasyonGeriAl(FisIdSatir, CInt(GridUrtEmrId), CStr(GridBasTar), CStr(GridBitTar), Duzeltme)
                 Next
                 ' One header holds all collected lines. URTISNO is left empty, and the number that
                 ' is assigned comes back in the result list.
@@ -298,6 +298,9 @@ Partial Public Class FrmIsEmriKapama
                 Catch ex2 As Exception
                 End Try
                 Msg.Hata(ex)
+            Finally
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
+                cmd.Dispose()
             End Try
             ' This closes the connection after both success and a handled failure.
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
