@@ -42,10 +42,10 @@ Partial Public Class FrmIsEmriKapama
             txtOzkod3.Text = ""
             txtEvrakNo.Text = ""
             txtEvrakNo2.Text = ""
-            ' A new document starts with id, order ref no and document type at "0".
+            ' A new document starts with id and order ref no at "0", and the passed document type.
             txtId.Text = "0"
             txtUrtEmrRefNo.Text = "0"
-            txtFisTipNo.Text = "0"
+            txtFisTipNo.Text = fistipno.ToString
 
             ' The range 0 To 50 is inclusive, so 51 blank rows are added for entry.
             For i As Integer = 0 To 50
@@ -133,6 +133,9 @@ Partial Public Class FrmIsEmriKapama
                 YanTopla(e)
             End If
         Catch ex As Exception
+            yanbekle = False
+            Baglan.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -201,6 +204,7 @@ Partial Public Class FrmIsEmriKapama
             Dim dTarih As DateTime = baslangic.Date + mesaiBas
             yanbekle = True
             GridViewIsEmri.SetRowCellValue(e.RowHandle, "URTISHARBASTAR", dTarih)
+            baslangic = dTarih
             yanbekle = False
             Msg.Mesaj("Başlangıç Tarihinde Saat Bölümü Mesai Saatleri Dışında Olduğu İçin Mesai Saati Başlangıcı Olarak Düzenlendi ...", False)
         End If
@@ -209,6 +213,7 @@ Partial Public Class FrmIsEmriKapama
             Dim dTarih As DateTime = bitis.Date + mesaiBit
             yanbekle = True
             GridViewIsEmri.SetRowCellValue(e.RowHandle, "URTISHARBITTAR", dTarih)
+            bitis = dTarih
             yanbekle = False
             Msg.Mesaj("Bitiş Tarihinde Saat Bölümü Mesai Saatleri Dışında Olduğu İçin Mesai Saati Bitişi Olarak Düzenlendi ...", False)
         End If
