@@ -89,7 +89,8 @@ Public Class FrmIstasyonList
             GridControl1.DataSource = DT1
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
-
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
 
