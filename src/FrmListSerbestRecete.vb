@@ -20,8 +20,8 @@ Public Class FrmListSerbestRecete
     End Sub
     Public Sub Liste()
         Try
-            ' The Catch never closes the connection, so a failed load leaves it open until the
-            ' next call closes it here.
+            ' The Catch also closes the connection, so a failed load does not leave it open; this
+            ' check only guards against a connection that is still open.
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
             Baglan.Open()
@@ -54,6 +54,7 @@ Public Class FrmListSerbestRecete
             GridControl1.DataSource = dst.Tables("RECFIS")
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch eX As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(eX)
         End Try
     End Sub
