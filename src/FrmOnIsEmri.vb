@@ -7,8 +7,8 @@ Public Class FrmOnIsEmri
     Dim Baglan As New SqlClient.SqlConnection(Islemler.Command.Connection.ConnectionString)
     Dim Msg As New Obredex.Editors.Messages
     Sub OperasyonList()
+        Dim Baglantim As New SqlClient.SqlConnection(Islemler.Command.Connection.ConnectionString)
         Try
-            Dim Baglantim As New SqlClient.SqlConnection(Islemler.Command.Connection.ConnectionString)
             If Baglantim.State = ConnectionState.Open Then Baglantim.Close()
             Baglantim.Open()
             Dim cmdList As New SqlClient.SqlCommand
@@ -26,7 +26,7 @@ Public Class FrmOnIsEmri
             GridColumn29.ColumnEdit = secOperasyon
             If Baglantim.State = ConnectionState.Open Then Baglantim.Close()
         Catch ex As Exception
-            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            If Baglantim.State = ConnectionState.Open Then Baglantim.Close()
             Msg.Hata(ex)
         End Try
     End Sub
@@ -118,11 +118,15 @@ ORDER BY MM.URTEMRTERMINTAR ASC"
 
             XtraTabControl1.SelectedTabPage = XtraTabPage2
             Catch ex As Exception
-
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub BarButtonItem1_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYenile.ItemClick
         Try
+            ' With no order selected the list query would end in "IN ()" and fail, so the user is
+            ' asked for a selection as the Liste button does.
+            If GridView3.SelectedRowsCount = 0 Then Msg.Mesaj("Lütfen Üretim Emri Seçimi Yapınız ...", True) : Exit Sub
             Detay()
         Catch ex As Exception
 
@@ -172,7 +176,7 @@ ORDER BY MM.URTEMRTERMINTAR ASC"
                 _Emir.Show()
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -211,7 +215,8 @@ ORDER BY MM.URTEMRTERMINTAR ASC"
             ' The depot balance column is shown only together with the depot picker.
             colDepoBakiye.Visible = txtDepo.Visible
         Catch ex As Exception
-
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -309,6 +314,7 @@ and URTOPREMRID=@EMRID"
             Dim cmdList As New SqlClient.SqlCommand
             cmdList.Connection = Baglan
             ' Balances are read only when a depot has been chosen.
+            BakiyeList.Clear()
             If txtDepo.EditValue IsNot Nothing Then
                 cmdList.CommandText = "select DEPSTKBAKIYE,DEPSTKSTKKOD from " & Islemler.SirketName & "..DEPSTKKART WHERE DEPSTKSTKKOD IN (select URTOPRSTKKOD FROM TURTEMROPR WITH(NOLOCK)
 WHERE URTOPREMRID IN " & ListIn & " GROUP BY URTOPRSTKKOD) AND DEPSTKDEPOKOD=@DEPOKOD"
@@ -318,7 +324,7 @@ WHERE URTOPREMRID IN " & ListIn & " GROUP BY URTOPRSTKKOD) AND DEPSTKDEPOKOD=@DE
             End If
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
-            If BakiyeList.Rows.Count <> 0 Then Exit Sub
+            If BakiyeList.Rows.Count = 0 Then Exit Sub
             For i As Integer = 0 To GridView1.DataRowCount - 1
                 Dim Stokkodu As String = GridView1.GetRowCellValue(i, "URTOPRSTKKOD").ToString
                 Dim IsKalMiktar As Decimal = GridView1.GetRowCellValue(i, "ISKALMIKTAR").ToString
@@ -332,8 +338,9 @@ WHERE URTOPREMRID IN " & ListIn & " GROUP BY URTOPRSTKKOD) AND DEPSTKDEPOKOD=@DE
                             SrcVar = 0
                             SrcYokTop = 0
                             If IsKalMiktar < BakiyeDep Then SrcVar = IsKalMiktar : SrcYokTop = 0
-                            If IsKalMiktar >= BakiyeDep Then SrcVar = BakiyeDep - IsKalMiktar : IsKalMiktar = IsKalMiktar - BakiyeDep
-                            BakiyeList(r).Item("DEPSTKBAKIYE") = If(BakiyeDep - IsKalMiktar >= 0, BakiyeDep - IsKalMiktar, 0)
+                            If IsKalMiktar >= BakiyeDep Then SrcVar = BakiyeDep
+                            BakiyeList(r).Item("DEPSTKBAKIYE") = BakiyeDep - SrcVar
+                            IsKalMiktar = IsKalMiktar - SrcVar
                             GridView1.SetRowCellValue(i, "STKBAKIYE", SrcVar)
                             GridView1.SetRowCellValue(i, "ISKALMIKTAR", IsKalMiktar)
                         End If
