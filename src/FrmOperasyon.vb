@@ -168,6 +168,7 @@ Public Class FrmOperasyon
             ' open while the dialog is shown.
             If Msg.Sor(Msg.AskSave, False) = DialogResult.OK Then
             Else
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Exit Sub
             End If
 
@@ -424,8 +425,8 @@ VALUES(@KOD,@ISTKOD)"
                 da.Fill(dt)
                 ' All checks are cleared first so that marks from a previously opened operation do
                 ' not carry over.
-                For i As Integer = 0 To GridViewMakineler.DataRowCount - 1
-                    GridViewMakineler.SetRowCellValue(i, "MAKCHECK", False)
+                For i As Integer = 0 To Me.dtIstasyon.Rows.Count - 1
+                    Me.dtIstasyon(i)("MAKCHECK") = False
                 Next
                 ' This local table shadows the field of the same name. It collects only the
                 ' machines linked to this operation and becomes the list for the default-station
@@ -508,6 +509,7 @@ VALUES(@KOD,@ISTKOD)"
             txtSonrakiOperasyon.Properties.DisplayMember = "URTROTAACIKLAMA"
             txtSonrakiOperasyon.Properties.ValueMember = "URTROTAKOD"
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub txtopradi_TextChanged(sender As Object, e As EventArgs) Handles txtopradi.TextChanged, txtoprkod.TextChanged
@@ -552,13 +554,21 @@ VALUES(@KOD,@ISTKOD)"
             Baglan.Open()
             Dim cmd As New SqlCommand
             cmd.Connection = Baglan
-            ' This loads a fresh machine table into the grid, so every machine check starts
-            ' unchecked again.
+            ' This loads a fresh machine table into the grid and carries over the current
+            ' machine checks.
             cmd.CommandText = "select CAST(0 AS BIT) AS MAKCHECK,* from " & ObredexCommon.Islemler.SirketName & "..TMAKINE WHERE MAKDURUM='Aktif' AND MAKTIPI=1 ORDER BY MAKDURUM,MAKKOD"
             Dim da As New SqlDataAdapter(cmd)
             Dim dt As New DataTable
             da.Fill(dt)
-            GridControl2.DataSource = dt
+            For Each eskiSatir As DataRow In dtIstasyon.Rows
+                If eskiSatir("MAKCHECK").ToString.Trim = "True" Then
+                    For Each yeniSatir As DataRow In dt.Rows
+                        If yeniSatir("MAKKOD").ToString.Trim = eskiSatir("MAKKOD").ToString.Trim Then yeniSatir("MAKCHECK") = True
+                    Next
+                End If
+            Next
+            dtIstasyon = dt
+            GridControl2.DataSource = dtIstasyon
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
 
