@@ -102,7 +102,7 @@ ISNULL((SELECT TOP 1 URTROTAACIKLAMA FROM " & Islemler.SirketName & "..TURTROTA 
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub GridControl1_DoubleClick(sender As System.Object, e As System.EventArgs) Handles GridControl1.DoubleClick
@@ -175,7 +175,7 @@ ISNULL((SELECT TOP 1 URTROTAACIKLAMA FROM " & Islemler.SirketName & "..TURTROTA 
                     End If
             End Select
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub GroupControl1_CustomButtonClick(sender As Object, e As BaseButtonEventArgs) Handles GroupControl1.CustomButtonClick
@@ -350,7 +350,7 @@ WHERE URTGRUPKOD=@KOD GROUP BY URTGRUPKOD)SS"
                         OP = Komut.ExecuteReader
                         If OP.Read Then
                             OP.Close()
-                            Komut.CommandText = "INSERT INTO TURTROTAGRUP([URTGRUPKOD],[URTGRUPADI],[URTGRUPROTAKOD],[URTGRUPROTAACIK1],[URTGRUPROTAACIK2],[URTGRUPROTAACIK3])
+                            Komut.CommandText = "INSERT INTO " & Islemler.SirketName & "..TURTROTAGRUP([URTGRUPKOD],[URTGRUPADI],[URTGRUPROTAKOD],[URTGRUPROTAACIK1],[URTGRUPROTAACIK2],[URTGRUPROTAACIK3])
 VALUES(@KOD,@ADI,
 @ROTAKOD,@ACIK1,
 @ACIK2,@ACIK3)"
