@@ -73,6 +73,7 @@ Public Class FrmOperatorKart
             Msg.Mesaj(Msg.Saved, False)
             Bekle = False
         Catch x As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(x)
         End Try
     End Sub
@@ -192,6 +193,7 @@ Public Class FrmOperatorKart
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             txtKod.Focus()
         Catch x As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(x)
         End Try
     End Sub
@@ -218,8 +220,13 @@ Public Class FrmOperatorKart
             Komut.CommandText = "DELETE FROM " & Islemler.SirketName & "..TOPERATOR WHERE OPRKOD=@OPRKOD"
             Komut.Parameters.AddWithValue("@OPRKOD", txtKod.Text.Trim)
             Komut.ExecuteNonQuery()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Yeni()
+            Liste()
             Msg.Mesaj(Msg.Deleted, False)
         Catch x As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(x)
         End Try
     End Sub
 
