@@ -55,6 +55,8 @@ Partial Public Class FrmRecete
 
         Catch ex As Exception
             Throw
+        Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Function
     ''' <summary>
