@@ -134,7 +134,7 @@ Partial Public Class FrmRecete
         Try
             ' Opens a separate connection from the same connection string, so the shared Baglan is
             ' not disturbed.
-            Dim mycn As New SqlConnection(Baglan.ConnectionString)
+            Using mycn As New SqlConnection(Baglan.ConnectionString)
             If mycn.State = ConnectionState.Open Then mycn.Close()
             mycn.Open()
             Dim cmd As New SqlCommand
@@ -151,13 +151,14 @@ Partial Public Class FrmRecete
             txtOperasyonGrup.Properties.ValueMember = "id"
             txtOperasyonGrup.Properties.DisplayMember = "name"
             If mycn.State = ConnectionState.Open Then mycn.Close()
+            End Using
         Catch ex As Exception
             Msg.Hata(ex)
         End Try
     End Sub
     Public Sub OperasyonList()
         Try
-            Dim mycn As New SqlConnection(Baglan.ConnectionString)
+            Using mycn As New SqlConnection(Baglan.ConnectionString)
             If mycn.State = ConnectionState.Open Then mycn.Close()
             mycn.Open()
             Dim cmd As New SqlCommand
@@ -178,6 +179,7 @@ Partial Public Class FrmRecete
                 RepositoryItemCheckedComboBoxEdit1.Items.Add(MyRow("URTROTAKOD").ToString.Trim, MyRow("URTROTAACIKLAMA").ToString.Trim)
             Next MyRow
             If mycn.State = ConnectionState.Open Then mycn.Close()
+            End Using
         Catch ex As Exception
             Msg.Hata(ex)
         End Try
