@@ -59,7 +59,7 @@ Partial Public Class FrmRecete
 
     Private Sub txtmamkod_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtmamkod.ButtonClick
         Try
-            Dim Ekle As New ObredexStokForms.FrmListStk(True)
+            Using Ekle As New ObredexStokForms.FrmListStk(True)
             If Ekle.ShowDialog() = DialogResult.OK Then
                 ' Only the first selected stock is used. The unit is matched against the combo's
                 ' existing items.
@@ -67,6 +67,7 @@ Partial Public Class FrmRecete
                 txtmamcins.Text = Ekle.Result(0).StkCinsi1.Trim
                 txtmambrm.SelectedItem = Ekle.Result(0).StkBirim.Trim
             End If
+            End Using
         Catch
         End Try
     End Sub
@@ -82,7 +83,7 @@ Partial Public Class FrmRecete
                 ' station, operation time and setup time. Other rows get only code, name and unit,
                 ' and their operation columns keep their old values.
                 If Tipi = "2" Then
-                    Dim Dlg As New FrmReceteList("", ObredexCommon.Obredex.Enums.ReceteType.Operasyon, True)
+                    Using Dlg As New FrmReceteList("", ObredexCommon.Obredex.Enums.ReceteType.Operasyon, True)
                     If Dlg.ShowDialog() = DialogResult.OK Then
                         treelistRecete.SetFocusedRowCellValue(colUrunKodu, Dlg.Result(0).RecKod.Trim)
                         treelistRecete.SetFocusedRowCellValue(colUrunCinsi, Dlg.Result(0).RecAdi)
@@ -92,13 +93,15 @@ Partial Public Class FrmRecete
                         treelistRecete.SetFocusedRowCellValue(colOprSure, Dlg.Result(0).RecOperasyonSure)
                         treelistRecete.SetFocusedRowCellValue(colSetupSure, Dlg.Result(0).RecSetupSure)
                     End If
+                    End Using
                 Else
-                    Dim Ekle As New ObredexStokForms.FrmListStk(True)
+                    Using Ekle As New ObredexStokForms.FrmListStk(True)
                     If Ekle.ShowDialog() = DialogResult.OK Then
                         treelistRecete.SetFocusedRowCellValue(colUrunKodu, Ekle.Result(0).StkKod.Trim)
                         treelistRecete.SetFocusedRowCellValue(colUrunCinsi, Ekle.Result(0).StkCinsi1)
                         treelistRecete.SetFocusedRowCellValue(colStkBrm, Ekle.Result(0).StkBirim)
                     End If
+                    End Using
                 End If
             End If
         Catch
