@@ -316,9 +316,11 @@ Partial Public Class FrmRecete
                             myTrans.Rollback()
                         Catch ex3 As Exception
                         End Try
+                        If Baglan.State = ConnectionState.Open Then Baglan.Close()
                         Msg.Hata(ex2)
                     End Try
                 Else
+                    If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Exit Sub
                 End If
             Else
@@ -457,6 +459,7 @@ Partial Public Class FrmRecete
                     reader.Close()
                 End If
             End If
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             ' A null or empty cell counts as 0.
             oprsure = If(IsDBNull(GridViewOpr.GetRowCellValue(e.RowHandle, "URTRECOPRSURE")) Or GridViewOpr.GetRowCellValue(e.RowHandle, "URTRECOPRSURE").ToString = "", 0.0, GridViewOpr.GetRowCellValue(e.RowHandle, "URTRECOPRSURE"))
             setupsure = If(IsDBNull(GridViewOpr.GetRowCellValue(e.RowHandle, "URTRECSETUPSURE")) Or GridViewOpr.GetRowCellValue(e.RowHandle, "URTRECSETUPSURE").ToString = "", 0.0, GridViewOpr.GetRowCellValue(e.RowHandle, "URTRECSETUPSURE"))
@@ -477,6 +480,7 @@ Partial Public Class FrmRecete
 
             operasyonYanBekle = False
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
 
