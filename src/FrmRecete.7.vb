@@ -205,7 +205,9 @@ Partial Public Class FrmRecete
                 ' would not see them as inserts.
                 Dt.AcceptChanges()
             End If
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub
@@ -279,20 +281,20 @@ Partial Public Class FrmRecete
             ' Only direct children of MamKod are compared. A node with ERECKEY 0 is skipped. When
             ' several siblings have a matching EPARENTKEY, the last one's URTRECPARENT is kept.
             For Each Nod As TreeListNode In MamKod.Nodes
-                Dim EreckeyNodu As Integer = CInt(Nod.GetValue("ERECKEY").ToString())
-                If EreckeyNodu = 0 Then
+                Dim EreckeyNodu As Integer
+                If Not Integer.TryParse(Convert.ToString(Nod.GetValue("ERECKEY")), EreckeyNodu) OrElse EreckeyNodu = 0 Then
                     Continue For
                 End If
                 For Each ANod As TreeListNode In MamKod.Nodes
-                    Dim EParentKey As Integer = CInt(ANod.GetValue("EPARENTKEY").ToString())
-                    If EreckeyNodu = EParentKey Then
+                    Dim EParentKey As Integer
+                    If Integer.TryParse(Convert.ToString(ANod.GetValue("EPARENTKEY")), EParentKey) AndAlso EreckeyNodu = EParentKey Then
                         Nod.SetValue("URTRECKEY", ANod.GetValue("URTRECPARENT").ToString())
                     End If
                 Next
             Next
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
