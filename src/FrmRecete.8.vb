@@ -142,12 +142,13 @@ Partial Public Class FrmRecete
                     Return ""
                 Catch ex As Exception
                     ' This rethrows to the outer handler, which shows the message. The function
-                    ' then returns Nothing.
+                    ' then returns the recipe code.
                     Throw
                 End Try
             End If
         Catch ex As Exception
             Msg.Hata("Alt reçete oluşturma hatası: " & ex.Message)
+            Return receteKodu
         End Try
     End Function
 
@@ -168,13 +169,13 @@ Partial Public Class FrmRecete
     Private Sub btnYukari_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnYukari.ItemClick
         Try
             Dim index As Integer = GridViewOpr.FocusedRowHandle
+            If index <= 0 Then Return
 
             If GridViewOpr.RowCount > 0 AndAlso GridViewOpr.SelectedRowsCount > 0 Then
                 Dim selectedRowIndex As Integer = GridViewOpr.GetSelectedRows()(0)
                 GridViewOpr.CloseEditor()
                 GridViewOpr.FocusedColumn = GridViewOpr.Columns(0)
-                ' The first row cannot move up, so only the route text and focus handling below
-                ' run.
+                ' The first row cannot move up.
                 If selectedRowIndex > 0 Then
                     Dim selectedRow As DataRow = GridViewOpr.GetDataRow(selectedRowIndex)
                     Dim previousRow As DataRow = GridViewOpr.GetDataRow(selectedRowIndex - 1)
@@ -213,7 +214,7 @@ Partial Public Class FrmRecete
             Dim sirano As String = ""
             ' The route is rebuilt from URTROTAKOD in grid order. For example, codes A and B give
             ' "A;B;" before the trim.
-            For i As Integer = 0 To dt.Rows.Count - 1
+            For i As Integer = 0 To GridViewOpr.DataRowCount - 1
                 sirano &= If(sirano.ToString.Trim = "", "", UrtIslemler.OpratorAyrac) & GridViewOpr.GetRowCellValue(i, "URTROTAKOD").ToString.Trim
             Next
             sirano &= If(sirano.ToString.Trim = "", "", UrtIslemler.OpratorAyrac)
@@ -284,7 +285,7 @@ Partial Public Class FrmRecete
                     Dim dt As New DataTable
                     dt = TryCast(GridControl3.DataSource, DataTable)
                     Dim sirano As String = ""
-                    For i As Integer = 0 To dt.Rows.Count - 1
+                    For i As Integer = 0 To GridViewOpr.DataRowCount - 1
                         sirano &= If(sirano.ToString.Trim = "", "", UrtIslemler.OpratorAyrac) & GridViewOpr.GetRowCellValue(i, "URTROTAKOD").ToString.Trim
                     Next
                     sirano &= If(sirano.ToString.Trim = "", "", UrtIslemler.OpratorAyrac)
