@@ -82,7 +82,7 @@ ORDER BY RKEY,RPARENT"
 
     Sub OperasyonList()
         Try
-            Dim Baglan2 As New SqlClient.SqlConnection(Baglan.ConnectionString)
+            Using Baglan2 As New SqlClient.SqlConnection(Baglan.ConnectionString)
             If Baglan2.State = ConnectionState.Open Then
                 Baglan2.Close()
             End If
@@ -104,6 +104,7 @@ URTROTAKISAKOD FROM " & Islemler.SirketName & "..TURTROTA WITH(NOLOCK) ORDER BY 
             If Baglan2.State = ConnectionState.Open Then
                 Baglan2.Close()
             End If
+            End Using
         Catch ex As Exception
             Msg.Hata(ex)
         End Try
