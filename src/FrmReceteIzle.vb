@@ -165,8 +165,9 @@ Public Class FrmReceteIzle
         If Not hesaplanan Then Exit Sub
 
         Try
-            Dim form = New FrmExport(TreeListBilesenler, Text & " - " & txtRecKod.Text.Trim & " - " & txtMiktar.Text)
-            form.ShowDialog(Me)
+            Using form = New FrmExport(TreeListBilesenler, Text & " - " & txtRecKod.Text.Trim & " - " & txtMiktar.Text)
+                form.ShowDialog(Me)
+            End Using
         Catch ex As Exception
             HataGoster(ex)
         End Try
@@ -402,10 +403,11 @@ Public Class FrmReceteIzle
 
     Private Async Sub txtRecKod_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtRecKod.ButtonClick
         Try
-            Dim form = New FrmReceteList("", Enums.ReceteType.Tumu, True)
-            ' A cancelled dialog or an empty selection leaves the current recipe as it is.
-            If form.ShowDialog(Me) <> DialogResult.OK OrElse form.Result.Count = 0 Then Exit Sub
-            txtRecKod.Text = form.Result(0).RecKod
+            Using form = New FrmReceteList("", Enums.ReceteType.Tumu, True)
+                ' A cancelled dialog or an empty selection leaves the current recipe as it is.
+                If form.ShowDialog(Me) <> DialogResult.OK OrElse form.Result.Count = 0 Then Exit Sub
+                txtRecKod.Text = form.Result(0).RecKod
+            End Using
             Await ReceteBilgileriniGetirAsync()
         Catch ex As Exception
             HataGoster(ex)
