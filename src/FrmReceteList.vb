@@ -39,7 +39,7 @@ Public Class FrmReceteList
     End Class
     ''' <summary>
     ''' OperasyonList and the lookups are filled before liste() so the first load shows names, not
-    ''' codes. Any error here is swallowed silently. Layouts are saved per user under the form name.
+    ''' codes. Any error here is reported. Layouts are saved per user under the form name.
     ''' </summary>
     Private Sub FrmReceteList_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
@@ -66,7 +66,7 @@ Public Class FrmReceteList
             secRecete.DisplayMember = "NAME"
             liste()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
     Sub liste()
@@ -116,6 +116,8 @@ ORDER BY URTRECKOD"
             GridControl1.DataSource = DT
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -142,8 +144,8 @@ ORDER BY URTRECKOD"
             Dim DT As New DataTable
             Dim DA As New SqlDataAdapter(Command)
             DA.Fill(DT)
-            ' At least one detail row must match. With none, DT(0) throws, the empty Catch
-            ' swallows it, and nothing is returned or opened.
+            ' At least one detail row must match. With none, DT(0) throws, the Catch
+            ' reports it, and nothing is returned or opened.
             Dim RecOperasyon As String = DT(0)("URTRECOPR").ToString
             Dim RecIstasyon As String = DT(0)("URTRECISTASYON").ToString
             Dim RecOperasyonSure As String = DT(0)("URTRECOPRSURE").ToString
@@ -161,6 +163,7 @@ ORDER BY URTRECKOD"
                 Form.Show()
             End If
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -278,7 +281,7 @@ WHERE URTRECKOD=@RecKod AND URTRECSTKKOD<>@RecKod ORDER BY URTRECDETID"
     Sub OperasyonList()
         Try
             ' This uses its own connection so it does not open or close the shared Baglan.
-            Dim DbConn As New SqlClient.SqlConnection(Baglan.ConnectionString)
+            Using DbConn As New SqlClient.SqlConnection(Baglan.ConnectionString)
             If DbConn.State = ConnectionState.Open Then DbConn.Close()
             DbConn.Open()
             Dim CommandGetir As New SqlClient.SqlCommand
@@ -298,6 +301,7 @@ URTROTAKISAKOD FROM " & ObredexCommon.Islemler.SirketName & "..TURTROTA WITH(NOL
                 Me.RepositoryItemCheckedComboBoxEdit2.Items.Add(item("URTROTAKOD").ToString.Trim, item("URTROTAACIKLAMA").ToString.Trim)
             Next
             If DbConn.State = ConnectionState.Open Then DbConn.Close()
+            End Using
         Catch ex As Exception
             Msg.Hata(ex)
         End Try
