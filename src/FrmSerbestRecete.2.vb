@@ -118,7 +118,8 @@ Partial Public Class FrmSerbestRecete
             txtTarih.Focus()
             Bekle = False
         Catch ex As Exception
-
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -187,7 +188,9 @@ Partial Public Class FrmSerbestRecete
                 dre.Close()
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
+        Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
 End Class
