@@ -106,6 +106,7 @@ Partial Public Class FrmSerbestRecete
             Dim strStokBirim As String
             Dim dBakiye As Decimal
             Dim dMiktar As Decimal
+            Dim dKullanilan As New Dictionary(Of String, Decimal)
             For Each node As TreeListNode In nodes
                 If node.Nodes.Count = 0 Then
                     strStokKod = If(IsDBNull(node.Item("URTSRECHARSTKKOD")), "", node.Item("URTSRECHARSTKKOD"))
@@ -120,8 +121,11 @@ AND STKHARREFNO<>@RefNo"
                         cmd.Parameters.AddWithValue("@Depo", txtCikisDepo.EditValue.ToString())
                         cmd.Parameters.AddWithValue("@RefNo", CStr(If(txtStkCikId.Text.Trim() = "", 0, CInt(txtStkCikId.Text.Trim()))))
                         dBakiye = cmd.ExecuteScalar()
-                        dMiktar = If(IsDBNull(node.Item("URTSRECHARMIKTAR")), "", node.Item("URTSRECHARMIKTAR"))
+                        dMiktar = If(IsDBNull(node.Item("URTSRECHARMIKTAR")), 0, node.Item("URTSRECHARMIKTAR"))
+                        If dKullanilan.ContainsKey(strStokKod) Then dMiktar += dKullanilan(strStokKod)
+                        dKullanilan(strStokKod) = dMiktar
                         If (dBakiye - dMiktar) < 0 Then
+                            dtGrid.RemoveAll(Function(x) x.STKKOD = strStokKod)
                             dtGrid.Add(New STKKART() With {.STKKOD = strStokKod, .STKCINSI = strStokCins, .STKBIRIM = strStokBirim,
                                                                         .STKBAKIYE = dBakiye, .STKBAKIYE2 = dMiktar, .STKBAKIYE3 = (dBakiye - dMiktar) * (-1)})
                         End If
