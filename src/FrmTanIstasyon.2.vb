@@ -60,6 +60,8 @@ Partial Public Class FrmTanIstasyon
 
         Catch ex As Exception
             Msg.Hata(ex)
+        Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
     Public Sub BaslikGetir()
