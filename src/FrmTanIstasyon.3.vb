@@ -182,6 +182,10 @@ Partial Public Class FrmTanIstasyon
                 Msg.Hata(ex)
             End Try
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then
+                Baglan.Close()
+            End If
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -262,6 +266,10 @@ Partial Public Class FrmTanIstasyon
             txtmakinekodu.Focus()
 
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then
+                Baglan.Close()
+            End If
+            Msg.Hata(ex)
         End Try
     End Sub
     ''' <summary>
@@ -290,8 +298,8 @@ Partial Public Class FrmTanIstasyon
                 txtmaktip.EditValue = CInt(sqlOkuyucusu("MAKTIPI").ToString.Trim)
                 ' An empty staffing, period or duration value is shown as 0.
                 txtcalisansayisi.Text = If(sqlOkuyucusu("MAKCALISAN").ToString.Trim = "", 0, CInt(sqlOkuyucusu("MAKCALISAN").ToString.Trim))
-                txtperiyod.EditValue = If(sqlOkuyucusu("MAKPERIYOD").ToString.Trim = "", 0, CInt(sqlOkuyucusu("MAKPERIYOD").ToString.Trim))
-                txtsure.EditValue = If(sqlOkuyucusu("MAKSURESI").ToString.Trim = "", 0, CInt(sqlOkuyucusu("MAKSURESI").ToString.Trim))
+                txtperiyod.EditValue = If(sqlOkuyucusu("MAKPERIYOD").ToString.Trim = "", 0D, CDec(sqlOkuyucusu("MAKPERIYOD").ToString.Trim))
+                txtsure.EditValue = If(sqlOkuyucusu("MAKSURESI").ToString.Trim = "", 0D, CDec(sqlOkuyucusu("MAKSURESI").ToString.Trim))
                 txtIscilikMaliyeti.EditValue = If(sqlOkuyucusu("MAKISCILIKMALIYET").ToString.Trim = "", 0D, CDec(sqlOkuyucusu("MAKISCILIKMALIYET").ToString.Trim))
                 txtGenUrtMaliyeti.EditValue = If(sqlOkuyucusu("MAKGENELURTMALIYET").ToString.Trim = "", 0D, CDec(sqlOkuyucusu("MAKGENELURTMALIYET").ToString.Trim))
                 ' 01.01.1900 is the stored form of "no purchase date" written by Save, so it is
@@ -336,6 +344,9 @@ Partial Public Class FrmTanIstasyon
                 txtcalisansayisi.Text = ""
                 txtperiyod.Text = ""
                 txtsure.Text = ""
+                txtIscilikMaliyeti.EditValue = 0
+                txtGenUrtMaliyeti.EditValue = 0
+                DtMakineOpr.Rows.Clear() : ListBoxControl1.Items.Clear()
                 txtalimtar.EditValue = ""
                 txtOperator.EditValue = Nothing
                 '----- Açıklama Alanları
@@ -378,6 +389,9 @@ Partial Public Class FrmTanIstasyon
             txtmakinekodu.Focus()
 
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then
+                Baglan.Close()
+            End If
             Msg.Hata(ex)
         End Try
     End Sub
@@ -386,6 +400,11 @@ Partial Public Class FrmTanIstasyon
         Try
             Dim gr As New Obredex.Views.Grid(GridViewMola) : gr.VeriListeAyar(50)
             Dim _sr As New Obredex.Editors.SaveRestore(Islemler.LayoutPath, Islemler.KulKod) : _sr.EventObject(GridViewMola, Me.Name)
+            ' Period and duration take the same Fiyat digit setting as the two cost fields.
+            Obredex.Editors.HaneBoy.CalcEdit(txtGenUrtMaliyeti, Islemler.HaneBoy.Fiyat)
+            Obredex.Editors.HaneBoy.CalcEdit(txtIscilikMaliyeti, Islemler.HaneBoy.Fiyat)
+            Obredex.Editors.HaneBoy.CalcEdit(txtperiyod, Islemler.HaneBoy.Fiyat)
+            Obredex.Editors.HaneBoy.CalcEdit(txtsure, Islemler.HaneBoy.Fiyat)
             If Baglan.State = ConnectionState.Open Then
                 Baglan.Close()
             End If
@@ -405,15 +424,11 @@ Partial Public Class FrmTanIstasyon
             If Baglan.State = ConnectionState.Open Then
                 Baglan.Close()
             End If
-            ' Period and duration take the same Fiyat digit setting as the two cost fields.
-            Obredex.Editors.HaneBoy.CalcEdit(txtGenUrtMaliyeti, Islemler.HaneBoy.Fiyat)
-            Obredex.Editors.HaneBoy.CalcEdit(txtIscilikMaliyeti, Islemler.HaneBoy.Fiyat)
-            Obredex.Editors.HaneBoy.CalcEdit(txtperiyod, Islemler.HaneBoy.Fiyat)
-            Obredex.Editors.HaneBoy.CalcEdit(txtsure, Islemler.HaneBoy.Fiyat)
         Catch ex As Exception
             If Baglan.State = ConnectionState.Open Then
                 Baglan.Close()
             End If
+            Msg.Hata(ex)
         End Try
     End Sub
 End Class
