@@ -29,10 +29,10 @@ Partial Public Class FrmTanIstasyon
             Dim Okuyucu As SqlClient.SqlDataReader
             Komut.Connection = Baglan
             ' Any sales order line whose SIPHARACIKLAMA1 matches the station code blocks deletion.
-            ' With no wildcards added, LIKE matches the whole value, but any % or _ in the code
-            ' still acts as a pattern character. NOLOCK reads without waiting on locks held by
+            ' The whole value is compared exactly, so % or _ in the code are plain characters.
+            ' NOLOCK reads without waiting on locks held by
             ' other sessions.
-            Komut.CommandText = "select TOP 1 SIPHARACIKLAMA1 from " & Islemler.SirketName & "..SIPHAR WITH(NOLOCK) WHERE SIPHARACIKLAMA1 LIKE @Kod"
+            Komut.CommandText = "select TOP 1 SIPHARACIKLAMA1 from " & Islemler.SirketName & "..SIPHAR WITH(NOLOCK) WHERE SIPHARACIKLAMA1 = @Kod"
             Komut.Parameters.AddWithValue("@Kod", txtmakinekodu.Text.Trim)
             Okuyucu = Komut.ExecuteReader
 
@@ -63,7 +63,8 @@ Partial Public Class FrmTanIstasyon
                 Exit Sub
             End If
         Catch ex As Exception
-
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
 
