@@ -138,6 +138,7 @@ Public Class FrmTanimAriza
                 ' Nothing is committed until every link is written. Any failure rolls back the
                 ' fault and its links together.
                 st.Commit()
+                txtId.Text = CStr(Id)
                 Msg.Mesaj("Kayıt İşlemi Başarıyla Tamamlandı ...", False)
                 Liste()
             Catch ex As Exception
@@ -185,6 +186,8 @@ Public Class FrmTanimAriza
             Next
             txtAciklama.Focus()
         Catch ex As Exception
+            Msg.Hata(ex)
+            yeni()
         End Try
     End Sub
 
