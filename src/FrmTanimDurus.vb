@@ -38,8 +38,9 @@ Public Class FrmTanimDurus
             GridControl2.DataSource = DtIstasyon
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
-            Me.Close()
+            AddHandler Me.Shown, Sub() Me.Close()
         End Try
         
 
@@ -116,7 +117,7 @@ Public Class FrmTanimDurus
                 Msg.Mesaj("Lütfen Duruş Kodu Giriniz ...", True)
                 txtkod.Focus()
                 Exit Sub
-            ElseIf txtad.Text = "" Then
+            ElseIf txtad.Text.Trim = "" Then
                 Msg.Mesaj("Lütfen Duruş Tanımı Giriniz ...", True)
                 txtad.Focus()
                 Exit Sub
