@@ -19,13 +19,14 @@ Partial Public Class FrmUretimEmri
     e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles secIstasyon.ButtonClick
         Try
             ' Listeden seçim ekranı açıyoruz
-            Dim frm As New FrmIstasyonList(True)
+            Using frm As New FrmIstasyonList(True)
 
-            If frm.ShowDialog() = DialogResult.OK Then
-                ' The first selected station's code is written to the focused row. Any error,
-                ' including an empty result, is ignored.
-                GridViewIsemri.SetFocusedRowCellValue("URTISHARISTASYON", frm.Result(0).MakKod)
-            End If
+                If frm.ShowDialog() = DialogResult.OK Then
+                    ' The first selected station's code is written to the focused row. Any error,
+                    ' including an empty result, is ignored.
+                    GridViewIsemri.SetFocusedRowCellValue("URTISHARISTASYON", frm.Result(0).MakKod)
+                End If
+            End Using
 
         Catch ex As Exception
 
@@ -400,7 +401,8 @@ Partial Public Class FrmUretimEmri
 
             ' Düğümün tamamlanma zamanını döndür.
             Return bitisZamani
-        Catch
+        Catch ex As Exception
+            Msg.Hata(ex)
             Return Now
         End Try
     End Function
