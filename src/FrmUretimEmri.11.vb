@@ -177,8 +177,9 @@ Partial Public Class FrmUretimEmri
                             komut.Parameters.RemoveAt("@Makine")
                         End Try
                         If mesaiTablo.Rows.Count > 0 Then
-                            TimeSpan.TryParse(mesaiTablo.Rows(0)("MAKMESBASSAAT").ToString(), mesaiBaslangic)
-                            TimeSpan.TryParse(mesaiTablo.Rows(0)("MAKMESBITSAAT").ToString(), mesaiBitis)
+                            Dim okunanSaat As TimeSpan
+                            If TimeSpan.TryParse(mesaiTablo.Rows(0)("MAKMESBASSAAT").ToString(), okunanSaat) Then mesaiBaslangic = okunanSaat
+                            If TimeSpan.TryParse(mesaiTablo.Rows(0)("MAKMESBITSAAT").ToString(), okunanSaat) Then mesaiBitis = okunanSaat
                         End If
                     End Using
                     ' The cache keeps one entry per machine for the form's lifetime, so shift or
@@ -400,9 +401,10 @@ Partial Public Class FrmUretimEmri
 
     Private Sub txtBagUrtEmrNo_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtBagUrtEmrNo.ButtonClick
         Try
-            Dim liste As New FrmUretimEmirList(True)
-            ' Only the first selected order's Id is used.
-            If liste.ShowDialog() = DialogResult.OK Then txtBagUrtEmrNo.Text = CStr(liste.Result(0).Id)
+            Using liste As New FrmUretimEmirList(True)
+                ' Only the first selected order's Id is used.
+                If liste.ShowDialog() = DialogResult.OK Then txtBagUrtEmrNo.Text = CStr(liste.Result(0).Id)
+            End Using
         Catch ex As Exception
         End Try
     End Sub
