@@ -191,6 +191,7 @@ Partial Public Class FrmUretimEmri
     Private Function GerceklesenGanttAltNodeIdleriniGetir(nodeId As Integer, altNodelar As Dictionary(Of Integer, List(Of Integer))) As List(Of Integer)
         Dim toplananIdler As New List(Of Integer)
         Dim sira As New Queue(Of Integer)
+        Dim ziyaretEdilenNodeler As New HashSet(Of Integer) From {nodeId}
         sira.Enqueue(nodeId)
 
         While sira.Count > 0
@@ -198,6 +199,7 @@ Partial Public Class FrmUretimEmri
             If Not altNodelar.ContainsKey(aktifNodeId) Then Continue While
 
             For Each altNodeId As Integer In altNodelar(aktifNodeId)
+                If Not ziyaretEdilenNodeler.Add(altNodeId) Then Continue For
                 toplananIdler.Add(altNodeId)
                 sira.Enqueue(altNodeId)
             Next
