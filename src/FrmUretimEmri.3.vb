@@ -170,7 +170,7 @@ ORDER BY URTFTNO"
             GridControl2.DataSource = dtDepoList
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -178,8 +178,9 @@ ORDER BY URTFTNO"
     ''' Works on its own copy of the connection, so the shared Baglan is not opened or closed here.
     ''' </summary>
     Sub OperasyonList()
+        Dim Baglan1 As SqlConnection = Nothing
         Try
-            Dim Baglan1 As New SqlConnection(Baglan.ConnectionString)
+            Baglan1 = New SqlConnection(Baglan.ConnectionString)
             If Baglan1.State = ConnectionState.Open Then Baglan1.Close()
             Baglan1.Open()
 
@@ -211,6 +212,8 @@ URTROTAKISAKOD FROM " & Islemler.SirketName & "..TURTROTA WITH(NOLOCK) ORDER BY 
 
         Catch ex As Exception
             Msg.Hata(ex)
+        Finally
+            If Baglan1 IsNot Nothing Then Baglan1.Dispose()
         End Try
     End Sub
 
@@ -230,7 +233,7 @@ URTROTAKISAKOD FROM " & Islemler.SirketName & "..TURTROTA WITH(NOLOCK) ORDER BY 
             Yeni(UretimEmriFisTipNo)
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -396,6 +399,7 @@ URTROTAKISAKOD FROM " & Islemler.SirketName & "..TURTROTA WITH(NOLOCK) ORDER BY 
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
             Msg.Hata(ex)
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
     ''' <summary>
@@ -412,7 +416,8 @@ URTROTAKISAKOD FROM " & Islemler.SirketName & "..TURTROTA WITH(NOLOCK) ORDER BY 
             da.Fill(dt)
             GridControl5.DataSource = dt
         Catch ex As Exception
-
+            GridControl5.DataSource = Nothing
+            Msg.Hata(ex)
         End Try
     End Sub
 
