@@ -27,7 +27,7 @@ Partial Public Class FrmUretimEmri
                         WHEN COUNT(*) > 0 THEN 1 
                         ELSE 0 
                     END 
-                 FROM TURTISHAR T2 
+                 FROM " & Islemler.SirketName & "..TURTISHAR T2 
                  WHERE T1.URTEMRISOPRID = T2.URTISHAROPRID 
                    AND T1.URTEMRISOPREMRID = T2.URTISHARURTEMRID 
                    AND T1.URTEMRISOPRTAKIPNO = T2.URTISHAROPRTAKIPNO 
@@ -68,8 +68,8 @@ Partial Public Class FrmUretimEmri
             UserIsEmriList1.Liste(RefNo, False)
 
         Catch ex As Exception
-            ' Unlike the other loaders, a failure here reaches the caller. The others leave their
-            ' grid unchanged.
+            ' Unlike the other loaders, a failure here reaches the caller. The others clear their
+            ' grid and show the error message.
             Throw ex
         End Try
     End Sub
@@ -127,7 +127,8 @@ Partial Public Class FrmUretimEmri
             UserTopluTalep1.GridControl1.DataSource = dt
 
         Catch ex As Exception
-
+            UserTopluTalep1.GridControl1.DataSource = Nothing
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -166,7 +167,8 @@ Partial Public Class FrmUretimEmri
             da.Fill(dt)
             GridControl3.DataSource = dt
         Catch ex As Exception
-
+            GridControl3.DataSource = Nothing
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -179,15 +181,16 @@ Partial Public Class FrmUretimEmri
             da.Fill(dt)
             GridControl1.DataSource = dt
         Catch ex As Exception
-
+            GridControl1.DataSource = Nothing
+            Msg.Hata(ex)
         End Try
     End Sub
 
     Public Sub GanttGetir(ByVal RefNo As Integer, komut As SqlCommand)
         Try
             ' ISNULL keeps DBNull out of the table. Missing IDs become 0, and missing dates become
-            ' 1900-01-01. A task without a start date therefore pulls MIN(BASTAR), and with it the
-            ' timeline start, back to 1900.
+            ' 1900-01-01. These placeholder start dates are skipped when the timeline start is
+            ' computed, unless every task has one.
             komut.CommandText = "SELECT 
             ISNULL(GANTTID,'0') AS GANTTID,
             ISNULL(USTID,'0') AS USTID,
@@ -270,16 +273,19 @@ Partial Public Class FrmUretimEmri
             ' On an empty table, Compute returns DBNull and CDate would throw, so the range is
             ' only set when there are rows.
             If dtGanttData IsNot Nothing AndAlso dtGanttData.Rows.Count > 0 Then
-                ' The timeline runs from the earliest start to the latest finish over all rows in
-                ' the table.
-                Dim minDate As Date = CDate(dtGanttData.Compute("MIN(BASTAR)", ""))
+                ' The timeline runs from the earliest real start to the latest finish over all
+                ' rows in the table.
+                Dim minObj As Object = dtGanttData.Compute("MIN(BASTAR)", "BASTAR > #01/01/1900#")
+                If IsDBNull(minObj) Then minObj = dtGanttData.Compute("MIN(BASTAR)", "")
+                Dim minDate As Date = CDate(minObj)
                 Dim maxDate As Date = CDate(dtGanttData.Compute("MAX(BITTAR)", ""))
                 GanttControl1.SetTimelineVisibleRange(minDate, maxDate)
             End If
 
             GanttControl1.ExpandAll()
         Catch ex As Exception
-
+            GanttControl1.DataSource = Nothing
+            Msg.Hata(ex)
         End Try
     End Sub
 
