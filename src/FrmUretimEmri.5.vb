@@ -209,6 +209,7 @@ Partial Public Class FrmUretimEmri
             Bekle = False
         Catch ex As Exception
             Msg.Hata(ex)
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
 End Class
