@@ -110,7 +110,7 @@ Partial Public Class FrmUretimEmri
                 Eski(CInt(txtRefNo.Text.Trim))
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -271,6 +271,8 @@ Partial Public Class FrmUretimEmri
                 If RecSql.Read Then
                     ' A recipe card whose URTRECCALFLAG is "0" is not opened.
                     If RecSql("URTRECCALFLAG").ToString.Trim = "0" Then
+                        RecSql.Close()
+                        If Baglan.State = ConnectionState.Open Then Baglan.Close()
                         Msg.Mesaj("Belirtmiş Olduğunuz Reçete Kartı Çalışma Durumu Kapalı ...", True)
                         Exit Sub
                     End If
