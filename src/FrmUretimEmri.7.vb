@@ -190,8 +190,8 @@ Partial Public Class FrmUretimEmri
                     Dim depMiktar As String = If(IsDBNull(e.Node("URTRECDEPMIKTAR")), "", e.Node("URTRECDEPMIKTAR")).ToString().Trim()
                     Dim recMiktar As String = If(IsDBNull(e.Node("URTRECMIKTAR")), "", e.Node("URTRECMIKTAR")).ToString().Trim()
                     ' This is a text comparison, so "5" and "5.00" do not match. If both values
-                    ' are null, both become empty and the cell is still coloured.
-                    If depMiktar = recMiktar Then
+                    ' are null, both become empty and the cell is not coloured.
+                    If depMiktar <> "" AndAlso depMiktar = recMiktar Then
                         e.Appearance.BackColor = DevExpress.LookAndFeel.DXSkinColors.FillColors.Success
                         e.Appearance.ForeColor = Color.White
                     End If
