@@ -315,6 +315,7 @@ Partial Public Class FrmUretimEmri
 
                 ' The text "0" marks a production order that has not been saved yet.
                 If txtRefNo.Text.Trim = "0" Then
+                    tran.Rollback()
                     Msg.Mesaj("Kayıt Edilmemiş Bir Üretim Emri İçin Depo Talebi Yayınlayamazsınız ...", True)
                     Exit Sub
                 End If
@@ -330,17 +331,18 @@ Partial Public Class FrmUretimEmri
 WHERE SIPFISREFNO=(SELECT SIPHARREFNO FROM " & Islemler.SirketName & "..SIPHAR WITH(NOLOCK) WHERE SIPHARTAKIPNO=@SipTakipNo)"
                     cmd.Parameters.Clear()
                     cmd.Parameters.AddWithValue("@SipTakipNo", txtEvrakNo2.Text.Trim)
-                    Dim dr As SqlDataReader = cmd.ExecuteReader
-                    If dr.Read Then
-                        ' A DBNull in either column cannot be converted to String, so it throws
-                        ' and the publish rolls back. If no row is found, the customer code and
-                        ' title stay empty.
-                        IsEmriCariKodu = dr("SIPFISCARKOD")
-                        IsEmriCariUnvani = dr("SIPFISCARUNVAN")
-                        dr.Close()
-                    Else
-                        dr.Close()
-                    End If
+                    Using dr As SqlDataReader = cmd.ExecuteReader
+                        If dr.Read Then
+                            ' A DBNull in either column cannot be converted to String, so it throws
+                            ' and the publish rolls back. If no row is found, the customer code and
+                            ' title stay empty.
+                            IsEmriCariKodu = dr("SIPFISCARKOD")
+                            IsEmriCariUnvani = dr("SIPFISCARUNVAN")
+                            dr.Close()
+                        Else
+                            dr.Close()
+                        End If
+                    End Using
                     cmd.Parameters.Clear()
                 End If
 
@@ -437,9 +439,9 @@ WHERE SIPFISREFNO=(SELECT SIPHARREFNO FROM " & Islemler.SirketName & "..SIPHAR W
                     DepoTalepleriniGetir(CInt(txtRefNo.Text.Trim), cmd)
                 End If
 
-                Msg.Mesaj("Depo Talepleri Başarıyla Yayınlandı ...", False)
-
                 tran.Commit()
+
+                Msg.Mesaj("Depo Talepleri Başarıyla Yayınlandı ...", False)
 
             Catch ex As Exception
                 Try
