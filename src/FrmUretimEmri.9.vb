@@ -292,7 +292,7 @@ Partial Public Class FrmUretimEmri
             End If
 
             ' Non-numeric text in the reference field throws here and ends in the outer catch,
-            ' which shows nothing.
+            ' which shows the error.
             Dim ID As Integer = txtRefNo.Text.Trim
             If ID = "0" Then
                 Msg.Mesaj("Silinecek Kayıt Bulunamadı ...", True)
@@ -388,7 +388,7 @@ Partial Public Class FrmUretimEmri
             End Try
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -523,6 +523,7 @@ Partial Public Class FrmUretimEmri
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -679,8 +680,8 @@ URTEMRISOPRBASTAR=@BASTAR, URTEMRISOPRBITTAR=@BITTAR, URTEMRISOPRSURE=@SURE, URT
         Try
 
 
-            ' With no focused row the cell value is Nothing, so ToString throws and the click ends
-            ' silently in the catch.
+            ' With no focused row there is nothing to delete, and the click does nothing.
+            If GridViewIsemri.FocusedRowHandle < 0 Then Exit Sub
             Dim stk = GridViewIsemri.GetFocusedRowCellValue("URTISHARSTKKOD").ToString
             Dim opr = GridViewIsemri.GetFocusedRowCellValue("URTISHAROPERASYON").ToString
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
@@ -722,7 +723,9 @@ URTEMRISOPRBASTAR=@BASTAR, URTEMRISOPRBITTAR=@BITTAR, URTEMRISOPRSURE=@SURE, URT
             End If
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
+        Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
 
