@@ -58,16 +58,18 @@ Public Class FrmUretimEmriBilesenEkle
 
             txtUstStkKod.Text = If((IsDBNull(FocusedNode.Item("URTRECSTKKOD"))), "", FocusedNode.Item("URTRECSTKKOD")).ToString.Trim
 
-            ' The shown item number is the last child's number, or the node's own if it has no
-            ' children. On save, YeniOgeNoAl adds one to it.
+            ' The shown item number is the last child's number, or the node's own number with ".0"
+            ' appended if it has no children. On save, YeniOgeNoAl adds one to it.
             If FocusedNode.Nodes.LastNode IsNot Nothing Then
                 txtOgeNo.Text = If((IsDBNull(FocusedNode.Nodes.LastNode("URTEMRHAROGENO"))), "", FocusedNode.Nodes.LastNode("URTEMRHAROGENO")).ToString.Trim
             Else
-                txtOgeNo.Text = If((IsDBNull(FocusedNode.Item("URTEMRHAROGENO"))), "", FocusedNode.Item("URTEMRHAROGENO")).ToString.Trim
+                txtOgeNo.Text = If((IsDBNull(FocusedNode.Item("URTEMRHAROGENO"))), "", FocusedNode.Item("URTEMRHAROGENO")).ToString.Trim & ".0"
             End If
 
         Catch ex As Exception
-
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message, "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
         End Try
     End Sub
 
@@ -77,7 +79,7 @@ Public Class FrmUretimEmriBilesenEkle
             txtStkCins.Text = ""
             ' Switching type clears the picked code, name and unit, because a code from one list
             ' does not belong to the other.
-            txtBirim.EditValue = -1
+            txtBirim.EditValue = Nothing
         Catch ex As Exception
 
         End Try
@@ -166,9 +168,10 @@ Public Class FrmUretimEmriBilesenEkle
             ' The upper line's RECPARENT becomes the new row's RECKEY, which hangs the new
             ' component under the focused line. If no row matches, RecKey becomes 0.
             Komut.CommandText = "SELECT URTEMRHARRECPARENT FROM " & Islemler.SirketName & "..TURTEMRHAR WITH (NOLOCK)
-                            WHERE URTEMRHARSTKKOD=@UstKod AND URTEMRHARFISID=@FisId"
+                            WHERE URTEMRHARSTKKOD=@UstKod AND URTEMRHARFISID=@FisId AND URTEMRHAROGENO=@UstOgeNo"
             Komut.Parameters.Clear()
             Komut.Parameters.AddWithValue("@UstKod", txtUstStkKod.Text)
+            Komut.Parameters.AddWithValue("@UstOgeNo", FocusedNode.Item("URTEMRHAROGENO").ToString.Trim)
             Komut.Parameters.AddWithValue("@FisId", CStr(UrtEmrId))
             Dim RecKey As Integer = Komut.ExecuteScalar
             Dim BilesenIzBirakBilesenTipi As Integer = txtBilesenTipi.EditValue
@@ -239,6 +242,8 @@ Public Class FrmUretimEmriBilesenEkle
         Catch ex As Exception
             DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message, "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
+        Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
 
@@ -255,6 +260,12 @@ Public Class FrmUretimEmriBilesenEkle
                 Dim dataAdapterReçeteDetay As New SqlDataAdapter(komut)
                 Dim dtReçeteDetay As New DataTable
                 dataAdapterReçeteDetay.Fill(dtReçeteDetay)
+
+                komut.CommandText = "SELECT URTEMRHARMIKTAR FROM " & Islemler.SirketName & "..TURTEMRHAR WHERE URTEMRHARFISID=@FisId AND URTEMRHARRECPARENT=@Parent"
+                komut.Parameters.Clear()
+                komut.Parameters.AddWithValue("@FisId", CStr(UrtEmrId))
+                komut.Parameters.AddWithValue("@Parent", parentKey)
+                Dim UstMiktar As Decimal = komut.ExecuteScalar
 
                 Dim _ogeNo As String = ogeNo
                 For i As Integer = 0 To dtReçeteDetay.Rows.Count - 1
@@ -274,9 +285,9 @@ Public Class FrmUretimEmriBilesenEkle
                     Dim BilesenStkKod As String = satır("URTRECSTKKOD")
                     Dim BilesenStkCins As String = satır("URTRECSTKCINS")
                     ' Each sub-line's quantity is the recipe line's quantity multiplied by the
-                    ' dialog's quantity. For example, 0.25 per unit × 40 gives 10. The factor is
-                    ' the dialog's quantity at every nesting depth.
-                    Dim BilesenMiktar As Decimal = satır("URTRECMIKTAR") * txtMiktar.EditValue
+                    ' quantity stored on its parent row. For example, 0.25 per unit × 40 gives 10.
+                    ' At the first level the factor is the dialog's quantity.
+                    Dim BilesenMiktar As Decimal = satır("URTRECMIKTAR") * UstMiktar
                     Dim BilesenAciklama As String = satır("URTRECACIKLAMA")
                     Dim BilesenSatirTip As Integer = satır("URTRECSATIRTIP")
 
@@ -359,8 +370,8 @@ Public Class FrmUretimEmriBilesenEkle
                         Komut.Parameters.AddWithValue("@StkKod", txtStkKod.Text.Trim)
                         Dim dr As SqlDataReader = Komut.ExecuteReader
                         If dr.Read Then
-                            txtStkCins.Text = dr("STKCINSI")
-                            txtBirim.Text = dr("STKBIRIM")
+                            txtStkCins.Text = dr("STKCINSI").ToString
+                            txtBirim.Text = dr("STKBIRIM").ToString
                             dr.Close()
                         Else
                             dr.Close()
@@ -372,8 +383,8 @@ Public Class FrmUretimEmriBilesenEkle
                         Komut.Parameters.AddWithValue("@RecKod", txtStkKod.Text.Trim)
                         Dim dr As SqlDataReader = Komut.ExecuteReader
                         If dr.Read Then
-                            txtStkCins.Text = dr("URTRECACIKLAMA")
-                            txtBirim.Text = dr("URTRECMAMBRM")
+                            txtStkCins.Text = dr("URTRECACIKLAMA").ToString
+                            txtBirim.Text = dr("URTRECMAMBRM").ToString
                             dr.Close()
                         Else
                             dr.Close()
@@ -388,7 +399,9 @@ Public Class FrmUretimEmriBilesenEkle
 
 
         Catch ex As Exception
-
+            DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message, "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
 End Class
