@@ -28,6 +28,7 @@ Public Class FrmUretimEmriOperasyon
 
         If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Baglan.Open()
+        Try
 
         Dim com As New SqlCommand
 
@@ -45,7 +46,9 @@ URTROTAACIKLAMA OPRCINS from TURTROTA WITH(NOLOCK)"
         secOperasyon.ValueMember = "OPRKOD"
         secOperasyon.DisplayMember = "OPRCINS"
 
-        If Baglan.State = ConnectionState.Open Then Baglan.Close()
+        Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+        End Try
 
         Dim mrpTipTable As New DataTable
         mrpTipTable.Columns.Add("id", GetType(Integer))
@@ -212,7 +215,7 @@ URTROTAACIKLAMA OPRCINS from TURTROTA WITH(NOLOCK)"
             Dim FrmEx As New FrmExport(GridView1, Me.Text)
             FrmEx.ShowDialog()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 End Class
