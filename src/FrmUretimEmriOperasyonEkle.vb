@@ -57,6 +57,7 @@ Public Class FrmUretimEmriOperasyonEkle
             ' fail.
             If OperasyonSiraNoKolonlariHazirMi(komut) = False Then
                 Msg.Mesaj("Operasyon sıra no altyapısı hazır değil. Lütfen 20260922_OperasyonSiraNo.sql scriptini çalıştırınız ...", True)
+                Baglan.Close()
                 Exit Sub
             End If
 
@@ -84,6 +85,7 @@ Public Class FrmUretimEmriOperasyonEkle
             ' catch block reports it.
             If Msg.Sor(URTEMRISOPR(0)("URTEMRISOPRBILKOD") & " Kodlu Stok İçin Yeniden Operasyon Eklemek İstediğinie Emin Misiniz ...", False) = Windows.Forms.DialogResult.OK Then
             Else
+                Baglan.Close()
                 Exit Sub
             End If
 
@@ -205,7 +207,7 @@ Public Class FrmUretimEmriOperasyonEkle
             komut.CommandText = "SELECT CASE WHEN COL_LENGTH('" & Islemler.SirketName & "..TURTEMRISOPR','URTEMRISOPRSIRANO') IS NOT NULL AND COL_LENGTH('" & Islemler.SirketName & "..TURTISHAR','URTISHARSIRANO') IS NOT NULL THEN 1 ELSE 0 END"
             Return CInt(komut.ExecuteScalar()) = 1
         Catch
-            Return False
+            Throw
         End Try
     End Function
     ''' <summary>
@@ -389,7 +391,7 @@ Public Class FrmUretimEmriOperasyonEkle
                 End If
             ElseIf sender.name = txtSonrakiOperasyonKodu.Name Then
                 If txtSonrakiOperasyonKodu.Text.Trim() = "" Then
-                    txtSonrakiOperasyonKodu.Text = ""
+                    txtSonrakiOperasyonAdi.Text = ""
                 End If
             End If
 
