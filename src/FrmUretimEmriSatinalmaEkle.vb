@@ -160,6 +160,8 @@ FROM " & SirketName & "..TURTEMRSATTALEP WHERE URTEMRTALTAKIPNO=@TALTAKIPNO"
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
             Throw ex
+        Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
 
