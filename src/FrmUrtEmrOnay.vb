@@ -37,6 +37,8 @@ Public Class FrmUrtEmrOnay
             GridControl1.DataSource = Dt
         Catch ex As Exception
             Msg.Hata(ex)
+        Finally
+            If Baglan.State <> ConnectionState.Closed Then Baglan.Close()
         End Try
     End Sub
     Private Sub BarButtonItem2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem2.ItemClick
@@ -53,7 +55,7 @@ Public Class FrmUrtEmrOnay
             f.Eski_stok(txtStkKod.Text.Trim)
             f.ShowDialog()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -62,7 +64,7 @@ Public Class FrmUrtEmrOnay
             Dim f As New FrmDetayStk(txtStkKod.Text.Trim)
             f.ShowDialog()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
