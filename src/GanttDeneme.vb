@@ -724,7 +724,7 @@ SELECT
     OS.URTRECSTKKOD + ' - ' + 
     CASE 
         WHEN OS.IsTedarikSatiri = 1 THEN 'TEDARİK (' + CAST(OS.TOPLAMSURE AS NVARCHAR) + ' dk)'
-        ELSE 'Op.' + ISNULL(OP.URTROTAACIKLAMA,'SATINALMA') + '@' + mak.MAKADI + ' (' + CAST(OS.TOPLAMSURE AS NVARCHAR) + ' dk)'
+        ELSE 'Op.' + ISNULL(OP.URTROTAACIKLAMA,'SATINALMA') + '@' + ISNULL(mak.MAKADI,'-') + ' (' + CAST(OS.TOPLAMSURE AS NVARCHAR) + ' dk)'
     END AS TaskName,
     -- Görev detayı
     OS.URTRECSTKCINS + ' (' + CAST(OS.URTRECMIKTAR AS NVARCHAR) + ' ' + OS.URTRECSTKBRM + ')' AS TaskDetail,
@@ -745,9 +745,16 @@ LEFT JOIN ChildCompletion CC ON OS.ID = CC.PARENTID
         FD.*,
         -- Bir önceki satırın EndDate'ini al (aynı OriginalID için, tedarik ve operasyonlar sıralı)
         -- DÜZELTME: PARENTID kaldırıldı, sadece aynı stok satırı (OriginalID) için sıralama
-        LAG(EndDate) OVER (
-            PARTITION BY OriginalID  -- ✅ Sadece aynı stok satırı
-            ORDER BY IsTedarikSatiri DESC, OperasyonSirasi  -- ✅ Önce tedarik (1), sonra operasyonlar (0)
+        DATEADD(MINUTE,
+            SUM(CAST(TOPLAMSURE AS INT)) OVER (
+                PARTITION BY OriginalID  -- ✅ Sadece aynı stok satırı
+                ORDER BY IsTedarikSatiri DESC, OperasyonSirasi  -- ✅ Önce tedarik (1), sonra operasyonlar (0)
+                ROWS BETWEEN UNBOUNDED PRECEDING AND 1 PRECEDING
+            ),
+            FIRST_VALUE(StartDate) OVER (
+                PARTITION BY OriginalID
+                ORDER BY IsTedarikSatiri DESC, OperasyonSirasi
+            )
         ) AS PrevOperationEndDate
     FROM FinalData FD
 ),
@@ -800,7 +807,7 @@ SELECT
     FD.URTRECOPR_Original, FD.URTRECOPRSURE_Original, FD.URTRECSETUPSURE_Original,
     FD.OperasyonSirasi, ISNULL(OP.URTROTAACIKLAMA,'SATINALMA') AS OPERASYON, ISNULL(MAK.MAKADI,'-') AS ISTASYON, FD.OPERASYONSURE, FD.SETUPSURE,
     FD.TOPLAMSURE, FD.StartDate, FD.EndDate, FD.ToplamDakika, FD.IsTedarikSatiri,
-    FD.OperasyonTipi, FD.TaskGroup, FD.TaskName, FD.TaskDetail,
+    FD.OperasyonTipi, (SELECT MIN(P.ID) FROM FinalCorrected P WHERE P.OriginalID = FD.PARENTID) AS TaskGroup, FD.TaskName, FD.TaskDetail,
     -- Predecessor: StartDate'i tetikleyen satırı bul
     CASE
         -- 1) Tüm tedarikler (parent veya child) → Predecessor yok, hemen başlar
@@ -818,9 +825,10 @@ SELECT
                       AND FD_Supply.IsTedarikSatiri = 1
                       AND FD_Supply.ID < FD.ID
                 ) THEN
-                    (SELECT MAX(FD2.ID)
+                    (SELECT TOP 1 FD2.ID
                      FROM FinalCorrected FD2
-                     WHERE FD2.EndDate = FD.ChildMaxEndDate
+                     WHERE FD2.PARENTID = FD.OriginalID
+                     ORDER BY FD2.EndDate DESC, FD2.ID DESC
                     )
                 -- Kendi tedariği varsa, child vs tedarik karşılaştır
                 WHEN FD.ChildMaxEndDate >= (
@@ -831,9 +839,10 @@ SELECT
                       AND FD_Supply.ID < FD.ID
                 ) THEN
                     -- Child daha geç bittiyse, child'ı predecessor yap
-                    (SELECT MAX(FD2.ID)
+                    (SELECT TOP 1 FD2.ID
                      FROM FinalCorrected FD2
-                     WHERE FD2.EndDate = FD.ChildMaxEndDate
+                     WHERE FD2.PARENTID = FD.OriginalID
+                     ORDER BY FD2.EndDate DESC, FD2.ID DESC
                     )
                 ELSE
                     -- Tedarik daha geç bittiyse, tedariği predecessor yap
@@ -934,7 +943,7 @@ OPTION (MAXRECURSION 0)
                 ' The key must be the generated ID column, not OriginalID, which repeats for each
                 ' step of a recipe row. PredecessorId values also refer to this ID.
                 .TreeListMappings.KeyFieldName = "ID"
-                ' TaskGroup is filled by the query from PARENTID.
+                ' TaskGroup is filled by the query with the generated ID of the PARENTID row's first step.
                 .TreeListMappings.ParentFieldName = "TaskGroup"
             End With
 
