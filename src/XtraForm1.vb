@@ -7,8 +7,8 @@ Public Class XtraForm1
     Private Sub SimpleButton1_Click(sender As Object, e As EventArgs) Handles SimpleButton1.Click
 
         Try
-            Dim connect As New SqlClient.SqlConnection(Command.Connection.ConnectionString)
-            Dim cmd As New SqlClient.SqlCommand
+            Using connect As New SqlClient.SqlConnection(Command.Connection.ConnectionString)
+            Using cmd As New SqlClient.SqlCommand
             If connect.State = ConnectionState.Open Then
                 connect.Close()
             End If
@@ -20,7 +20,7 @@ Public Class XtraForm1
             ' limit.
             cmd.CommandText = "WITH   RECEP AS (
   SELECT
-    CAST(CAST(URTRECKEY AS VARCHAR) + '.' + CAST(URTRECPARENT AS VARCHAR) AS VARCHAR) AS RECKEY,
+    CAST(CAST(URTRECKEY AS VARCHAR) + '.' + CAST(URTRECPARENT AS VARCHAR) AS VARCHAR(MAX)) AS RECKEY,
     CAST(ROW_NUMBER() OVER (ORDER BY URTRECKOD) AS VARCHAR(64)) AS 'ID',
     *
   FROM
@@ -34,7 +34,7 @@ Public Class XtraForm1
     CAST(RECEP.RECKEY + '.' + 
       CASE WHEN CAST(TURTRECDETAY.URTRECKEY AS VARCHAR) = '0' THEN '' 
            ELSE CAST(TURTRECDETAY.URTRECKEY AS VARCHAR) + '.' 
-      END + CAST(TURTRECDETAY.URTRECPARENT AS VARCHAR) AS VARCHAR) AS A,
+      END + CAST(TURTRECDETAY.URTRECPARENT AS VARCHAR) AS VARCHAR(MAX)) AS A,
 
     CAST(
       CAST(RECEP.ID AS VARCHAR(64)) + '.' +
@@ -58,12 +58,15 @@ OPTION (MAXRECURSION 0);"
             ' Trimmed so spaces around the typed code still match the stored code.
             cmd.Parameters.AddWithValue("@URTRECKOD", TextEdit1.Text.Trim)
 
-            Dim da As New SqlDataAdapter(cmd)
+            Using da As New SqlDataAdapter(cmd)
             Dim dt As New DataTable()
             da.Fill(dt)
             TreeList1.DataSource = dt
+            End Using
+            End Using
+            End Using
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
