@@ -1,4 +1,5 @@
 Public Class FrmMrpKayitlari
+    Dim Msg As New ObredexCommon.Obredex.Editors.Messages
     Public Sub New()
         InitializeComponent()
         Dim dal As New ObredexCommon.Obredex.Data.Eta.Repository.Depo(ObredexCommon.Islemler.Command)
@@ -30,15 +31,16 @@ Public Class FrmMrpKayitlari
         Try
             UserMRPKayitlari1.Listele()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub btnDisaVer_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDisaVer.ItemClick
         Try
-            Dim frm As New ObredexForms.FrmExport(UserMRPKayitlari1.GridViewMRP, Text)
-            frm.ShowDialog()
+            Using frm As New ObredexForms.FrmExport(UserMRPKayitlari1.GridViewMRP, Text)
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
