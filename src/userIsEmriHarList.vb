@@ -241,10 +241,10 @@ SELECT
                           URTISHARID,
             		      OPERASYONDEPOKODU,
                           HM.URTEMRHARSTKKOD,
-                          CASE WHEN SUM(ISNULL(SB.BAKIYE,0)) + SUM(ISNULL(SB2.BAKIYE,0)) >= ISNULL(HM.BIRIMMIKTAR,0)*ISNULL(IO.KalanMiktar,0) THEN 1 ELSE 0 END AS TumHammaddelerYeterli
+                          CASE WHEN SUM(ISNULL(SB.BAKIYE,0)) + MAX(ISNULL(SB2.BAKIYE,0)) >= ISNULL(HM.BIRIMMIKTAR,0)*ISNULL(IO.KalanMiktar,0) THEN 1 ELSE 0 END AS TumHammaddelerYeterli
                           FROM #IsEmri_ListeOperasyonlar IO
             			  LEFT JOIN #IsEmri_HammaddeMiktarlari HM ON HM.URTEMRHARUSTKOD = IO.URTISHARSTKKOD AND  IO.URTISHARURTEMRID=HM.URTEMRHARFISID 
-            			  LEFT JOIN #IsEmri_StokBakiyeler SB ON SB.STKHARSTKKOD = HM.URTEMRHARSTKKOD AND SB.STKHARANADEPO IN (SELECT URTEMRDEPDEPKOD FROM {ObredexCommon.Islemler.SirketName}..TURTEMRDEP TX WHERE TX.URTEMRDEPEMRID=hm.URTEMRHARFISID)
+            			  LEFT JOIN #IsEmri_StokBakiyeler SB ON SB.STKHARSTKKOD = HM.URTEMRHARSTKKOD AND SB.STKHARANADEPO IN (SELECT URTEMRDEPDEPKOD FROM {ObredexCommon.Islemler.SirketName}..TURTEMRDEP TX WHERE TX.URTEMRDEPEMRID=hm.URTEMRHARFISID) AND (IO.OPERASYONDEPOKODU IS NULL OR SB.STKHARANADEPO <> IO.OPERASYONDEPOKODU)
                           LEFT JOIN #IsEmri_StokBakiyeler SB2 ON SB2.STKHARSTKKOD = HM.URTEMRHARSTKKOD AND SB2.STKHARANADEPO = IO.OPERASYONDEPOKODU
             			  GROUP BY IO.URTISHARID,IO.URTISHARSTKKOD, IO.OPERASYONDEPOKODU,IO.KalanMiktar,HM.BIRIMMIKTAR,HM.URTEMRHARSTKKOD) AS SubQuery GROUP BY URTISHARID, OPERASYONDEPOKODU
 ) AS CacheSource;
@@ -341,7 +341,7 @@ SELECT
             					CASE 
             						WHEN OS.DepoBakiyesiOp >= IO.BirimMiktar AND IO.OncekiOperasyonKalanMiktar < IO.OncekiOperasyonMiktar THEN '{CInt(userIsEmriHarList.IsEmriDurum.Operasyonda)}'  -- Operasyon Devam Ediyor
             						WHEN OSD.DepoBakiyesiDiger >= IO.BirimMiktar AND IO.OncekiOperasyonKalanMiktar < IO.OncekiOperasyonMiktar THEN '{CInt(userIsEmriHarList.IsEmriDurum.OperasyonaAlinabilir)}' -- Operasyona Alınabilir
-            						WHEN OS.DepoBakiyesiOp<IO.BirimMiktar AND OSD.DepoBakiyesiDiger<IO.KalanMiktar AND IO.OncekiOperasyonKalanMiktar < IO.OncekiOperasyonMiktar THEN '{CInt(userIsEmriHarList.IsEmriDurum.MalzemeBekliyor)}'-- Malzeme Bekliyor 
+            						WHEN OS.DepoBakiyesiOp<IO.BirimMiktar AND OSD.DepoBakiyesiDiger<IO.BirimMiktar AND IO.OncekiOperasyonKalanMiktar < IO.OncekiOperasyonMiktar THEN '{CInt(userIsEmriHarList.IsEmriDurum.MalzemeBekliyor)}'-- Malzeme Bekliyor 
             						ELSE '{CInt(userIsEmriHarList.IsEmriDurum.OncekiOperasyonlarda)}' END  
 
             				ELSE '{CInt(userIsEmriHarList.IsEmriDurum.OncekiOperasyonlarda)}'
