@@ -22,8 +22,9 @@ Public Class userIsEmriList
 
 
     Public Sub Liste(ByVal EmirId As Integer, ByVal Detail As Boolean)
+        Dim newCon As SqlConnection = Nothing
         Try
-            Dim newCon As New SqlConnection(Command.Connection.ConnectionString)
+            newCon = New SqlConnection(Command.Connection.ConnectionString)
             If newCon.State = ConnectionState.Open Then
                 newCon.Close()
             End If
@@ -67,6 +68,10 @@ Public Class userIsEmriList
             End If
         Catch ex As Exception
             Msg.Hata(ex)
+        Finally
+            If newCon IsNot Nothing Then
+                newCon.Dispose()
+            End If
         End Try
     End Sub
 
