@@ -26,9 +26,10 @@ Public Class userUretimEmirList
     Dim con As New ObredexCommon.Obredex.Convert
 
     Public Sub Liste(RecKod As String)
+        ' This local connection hides the converter field of the same name inside this method.
+        Dim con As SqlClient.SqlConnection = Nothing
         Try
-            ' This local connection hides the converter field of the same name inside this method.
-            Dim con As New SqlClient.SqlConnection(Islemler.Command.Connection.ConnectionString) : If con.State = ConnectionState.Open Then con.Close()
+            con = New SqlClient.SqlConnection(Islemler.Command.Connection.ConnectionString) : If con.State = ConnectionState.Open Then con.Close()
             con.Open()
             Dim CMD As New SqlClient.SqlCommand : CMD.Connection = con
             Dim WhereRecKod As String
@@ -62,7 +63,7 @@ WITH UretimIsEmri AS (
                    AND TX1.URTISHAROPRTAKIPNO = T5.URTISHAROPRTAKIPNO AND TX1.URTISHARIPTALFLAG=0  GROUP BY TX1.URTISHAROPRTAKIPNO
                ), 0) AS KalanIsEmriMiktari
            FROM " & Islemler.SirketName & "..TURTISHAR T5 WITH(NOLOCK)
-           LEFT JOIN " & Islemler.SirketName & "..TURTISFIS T6 WITH(NOLOCK) ON(T5.URTISHARFISID = T6.URTISID) AND 
+           JOIN " & Islemler.SirketName & "..TURTISFIS T6 WITH(NOLOCK) ON(T5.URTISHARFISID = T6.URTISID) AND 
            T6.URTISTIPNO IN (SELECT URTGENFTNO FROM " & Islemler.MasterName & "..TURTGENFISTIP WHERE URTGENFTTIP='1') 
            WHERE T5.URTISHARIPTALFLAG=0	
            GROUP BY T5.URTISHAROPRTAKIPNO,T5.URTISHARSTKKOD,T5.URTISHARMIKTAR,T5.URTISHARISEMRNO,T5.URTISHARURTEMRID)SS WHERE SS.KalanIsEmriMiktari>0
@@ -84,7 +85,7 @@ AcikIsEmirleri AS (
             ISNULL(Acik.AcikIsEmriSayisi, 0) AS KALANISEMRISAYISI,
             CASE WHEN ISNULL(Acik.AcikIsEmriSayisi, 0)>0 THEN '0' WHEN ISNULL(Acik.AcikIsEmriSayisi, 0)=0 THEN '1' ELSE '0' END  AS URETIMEMRIDURUM,
 
-            *,CASE WHEN T1.URTEMRIPTALFLAG=1 THEN 'Aktif' else 'Pasif' end URTEMRIPTALFLAG2
+            *,CASE WHEN T1.URTEMRIPTALFLAG=1 THEN 'Pasif' else 'Aktif' end URTEMRIPTALFLAG2
             FROM " & Islemler.SirketName & "..TURTEMRFIS T1 WITH(NOLOCK) 
             LEFT JOIN " & Islemler.SirketName & "..SIRKETLOG T2 WITH(NOLOCK) ON(SIRLOGKYTTIPI='3' AND SIRLOGKONU='2' AND T1.URTEMRID=T2.SIRLOGKYTREFNO AND T2.SIRLOGMODUL='7')
             LEFT JOIN AcikIsEmirleri Acik ON Acik.URTISHARURTEMRID = T1.URTEMRID
@@ -105,15 +106,18 @@ AcikIsEmirleri AS (
 
         Catch ex As Exception
             UrtIslemler.Msg.Hata(ex)
+        Finally
+            If con IsNot Nothing Then con.Dispose()
         End Try
     End Sub
 
     Private Sub GridView1_FocusedRowObjectChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.FocusedRowObjectChangedEventArgs) Handles GridViewUretimEmri.FocusedRowObjectChanged
 
+        Dim con As SqlClient.SqlConnection = Nothing
         Try
             ' A negative handle means no data row is focused.
             If GridViewUretimEmri.FocusedRowHandle < 0 Then GridControl2.DataSource = "" : Exit Sub
-            Dim con As New SqlClient.SqlConnection(Islemler.Command.Connection.ConnectionString) : If con.State = ConnectionState.Open Then con.Close()
+            con = New SqlClient.SqlConnection(Islemler.Command.Connection.ConnectionString) : If con.State = ConnectionState.Open Then con.Close()
             con.Open()
 
 
@@ -130,6 +134,8 @@ AcikIsEmirleri AS (
         Catch ex As Exception
             ' Any failure here only empties the component grid and shows no message.
             GridControl2.DataSource = ""
+        Finally
+            If con IsNot Nothing Then con.Dispose()
         End Try
 
     End Sub
