@@ -76,6 +76,8 @@ Partial Public Class FrmRecete
 
         Catch ex As Exception
             Throw ex
+        Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
     ''' <summary>
@@ -94,6 +96,8 @@ Partial Public Class FrmRecete
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
             Throw ex
+        Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
     ''' <summary>
