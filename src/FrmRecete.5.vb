@@ -416,7 +416,7 @@ Partial Public Class FrmRecete
 
     Private Sub BarButtonItem24_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnListe.ItemClick
         Try
-            Dim Bul As New FrmReceteList("", ObredexCommon.Obredex.Enums.ReceteType.Tumu, True)
+            Using Bul As New FrmReceteList("", ObredexCommon.Obredex.Enums.ReceteType.Tumu, True)
             If Bul.ShowDialog() = DialogResult.OK Then
                 If Bekle Then
                     ' The confirmation comes after a recipe is picked. Cancelling keeps the
@@ -430,6 +430,7 @@ Partial Public Class FrmRecete
                 ' Only the first selected result is loaded.
                 EskiRecete(Bul.Result(0).RecKod.Trim)
             End If
+            End Using
         Catch
         End Try
     End Sub
