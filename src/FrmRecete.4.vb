@@ -51,7 +51,7 @@ Partial Public Class FrmRecete
                                 ' picked item is used.
                                 dblA.Close()
                                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
-                                Dim f As New ObredexStokForms.FrmListStk(True)
+                                Using f As New ObredexStokForms.FrmListStk(True)
                                 If f.ShowDialog() = DialogResult.OK Then
 
                                     treelistRecete.SetFocusedRowCellValue(colUrunKodu, f.Result(0).StkKod.Trim)
@@ -60,6 +60,7 @@ Partial Public Class FrmRecete
                                     treelistRecete.SetFocusedRowCellValue("URTRECSATIRTIP", 1)
 
                                 End If
+                                End Using
                             End If
                         ElseIf nodeType.ToString = "2" Then
                             ' The same @veri value is compared with both URTRECKOD and
@@ -182,12 +183,13 @@ Partial Public Class FrmRecete
                 ' instead.
                 If sayi > 1 Or sayi = 0 Then
                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
-                    Dim f As New ObredexStokForms.FrmListStk(True)
+                    Using f As New ObredexStokForms.FrmListStk(True)
                     If f.ShowDialog = DialogResult.OK Then
                         txtmamkod.Text = f.Result(0).StkKod.Trim
                         txtmamcins.Text = f.Result(0).StkCinsi1.Trim
                         txtmambrm.SelectedItem = f.Result(0).StkBirim.Trim
                     End If
+                    End Using
                 Else
 
                     ' The command is reused, so @aranan from the count query is still attached and
