@@ -342,22 +342,23 @@ Partial Public Class FrmUretimEmri
 
     Private Sub btnListe_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnListe.ItemClick
         Try
-            Dim muh As New FrmUretimEmirList(True)
-            If muh.ShowDialog = Windows.Forms.DialogResult.OK Then
+            Using muh As New FrmUretimEmirList(True)
+                If muh.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-                ' When Bekle is set, the user must confirm before the chosen order replaces the
-                ' one on screen. Declining keeps the current order.
-                If Bekle Then
-                    If Msg.Sor(Msg.AskAdd, True) = Windows.Forms.DialogResult.OK Then
-                    Else
-                        Exit Sub
+                    ' When Bekle is set, the user must confirm before the chosen order replaces the
+                    ' one on screen. Declining keeps the current order.
+                    If Bekle Then
+                        If Msg.Sor(Msg.AskAdd, True) = Windows.Forms.DialogResult.OK Then
+                        Else
+                            Exit Sub
+                        End If
                     End If
+
+                    Eski(CInt(muh.Result(0).Id.ToString))
+
+
                 End If
-
-                Eski(CInt(muh.Result(0).Id.ToString))
-
-
-            End If
+            End Using
         Catch ex As Exception
 
         End Try
