@@ -148,6 +148,8 @@ Public Class UretimEmriYayinTestleri
     Public Sub Gantt_TeorikPlanIstasyonTakvimindeHesaplanirGerceklesenYuklenir()
         Dim Id As Integer
         Dim Istasyon = IstasyonEkle()
+        ' Mesai bitişi boş bırakılmış: varsayılan mesai bitişi geçerlidir.
+        Sorgu("INSERT INTO {db}..TMAKINEMESAI (MAKMESMAKKOD, MAKMESBASSAAT, MAKMESBITSAAT) VALUES (@p0, '08:00', '')", Istasyon)
         Dim Stok = Benzersiz("M")
         Dim frm = EmirAc(Id, Sub(e)
                                  Sorgu("INSERT INTO {db}..TURTRECKART (URTRECKOD, URTRECMAMKOD, URTRECCALFLAG) VALUES (@p0, @p0, 1)", Stok)
@@ -162,6 +164,7 @@ Public Class UretimEmriYayinTestleri
                      Assert.Equal(Kok("GANTTID"), Opr("USTID"))
                      Assert.Equal(Istasyon & " Adı", Opr("KAYNAK").ToString)
                      Assert.True(CDate(Opr("BITTAR")) > CDate(Opr("BASTAR")))
+                     Assert.True(CDate(Opr("BITTAR")) < CDate(Opr("BASTAR")).AddDays(4))
                      Assert.True(CDate(Kok("BITTAR")) >= CDate(Opr("BITTAR")))
                      frm.btnTumunuDaraltGant.PerformClick()
                      frm.btnTümünüGenisletGant.PerformClick()
