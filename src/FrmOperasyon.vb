@@ -340,8 +340,8 @@ VALUES(@KOD,@ISTKOD)"
             txtSonrakiOperasyon.Text = ""
             txtKaliteKontrol.Text = ""
             txtVarsayilanIstasyon.Text = ""
-            For h = 0 To GridViewMakineler.DataRowCount - 1
-                GridViewMakineler.SetRowCellValue(h, "MAKCHECK", False)
+            For h = 0 To dtIstasyon.Rows.Count - 1
+                dtIstasyon(h)("MAKCHECK") = False
             Next
             txtoprkod.Properties.ReadOnly = False
             ' A new record has nothing to delete yet.
