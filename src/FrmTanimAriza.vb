@@ -37,8 +37,9 @@ Public Class FrmTanimAriza
             ' Later methods reopen the connection only when it is closed and leave it open.
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
-            Me.Close()
+            AddHandler Me.Shown, Sub() Me.Close()
         End Try
     End Sub
     Sub yeni()
