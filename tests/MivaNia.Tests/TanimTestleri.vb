@@ -13,7 +13,9 @@ Public Class TanimTestleri
                      frm.txtAciklama.Text = Aciklama
                      frm.GridView2.SelectRow(Satir(frm.GridView2, "MAKKOD", Istasyon))
                      frm.btnKaydet.PerformClick()
+                     frm.btnKaydet.PerformClick()
                  End Sub)
+        Assert.Equal(1, Sorgu("SELECT COUNT(*) FROM {db}..TARIZATAN WHERE ARTANACIKLAMA = @p0", Aciklama))
         Dim Id = Sorgu("SELECT ARTANID FROM {db}..TARIZATAN WHERE ARTANACIKLAMA = @p0", Aciklama)
         Assert.NotNull(Id)
         Assert.Equal(Istasyon, Sorgu("SELECT ARISTMAKKOD FROM {db}..TARIZAIST WHERE ARISTARID = @p0", Id))
@@ -126,6 +128,8 @@ Public Class TanimTestleri
         Calistir(Sub()
                      frm.Eski(Kod)
                      frm.btnSil.PerformClick()
+                     Assert.Equal("", frm.txtKod.Text)
+                     Assert.Throws(Of Exception)(Function() Satir(frm.GridView1, "OPRKOD", Kod))
                      frm.Close()
                  End Sub)
         Assert.Equal(0, Sorgu("SELECT COUNT(*) FROM {db}..TOPERATOR WHERE OPRKOD = @p0", Kod))
