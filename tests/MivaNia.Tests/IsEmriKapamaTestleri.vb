@@ -141,10 +141,17 @@ URTISHARSTKBRM, URTISHARMIKTAR, URTISHARISTASYON, URTISHAROPERASYON, URTISHARDEP
     <Fact>
     Public Sub Liste_IsEmriYayindanKaldirilir()
         Dim Takip = IsEmriYayinla()
+        ' Birimde 2, toplam 20 gereken hammaddenin emrin iki deposundaki bakiyesi 1 (operasyon deposu) + 18: eksik.
+        Dim Emir = Sorgu("SELECT URTISHARURTEMRID FROM {db}..TURTISHAR WHERE URTISHAROPRTAKIPNO = @p0", Takip)
+        Dim Stok = Sorgu("SELECT URTISHARSTKKOD FROM {db}..TURTISHAR WHERE URTISHAROPRTAKIPNO = @p0", Takip)
+        Sorgu("INSERT INTO {db}..TURTEMRHAR (URTEMRHARFISID, URTEMRHARUSTKOD, URTEMRHARSTKKOD, URTEMRHARMIKTAR) VALUES (@p0, @p1, @p1, 10), (@p0, @p1, @p2, 20);
+INSERT INTO {db}..TURTEMRDEP (URTEMRDEPEMRID, URTEMRDEPDEPKOD) VALUES (@p0, 'MERKEZ'), (@p0, 'YAN');
+INSERT INTO {db}..STKHAR (STKHARSTKKOD, STKHARANADEPO, STKHARGCFLAG, STKHARMIKTAR) VALUES (@p2, 'MERKEZ', 1, 1), (@p2, 'YAN', 1, 18)", Emir, Stok, Benzersiz("H"))
         Dim frm = Ac(Of FrmIsEmriHarList)("Açık İş Emri Listesi")
         Cevapla(DialogResult.Yes)
         Calistir(Sub()
                      Dim Liste = frm.UserIsEmriHarList1.GridViewIsEmirleri
+                     Assert.Equal("Malzeme Bekliyor", Liste.GetRowCellDisplayText(Satir(Liste, "URTISHAROPRTAKIPNO", Takip), "DURUM"))
                      Liste.ClearSelection()
                      Liste.SelectRow(Satir(Liste, "URTISHAROPRTAKIPNO", Takip))
                      frm.btnIsEmriYayindanKaldir.PerformClick()
