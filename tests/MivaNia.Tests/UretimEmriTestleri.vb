@@ -239,6 +239,41 @@ Public Class UretimEmriTestleri
                  End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Kaydedilmiş emirde altı boş bir satıra (reçete tipine çevrilmiş diğer hammadde) Satır Ekle ile 2 adet reçete eklenir: reçete 3 adet
+    ''' yarı mamul içerir, yarı mamulün her biri 2 hammadde. Eklenen satır boş satırın altına numaralanır; hammadde 2 x 3 x 2 = 12'dir.
+    ''' </summary>
+    <Fact>
+    Public Sub Emir_BosSatiraReceteEklenirAltNumaraAlirIcMiktarlarUstSatirlaCarpilir()
+        Dim K = EmirKur(), Ayak = Benzersiz("AYK")
+        Sorgu("UPDATE {db}..TURTRECDETAY SET URTRECSATIRTIP = 2 WHERE URTRECKOD = @p0 AND URTRECSTKKOD = @p1", K(2), K(3))
+        Sorgu("INSERT INTO {db}..TURTRECKART (URTRECKOD, URTRECACIKLAMA, URTRECTIPI, URTRECCALFLAG, URTRECMAMKOD, URTRECMAMBRM) VALUES (@p0, 'Ayak', 2, 1, @p0, 'ADET')", Ayak)
+        Sorgu("INSERT INTO {db}..TURTRECDETAY (URTRECKOD, URTRECKEY, URTRECPARENT, URTRECSATIRTIP, URTRECSTKKOD, URTRECSTKCINS, URTRECSTKBRM, URTRECMIKTAR, URTRECOPR) VALUES
+               (@p0, 0, 0, 1, @p0, 'Ayak', 'ADET', 1, ''), (@p0, 0, 1, 2, @p1, 'Tabla', 'ADET', 3, '')", Ayak, K(1))
+        Sorgu("UPDATE {db}..TURTRECDETAY SET URTRECACIKLAMA = '' WHERE URTRECKOD IN (@p0, @p1)", Ayak, K(1))
+        Dim frm = EmriAc()
+        Hesapla(frm, K)
+        Calistir(Sub() frm.btnKaydet.PerformClick())
+        Dim Id = CInt(Calistir(Function() frm.txtRefNo.Text))
+        DiyalogdaYap(Of FrmUretimEmriBilesenEkle)(Sub(d)
+                                                     d.txtBilesenTipi.EditValue = 2
+                                                     d.txtStkKod.Text = Ayak
+                                                     d.txtStkKod.PerformKeyDown(Keys.Enter)
+                                                     d.txtMiktar.EditValue = 2D
+                                                     d.txtAciklama.Text = "Ek"
+                                                     Cevapla(DialogResult.Yes)
+                                                     d.BeginInvoke(New MethodInvoker(AddressOf d.btnKaydet.PerformClick))
+                                                 End Sub)
+        Calistir(Sub()
+                     frm.TreeListUretimEmri.FocusedNode = frm.TreeListUretimEmri.Nodes.Single.Nodes(1)
+                     frm.btnSatirEkle.PerformClick()
+                     frm.Close()
+                 End Sub)
+        Dim OgeNo = Sorgu("SELECT URTEMRHAROGENO FROM {db}..TURTEMRHAR WHERE URTEMRHARFISID = @p0 AND URTEMRHARSTKKOD = @p1", Id, K(3)).ToString
+        Assert.Equal(OgeNo & ".1", Sorgu("SELECT URTEMRHAROGENO FROM {db}..TURTEMRHAR WHERE URTEMRHARFISID = @p0 AND URTEMRHARSTKKOD = @p1", Id, Ayak))
+        Assert.Equal(12D, CDec(Sorgu("SELECT URTEMRHARMIKTAR FROM {db}..TURTEMRHAR WHERE URTEMRHARFISID = @p0 AND URTEMRHAROGENO = @p1", Id, OgeNo & ".1.1.1")))
+    End Sub
+
     <Fact>
     Public Sub Emir_ReceteYokkenHesaplanmazPasifReceteAlinmazKaydedilmemisEkranSorar()
         Dim K = EmirKur()
