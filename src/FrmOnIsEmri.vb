@@ -295,7 +295,8 @@ and URTOPREMRID=@EMRID"
             GridControl2.DataSource = dtList
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
-
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
 
