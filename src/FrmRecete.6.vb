@@ -392,15 +392,13 @@ Partial Public Class FrmRecete
 
     Sub OperasyonSure()
         Try
-            Dim DtOpr As New DataTable
-            ' If the grid is not bound to a DataTable, DtOpr is Nothing and the loop throws; the
-            ' exception is swallowed and the tree row is left unchanged.
-            DtOpr = TryCast(GridControl3.DataSource, DataTable)
             Dim oprsure As String = ""
             Dim setupsure As String = ""
             Dim fasonmaliyet As String = ""
             Dim oprmaliyet As String = ""
-            For i As Integer = 0 To DtOpr.Rows.Count - 1
+            ' The grid's rows are read, not the table's, so rows deleted but not yet accepted are
+            ' left out.
+            For i As Integer = 0 To GridViewOpr.DataRowCount - 1
                 ' The separator is added only once the accumulated string is non-empty, so the
                 ' first value has no leading separator.
                 oprsure += (If(oprsure.ToString.Trim = "", "", UrtIslemler.OpratorAyrac) & GridViewOpr.GetRowCellValue(i, "URTRECOPRSURE").ToString.Trim)
