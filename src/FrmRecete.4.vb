@@ -285,7 +285,7 @@ Partial Public Class FrmRecete
                     SipDt = TryCast(GridControl3.DataSource, DataTable)
                     Dim SipEv As String = ""
                     Dim SatirTip As String = ""
-                    For i As Integer = 0 To SipDt.Rows.Count - 1
+                    For i As Integer = 0 To GridViewOpr.DataRowCount - 1
                         SipEv = SipEv + If(SipEv.ToString.Trim = "", "", UrtIslemler.OpratorAyrac) + GridViewOpr.GetRowCellValue(i, "URTROTAKOD").ToString.Trim
                     Next
 
@@ -325,7 +325,7 @@ from " + Islemler.SirketName + "..TURTROTAGRUP WITH(NOLOCK) WHERE URTGRUPKOD=@gr
                         SipDt = TryCast(GridControl3.DataSource, DataTable)
                         For p As Integer = 0 To dt.Rows.Count - 1
                             Dim SipEv As String = ""
-                            For i As Integer = 0 To SipDt.Rows.Count - 1
+                            For i As Integer = 0 To GridViewOpr.DataRowCount - 1
                                 If dt(p)(0).ToString().Trim() = GridViewOpr.GetRowCellValue(i, "URTROTAKOD").ToString.Trim Then
                                     Continue For
                                 End If
