@@ -277,6 +277,13 @@ Public Class ReceteTanimTestleri
                      frm.GridViewOpr.FocusedRowHandle = 0
                      frm.btnSatirSil.PerformClick()
                      Assert.Equal(A, Ham("URTRECOPR"))
+                     Assert.Equal("0", Ham("URTRECOPRSURE").ToString)
+                     frm.txtoperasyon.EditValue = B
+                     frm.txtoperasyon.PerformClick(frm.txtoperasyon.Properties.Buttons(1))
+                     frm.GridViewOpr.FocusedRowHandle = 1
+                     frm.GridViewOpr.SelectRow(1)
+                     frm.btnYukari.PerformClick()
+                     Assert.Equal(B & ";" & A, Ham("URTRECOPR"))
                      frm.SimpleButton4.PerformClick()
                      frm.SimpleButton5.PerformClick()
                      frm.Bekle = False
