@@ -33,7 +33,7 @@ Public Class FrmUretimEmriBilesenEkle
 
     End Sub
 
-    Private Sub FrmUrettryimEmriBilesenEkle_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmUretimEmriBilesenEkle_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             ' IDs 1 and 2 are stored as URTEMRHARSATIRTIP, and EkleAltReceteler treats row type 2
             ' as a sub-recipe. The two must stay in step.
