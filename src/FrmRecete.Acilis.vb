@@ -11,7 +11,7 @@ Partial Public Class FrmRecete
     ''' Fills the lookup lists and view settings. Errors in the first two blocks are swallowed so
     ''' the later blocks still run; only the last block reports its error.
     ''' </summary>
-    Public Sub NewMethod()
+    Public Sub ListeleriHazirla()
         ' Binds the tree to DtRecDet once; EskiRecete and YeniRecete refill this same table rather
         ' than replacing it.
         treelistRecete.DataSource = DtRecDet
@@ -272,7 +272,7 @@ vbLf &
 
                 Dim adp As New SqlDataAdapter(cmd)
                 ' Rows are cleared and refilled in the same DtRecDet instance, so the tree bound
-                ' to it in NewMethod keeps its binding.
+                ' to it in ListeleriHazirla keeps its binding.
                 DtRecDet.Rows.Clear()
                 adp.Fill(DtRecDet)
                 treelistRecete.Nodes.Clear()

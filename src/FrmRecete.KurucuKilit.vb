@@ -23,7 +23,7 @@ Partial Public Class FrmRecete
 
     Public Sub New()
         InitializeComponent()
-        NewMethod()
+        ListeleriHazirla()
     End Sub
 
     ''' <summary>
@@ -101,12 +101,12 @@ Partial Public Class FrmRecete
         End Try
     End Sub
     ''' <summary>
-    ''' Starts a new recipe from a given model. NewMethod and YeniRecete run before the model's
+    ''' Starts a new recipe from a given model. ListeleriHazirla and YeniRecete run before the model's
     ''' values are copied in, so the assignments below are what the editors show.
     ''' </summary>
     Sub New(ByVal Recete As TURTRECKART)
         InitializeComponent()
-        NewMethod()
+        ListeleriHazirla()
         YeniRecete()
         ' The tree is bound straight to the model's detail rows, so edits in the tree go into
         ' Recete.TURTRECDETAY.
