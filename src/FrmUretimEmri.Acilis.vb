@@ -221,7 +221,7 @@ URTROTAKISAKOD FROM " & Islemler.SirketName & "..TURTROTA WITH(NOLOCK) ORDER BY 
     ''' Bekle True means the screen holds unsaved work. Only an OK answer lets the new order replace
     ''' it.
     ''' </summary>
-    Private Sub BarButtonItem2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYeni.ItemClick
+    Private Sub btnYeni_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYeni.ItemClick
         Try
             If Bekle = True Then
                 If Msg.Sor(Msg.AskNew, False) = DialogResult.OK Then
