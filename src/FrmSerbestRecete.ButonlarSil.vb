@@ -102,7 +102,7 @@ Partial Public Class FrmSerbestRecete
         End Try
     End Sub
 
-    Private Sub BarButtonItem20_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnBekleyen.ItemClick
+    Private Sub btnBekleyen_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnBekleyen.ItemClick
         Try
 
         Catch ex As Exception
