@@ -177,7 +177,7 @@ Partial Public Class FrmUretimEmri
         End Try
     End Sub
 
-    Private Sub ButtonEdithammaddedepo_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles txtMamDepo.ButtonClick
+    Private Sub txtMamDepo_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles txtMamDepo.ButtonClick
         Try
             Dim muh As New FrmListDepo()
             If muh.ShowDialog = Windows.Forms.DialogResult.OK Then
