@@ -463,7 +463,7 @@ Partial Public Class FrmUretimEmri
     End Sub
 
     ''' <summary>Yayınlanmış talep satırları düzenlenemez.</summary>
-    Private Sub GridView1_ShowingEditor(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub GridViewSatTalepTop_ShowingEditor(sender As Object, e As System.ComponentModel.CancelEventArgs)
         Try
             Dim view = UserTopluTalep1.GridViewSatTalepTop
             If view.FocusedRowHandle >= 0 AndAlso lockedRowsSatinalma.Contains(view.GetRowCellValue(view.FocusedRowHandle, "TALID").ToString) Then e.Cancel = True

@@ -142,6 +142,6 @@ Partial Public Class FrmUretimEmri
         AddHandler UserTopluTalep1.DataSourceChanged, AddressOf GridViewSatTalepTop_DataSourceChanged
         AddHandler UserTopluTalep1.SelectionChanged, AddressOf GridViewSatTalepTop_SelectionChanged
         AddHandler UserTopluTalep1.RowCellStyle, AddressOf GridViewSatTalepTop_RowCellStyle
-        AddHandler UserTopluTalep1.ShowingEditor, AddressOf GridView1_ShowingEditor
+        AddHandler UserTopluTalep1.ShowingEditor, AddressOf GridViewSatTalepTop_ShowingEditor
     End Sub
 End Class
