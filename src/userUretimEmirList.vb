@@ -155,7 +155,7 @@ AcikIsEmirleri AS (
         End Try
     End Sub
 
-    Private Sub GridViewIsEmirleri_RowCellStyle(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs) Handles GridViewUretimEmri.RowCellStyle
+    Private Sub GridViewUretimEmri_RowCellStyle(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs) Handles GridViewUretimEmri.RowCellStyle
         Try
             ' Only data rows are coloured, and the status arrives as the strings '0' or '1'.
             If e.Column.FieldName = "URETIMEMRIDURUM" And e.RowHandle >= 0 Then
