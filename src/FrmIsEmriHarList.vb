@@ -953,9 +953,9 @@ WHERE SIPHARAKFLAG='" & ObredexCommon.Obredex.Enums.Satinalma.Fark1Tip.Acik & "'
 
                         End With
 
-                        Dim ManegeUrt As New ManageUretim(komut, MasterName, KulKod, SirketName)
+                        Dim ManageUrt As New ManageUretim(komut, MasterName, KulKod, SirketName)
 
-                        ManegeUrt.InsertUrtLog(Now, UrtLogKonu.SatinalmaTalebiYayinla, URTISHARSTKKOD, , URTEMRID, 0, KulKod, URTISHAROPRTAKIPNO & " Takip Numaralı Operasyon İçin Satınalma Talebi Yayınlandı.", , , , , 0, 0, 0, 0, 0, URTISHAROPRTAKIPNO)
+                        ManageUrt.InsertUrtLog(Now, UrtLogKonu.SatinalmaTalebiYayinla, URTISHARSTKKOD, , URTEMRID, 0, KulKod, URTISHAROPRTAKIPNO & " Takip Numaralı Operasyon İçin Satınalma Talebi Yayınlandı.", , , , , 0, 0, 0, 0, 0, URTISHAROPRTAKIPNO)
 
 
                     End If
@@ -1012,7 +1012,7 @@ WHERE SIPHARAKFLAG='" & ObredexCommon.Obredex.Enums.Satinalma.Fark1Tip.Acik & "'
                 Baglan.Open()
                 Dim komut As New SqlCommand
                 komut.Connection = Baglan
-                Dim ManegeUrt As New ManageUretim(komut, MasterName, KulKod, SirketName)
+                Dim ManageUrt As New ManageUretim(komut, MasterName, KulKod, SirketName)
 
                 Dim URTISHARSTKKOD = UserIsEmriHarList1.GridViewIsEmirleri.GetFocusedRowCellValue("URTISHARSTKKOD").ToString
                 ' Converted through ToString, so an empty cell throws and is reported by Msg.Hata.
@@ -1021,7 +1021,7 @@ WHERE SIPHARAKFLAG='" & ObredexCommon.Obredex.Enums.Satinalma.Fark1Tip.Acik & "'
                 Dim URTISHAROPRTAKIPNO As String = UserIsEmriHarList1.GridViewIsEmirleri.GetFocusedRowCellValue("URTISHAROPRTAKIPNO").ToString
 
                 If URTISHARSTKKOD <> "" And URTISHARMIKTAR > 0 And URTEMRID > 0 Then
-                    GridControl1.DataSource = ManegeUrt.UretimEmriReceteBilesenGetir(URTISHARSTKKOD, URTEMRID, URTISHARMIKTAR, komut, URTISHAROPRTAKIPNO)
+                    GridControl1.DataSource = ManageUrt.UretimEmriReceteBilesenGetir(URTISHARSTKKOD, URTEMRID, URTISHARMIKTAR, komut, URTISHAROPRTAKIPNO)
                 Else
                     GridControl1.DataSource = ""
                 End If
@@ -1120,7 +1120,7 @@ WHERE SIPHARAKFLAG='" & ObredexCommon.Obredex.Enums.Satinalma.Fark1Tip.Acik & "'
                     Baglan.Open()
                     Dim komut5 As New SqlCommand
                     komut5.Connection = Baglan
-                    Dim ManegeUrt As New ManageUretim(komut5, MasterName, KulKod, SirketName)
+                    Dim ManageUrt As New ManageUretim(komut5, MasterName, KulKod, SirketName)
 
                     Dim seciliSatirlar() As Integer = UserIsEmriHarList1.GridViewIsEmirleri.GetSelectedRows()
                     For Each selectedRowHandle As Integer In seciliSatirlar
@@ -1186,7 +1186,7 @@ WHERE SIPHARAKFLAG='" & ObredexCommon.Obredex.Enums.Satinalma.Fark1Tip.Acik & "'
                             komut5.Parameters.Clear()
 
 
-                            ManegeUrt.InsertUrtLog(Now, UrtLogKonu.IsEmriIptal, , , CType(URTEMRID, Integer), 0, KulKod, URTISHAROPRTAKIPNO & " Takip Numaralı Operasyon İptal Edildi.",,,,,,,,,,, URTISHAROPRTAKIPNO)
+                            ManageUrt.InsertUrtLog(Now, UrtLogKonu.IsEmriIptal, , , CType(URTEMRID, Integer), 0, KulKod, URTISHAROPRTAKIPNO & " Takip Numaralı Operasyon İptal Edildi.",,,,,,,,,,, URTISHAROPRTAKIPNO)
 
                         End If
                     Next
