@@ -100,9 +100,9 @@ Partial Public Class FrmUretimEmri
                 If Not tamamTeslim Then
                     Dim simdi = DateTime.Now
                     ganttRow("BITTAR") = GerceklesenGanttGecerliBitis(gercekBaslangic.Value, simdi)
-                    Dim tempinSuresi = Math.Max(0.0, GerceklesenGanttSatinalmaDakikasi(gercekBaslangic.Value, simdi))
-                    ganttRow("GERCEKSUREDAKIKA") = tempinSuresi
-                    ganttRow("GERCEKSURE") = GerceklesenGanttDakikaMetni(tempinSuresi)
+                    Dim teminSuresi = Math.Max(0.0, GerceklesenGanttSatinalmaDakikasi(gercekBaslangic.Value, simdi))
+                    ganttRow("GERCEKSUREDAKIKA") = teminSuresi
+                    ganttRow("GERCEKSURE") = GerceklesenGanttDakikaMetni(teminSuresi)
                 End If
             End If
 
