@@ -3,7 +3,7 @@
 ' after CustomTaskDisplayText and CustomDrawTask; hovering a bar raises TaskToolTipShowing.
 Imports DevExpress.Utils
 Imports DevExpress.Utils.Drawing
-Imports DevExpress.XtraGantt.Drawing
+Imports DevExpress.XtraGantt.Chart.Item.Task
 Imports DevExpress.XtraTreeList
 Imports DevExpress.XtraTreeList.Nodes
 Imports DevExpress.XtraEditors.Repository
@@ -103,7 +103,7 @@ Namespace DevExpress.XtraGantt
         Inherits EventArgs
         Private ReadOnly _texts As CustomTaskDisplayTextEventArgs
 
-        Friend Sub New(node As GanttControlNode, cache As GraphicsCache, info As GanttTaskInfo, texts As CustomTaskDisplayTextEventArgs, duration As TimeSpan?)
+        Friend Sub New(node As GanttControlNode, cache As GraphicsCache, info As GanttChartTaskInfo, texts As CustomTaskDisplayTextEventArgs, duration As TimeSpan?)
             Me.Node = node
             Me.Cache = cache
             Me.Info = info
@@ -113,7 +113,7 @@ Namespace DevExpress.XtraGantt
 
         Public ReadOnly Property Node As GanttControlNode
         Public ReadOnly Property Cache As GraphicsCache
-        Public ReadOnly Property Info As GanttTaskInfo
+        Public ReadOnly Property Info As GanttChartTaskInfo
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property Duration As TimeSpan?
         Public ReadOnly Property Progress As Double
@@ -306,7 +306,7 @@ Namespace DevExpress.XtraGantt
                 If OptionsView.ShowHorzLines Then e.Graphics.DrawLine(SystemPens.ControlLight, 0, r.Bottom - 1, _chart.Width, r.Bottom - 1)
                 Dim start = AsDate(node.GetValue(ChartMappings.StartDateFieldName)), finish = AsDate(node.GetValue(ChartMappings.FinishDateFieldName))
                 Dim bStart = AsDate(node.GetValue(ChartMappings.BaselineStartDateFieldName)), bFinish = AsDate(node.GetValue(ChartMappings.BaselineFinishDateFieldName))
-                Dim info As New GanttTaskInfo With {.RowBounds = r, .BaselineStartDate = bStart, .BaselineFinishDate = bFinish,
+                Dim info As New GanttChartTaskInfo With {.RowBounds = r, .BaselineStartDate = bStart, .BaselineFinishDate = bFinish,
                     .ShapeBounds = BarBounds(r, start, finish, rg, r.Top + 4, r.Height - 10), .BaselineBounds = BarBounds(r, bStart, bFinish, rg, r.Bottom - 5, 3)}
                 If bStart.HasValue AndAlso bFinish.HasValue Then info.BaselineDuration = bFinish.Value - bStart.Value
                 Dim texts As New CustomTaskDisplayTextEventArgs(node) With {.RightText = Convert.ToString(node.GetValue(ChartMappings.TextFieldName))}
@@ -348,9 +348,9 @@ Namespace DevExpress.XtraGantt
 
 End Namespace
 
-Namespace DevExpress.XtraGantt.Drawing
+Namespace DevExpress.XtraGantt.Chart.Item.Task
 
-    Public Class GanttTaskInfo
+    Public Class GanttChartTaskInfo
         Public Property RowBounds As Rectangle
         Public Property ShapeBounds As RectangleF
         Public Property BaselineBounds As RectangleF
