@@ -140,7 +140,7 @@ Partial Public Class FrmUretimEmri
                         komut.ExecuteNonQuery()
                         komut.Parameters.Clear()
                         UretimEmriLog.InsertUrtLog(Now, UrtLogKonu.UretimEmriMalzemeSil, Stokkod, "", CInt(txtRefNo.Text.Trim), 0, Islemler.KulKod, OgeNo & " Öge Numaralı Malzeme Satırı Silindi.", "", "", "", "", 0, 0, 0, 0, 0, "")
-                        Bildirim.BildirimYaz(7, 101, 3, txtStkKod.Text.Trim, CInt(txtRefNo.Text.Trim), "")
+                        Bildirim.BildirimYaz(BildirimIslem.Uretim, UrtLogKonu.UretimEmriMalzemeSil, NotifyType.BaskaKonu, txtStkKod.Text.Trim, CInt(txtRefNo.Text.Trim), "")
                     Else
                         komut.CommandText = "DELETE FROM " & Islemler.SirketName & "..TURTEMRHAR WHERE URTEMRHARFISID=@FisId AND URTEMRHAROGENO=@OgeNo AND URTEMRHARSTKKOD=@StokKod"
                         komut.ExecuteNonQuery()
@@ -150,7 +150,7 @@ Partial Public Class FrmUretimEmri
                         ' to the log and notification writers.
                         komut.Parameters.Clear()
                         UretimEmriLog.InsertUrtLog(Now, UrtLogKonu.UretimEmriReceteSil, Stokkod, "", CInt(txtRefNo.Text.Trim), 0, Islemler.KulKod, OgeNo & " Öge Numaralı Reçete Satırı Silindi.", "", "", "", "", 0, 0, 0, 0, 0, "")
-                        Bildirim.BildirimYaz(7, 103, 3, txtStkKod.Text.Trim, CInt(txtRefNo.Text.Trim), "")
+                        Bildirim.BildirimYaz(BildirimIslem.Uretim, UrtLogKonu.UretimEmriReceteSil, NotifyType.BaskaKonu, txtStkKod.Text.Trim, CInt(txtRefNo.Text.Trim), "")
                     End If
                     ' The tree is reloaded from the database so it matches the rows just deleted.
                     Eski(CInt(txtRefNo.Text.Trim))

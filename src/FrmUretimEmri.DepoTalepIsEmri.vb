@@ -430,7 +430,7 @@ WHERE SIPFISREFNO=(SELECT SIPHARREFNO FROM " & Islemler.SirketName & "..SIPHAR W
                         ' new number below never match the locked list.
                         If Not lockedRowsDepodanTuketilecek.Contains(HarDoldur.TALHARTAKIPNO) Then
                             mng.InsertUrtLog(Now, UrtLogKonu.YeniGirdi, HarDoldur.TALHARSTKKOD, "", UretimEmriRefNo, CStr(DepTalRefNo), Islemler.KulKod, HarDoldur.TALHARSTKKOD & " Kodlu Stok İçin Depo Talebi Yayinlandi.", "", "", "", "", 0, 0, 0, 0, 0, HarDoldur.TALHARTAKIPNO)
-                            ManageBildirim.BildirimYaz(7, 300, 3, HarDoldur.TALHARSTKKOD, UretimEmriRefNo, "")
+                            ManageBildirim.BildirimYaz(BildirimIslem.Uretim, UrtLogKonu.YeniGirdi, NotifyType.BaskaKonu, HarDoldur.TALHARSTKKOD, UretimEmriRefNo, "")
                         End If
                     Next
 

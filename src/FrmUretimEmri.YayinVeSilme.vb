@@ -368,7 +368,7 @@ Partial Public Class FrmUretimEmri
                 mnr.InsertUrtLog(Now, ObredexCommon.Obredex.Enums.UrtLogKonu.FışSil, "", "", ID, 0, Islemler.KulKod, txtEvrakNo1.Text.Trim & " Numaralı Üretim Emri Silindi.", "", "", "", "", 0, 0, 0, 0, 0, "")
 
                 Dim bildirim As New ManageBildirim(komutText, Islemler.MasterName, Islemler.KulKod, Islemler.KulAdi, Islemler.SirketName)
-                bildirim.BildirimYaz(7, 3, 3, "", ID, "")
+                bildirim.BildirimYaz(BildirimIslem.Uretim, UrtLogKonu.FışSil, NotifyType.BaskaKonu, "", ID, "")
 
                 Transaction.Commit()
 
@@ -480,7 +480,7 @@ Partial Public Class FrmUretimEmri
                     mng.InsertUrtLog(Now, UrtLogKonu.SatinalmaTalebiYayinla, Talep.TALSTKKOD, "", UretimEmriRefNo, CInt(Yazilan.Rows(0)("TALID")), Islemler.KulKod, Talep.TALSTKKOD & " Kodlu Stok İçin Satınalma Talebi Yayınlandı.", "", "", "", "", 0, 0, 0, 0, 0, Talep.TALTAKIPNO)
                 Next
                 Dim bildirim As New ManageBildirim(komut, Islemler.MasterName, Islemler.KulKod, Islemler.KulAdi, Islemler.SirketName)
-                bildirim.BildirimYaz(7, 301, 3, "", UretimEmriRefNo, "")
+                bildirim.BildirimYaz(BildirimIslem.Uretim, UrtLogKonu.SatinalmaTalebiYayinla, NotifyType.BaskaKonu, "", UretimEmriRefNo, "")
                 tra.Commit()
             Catch ex As Exception
                 Try
@@ -618,7 +618,7 @@ URTEMRISOPRBASTAR=@BASTAR, URTEMRISOPRBITTAR=@BITTAR, URTEMRISOPRSURE=@SURE, URT
                 komut.ExecuteNonQuery()
                 komut.Parameters.Clear()
                 Dim bildirim As New ManageBildirim(komut, Islemler.MasterName, Islemler.KulKod, Islemler.KulAdi, Islemler.SirketName)
-                bildirim.BildirimYaz(7, 300, 3, "", UretimEmriRefNo, "")
+                bildirim.BildirimYaz(BildirimIslem.Uretim, UrtLogKonu.YeniGirdi, NotifyType.BaskaKonu, "", UretimEmriRefNo, "")
                 tra.Commit()
             Catch ex As Exception
                 Try
@@ -713,7 +713,7 @@ URTEMRISOPRBASTAR=@BASTAR, URTEMRISOPRBITTAR=@BITTAR, URTEMRISOPRSURE=@SURE, URT
                 Dim mnr As New ManageUretim(komutText, Islemler.MasterName, Islemler.KulKod, Islemler.SirketName)
                 mnr.InsertUrtLog(Now, ObredexCommon.Obredex.Enums.UrtLogKonu.OperasyonSil, stk, "", txtRefNo.Text.Trim, 0, Islemler.KulKod, isemirno & " Numaralı İş Emrine Ait " & opr & " Adlı Operasyon Silindi.", "", "", "", "", 0, 0, 0, 0, 0, turref)
                 Dim bildirim As New ManageBildirim(komutText, Islemler.MasterName, Islemler.KulKod, Islemler.KulAdi, Islemler.SirketName)
-                bildirim.BildirimYaz(7, 202, 3, stk, txtRefNo.Text.Trim, "")
+                bildirim.BildirimYaz(BildirimIslem.Uretim, UrtLogKonu.OperasyonSil, NotifyType.BaskaKonu, stk, txtRefNo.Text.Trim, "")
 
                 IsEmirleriniGetir(txtRefNo.Text.Trim, komutText)
 
