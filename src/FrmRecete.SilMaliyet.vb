@@ -302,7 +302,7 @@ Partial Public Class FrmRecete
                         ManUrt.InsertUrtLog(Now(), UrtLogKonu.ReceteTanim, RecKod, "", 0, 0, Islemler.KulKod, RecKod & " Kodlu Reçete Silindi.", "", "", "", "", 0, 0, 0, 0, 0, "")
 
                         Dim blg As New ObredexCommon.Obredex.Data.TTech.Manage.ManageBildirim(Komut, Islemler.MasterName, Islemler.KulKod, Islemler.KulAdi, Islemler.SirketName)
-                        blg.BildirimYaz(7, 501, 3, RecKod, 0, "")
+                        blg.BildirimYaz(BildirimIslem.Uretim, UrtLogKonu.ReceteTanim, NotifyType.BaskaKonu, RecKod, 0, "")
 
                         myTrans.Commit()
                         If Baglan.State = ConnectionState.Open Then Baglan.Close()
