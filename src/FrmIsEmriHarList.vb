@@ -820,7 +820,7 @@ WHERE SIPHARAKFLAG='" & ObredexCommon.Obredex.Enums.Satinalma.Fark1Tip.Acik & "'
 
                     Dim ManageBldrm As New ManageBildirim(komut, MasterName, KulKod, KulAdi, SirketName)
 
-                    ManageBldrm.BildirimYaz(7, UrtLogKonu.IsEmriOperasyonYayindanKaldir, 3, URTISHAROPRTAKIPNO, URTEMRID)
+                    ManageBldrm.BildirimYaz(BildirimIslem.Uretim, UrtLogKonu.IsEmriOperasyonYayindanKaldir, NotifyType.BaskaKonu, URTISHAROPRTAKIPNO, URTEMRID)
 
                 Next
                 Msg.Mesaj("Seçili İş Emirlerini Yayından Kaldırıldı ... ", False)
