@@ -233,7 +233,7 @@ Public Class FrmUretimEmriBilesenEkle
                 ManageUretim.InsertUrtLog(Now, Enums.UrtLogKonu.EkstremParamDegisti, txtStkKod.Text, "", UrtEmrId, 0, Islemler.KulKod, txtUstStkKod.Text.Trim & " Kodlu Satır İçin " & txtStkKod.Text.Trim() & " Kodlu Reçete(Öge No : " & OgeNo & ") Eklendi.", "", "", "", "", CDec(con.DecimalToSting(CDec(txtMiktar.Text))), 0D, 0D, 0D, 0D, "")
                 Dim manageBildirim As New ObredexCommon.Obredex.Data.PrileZo.Manage.ManageBildirim(Komut, Islemler.MasterName, Islemler.KulKod, Islemler.KulAdi, Islemler.SirketName)
                 ' Only the recipe branch writes a notification. The material branch only logs.
-                manageBildirim.BildirimYaz(7, Enums.UrtLogKonu.EkstremParamDegisti, NotifyType.BaskaKonu, txtStkKod.Text.Trim, UrtEmrId, "")
+                manageBildirim.BildirimYaz(BildirimIslem.Uretim, Enums.UrtLogKonu.EkstremParamDegisti, NotifyType.BaskaKonu, txtStkKod.Text.Trim, UrtEmrId, "")
 
             End If
 

@@ -187,7 +187,7 @@ Public Class FrmUretimEmriOperasyonEkle
             'İşlem Bildirimi
             '------------------------------------------------------------------------------------------
             Dim Bildirim = New ManageBildirim(komut, Islemler.MasterName, Islemler.KulKod, Islemler.KulAdi, Islemler.SirketName)
-            Bildirim.BildirimYaz(7, 3, 3, URTEMRISOPRBILKOD, URTEMRISOPREMRID, "")
+            Bildirim.BildirimYaz(BildirimIslem.Uretim, 3, NotifyType.BaskaKonu, URTEMRISOPRBILKOD, URTEMRISOPREMRID, "")
             '-------------------------------------------------------------------------------------------
 
             DialogResult = System.Windows.Forms.DialogResult.OK

@@ -151,7 +151,7 @@ FROM " & SirketName & "..TURTEMRSATTALEP WHERE URTEMRTALTAKIPNO=@TALTAKIPNO"
             managerUretim.InsertUrtLog(Now, UrtLogKonu.SatinalmaTalep_Ekle, dtKontrol(0)("URTEMRTALSTKKOD").ToString.Trim, "", dtKontrol(0)("URTEMRTALEMRID"), URTEMRTALOODS, KulKod, dtKontrol(0)("URTEMRTALSTKKOD").ToString.Trim + " Kodlu Stok İçin Yeniden Satınalma Talebi Oluşturuldu.", "", "", "", "", 0D, 0D, 0D, 0D, 0D, "")
 
             Dim managerBildirim As New ManageBildirim(KodCommand, MasterName, KulKod, KulAdi, SirketName)
-            managerBildirim.BildirimYaz(BildirimIslem.SatınAlma, UrtLogKonu.SatinalmaTalep_Ekle, 3, dtKontrol(0)("URTEMRTALSTKKOD"), dtKontrol(0)("URTEMRTALEMRID"), "")
+            managerBildirim.BildirimYaz(BildirimIslem.SatınAlma, UrtLogKonu.SatinalmaTalep_Ekle, NotifyType.BaskaKonu, dtKontrol(0)("URTEMRTALSTKKOD"), dtKontrol(0)("URTEMRTALEMRID"), "")
 
             ' This signals success to the caller.
             Me.DialogResult = DialogResult.OK
