@@ -248,14 +248,14 @@ AND STKHARREFNO<>@RefNo"
                 Dim stkFisList As List(Of STKFIS) = New List(Of STKFIS)
                 stkFisList.Add(New STKFIS() With {.STKFISACIKLAMA1 = strAciklama1, .STKFISACIKLAMA2 = strAciklama2, .STKFISACIKLAMA3 = strAciklama3,
                                .STKFISANADEPO = strGirisDepo, .STKFISREFNO = iStokGirId, .STKFISEVRAKNO2 = strEvrakNo,
-                               .STKFISKAYNAK = 7, .STKFISISYKOD = ObredexCommon.Islemler.Ozellikler.IsyeriKodu, .STKFISOZKOD1 = txtOzKod1.Text.Trim(),
+                               .STKFISKAYNAK = ObredexCommon.Obredex.Enums.Moduller.Uretim, .STKFISISYKOD = ObredexCommon.Islemler.Ozellikler.IsyeriKodu, .STKFISOZKOD1 = txtOzKod1.Text.Trim(),
                                .STKFISOZKOD2 = txtOzkod2.Text.Trim(), .STKFISOZKOD3 = txtOzkod3.Text.Trim(), .STKFISSEVNO = ObredexCommon.Islemler.KulSevNo,
                                .STKFISTAR = txtTarih.EditValue, .STKFISTIPI = iMamulFisTip, .STKHARLIST = stkHarList})
 
                 Dim stkFisList1 As List(Of STKFIS) = New List(Of STKFIS)
                 stkFisList1.Add(New STKFIS() With {.STKFISACIKLAMA1 = strAciklama1, .STKFISACIKLAMA2 = strAciklama2, .STKFISACIKLAMA3 = strAciklama3,
                                .STKFISANADEPO = strCikisDepo, .STKFISREFNO = iStokCikId, .STKFISEVRAKNO2 = strEvrakNo,
-                               .STKFISKAYNAK = 7, .STKFISISYKOD = ObredexCommon.Islemler.Ozellikler.IsyeriKodu, .STKFISOZKOD1 = txtOzKod1.Text.Trim(),
+                               .STKFISKAYNAK = ObredexCommon.Obredex.Enums.Moduller.Uretim, .STKFISISYKOD = ObredexCommon.Islemler.Ozellikler.IsyeriKodu, .STKFISOZKOD1 = txtOzKod1.Text.Trim(),
                                .STKFISOZKOD2 = txtOzkod2.Text.Trim(), .STKFISOZKOD3 = txtOzkod3.Text.Trim(), .STKFISSEVNO = ObredexCommon.Islemler.KulSevNo,
                                .STKFISTAR = txtTarih.EditValue, .STKFISTIPI = iCikisFisTip, .STKHARLIST = _stkHarList})
 
