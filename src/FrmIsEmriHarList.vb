@@ -194,7 +194,7 @@ Public Class FrmIsEmriHarList
                 Dim say As Integer = -1
                 Dim URTEMRNO As String = ""
 
-                Dim FrmFistipList As New FrmUrtFisTipList(2)
+                Dim FrmFistipList As New FrmUrtFisTipList(UrtFisTip.OperasyonKapama)
 
                 If FrmFistipList.ShowDialog = DialogResult.OK Then
 
