@@ -239,7 +239,7 @@ ORDER BY URTRECKOD"
             Dim Frm As New FrmRecete
             ' The source recipe is loaded first, then the code and revision date are cleared. The
             ' copy keeps everything else but needs a new code typed in.
-            Frm.EskiRecete(GridViewReceteList.GetFocusedRowCellValue("URTRECKOD").ToString.ToString)
+            Frm.EskiRecete(GridViewReceteList.GetFocusedRowCellValue("URTRECKOD").ToString)
             Frm.txtRevizyonTar.EditValue = ""
             Frm.txtreckod.Text = ""
             Frm.txtreckod.ReadOnly = False
