@@ -161,7 +161,7 @@ Partial Public Class FrmRecete
         Try
 
             If e.KeyCode = Keys.Enter Then
-                Dim aranan As String = Replace(txtmamkod.Text.ToString.Trim.ToUpper, "*", "%")
+                Dim aranan As String = Replace(txtmamkod.Text.Trim.ToUpper, "*", "%")
                 If aranan = "" Then
                     txtmamkod.Text = ""
                     txtmamcins.Text = ""

@@ -447,7 +447,7 @@ Partial Public Class FrmRecete
             If Msg.Sor("Revizyon İşlemini Başlatmak İstediğinizden Emin misiniz ...", True) = DialogResult.OK Then
                 ' An existing revision code is kept. Only a blank one takes the current recipe
                 ' code, so repeated revisions stay tied to the first code.
-                If txtRevizyonKodu.Text.Trim = "" Then txtRevizyonKodu.Text = txtreckod.Text.ToString.Trim
+                If txtRevizyonKodu.Text.Trim = "" Then txtRevizyonKodu.Text = txtreckod.Text.Trim
                 txtRevizyonTar.EditValue = Now
                 ' Clearing the code, and the revision fields above, raise TextChanged and set
                 ' Bekle. So Bekle must be reset last, or a fresh revision would prompt as unsaved.
