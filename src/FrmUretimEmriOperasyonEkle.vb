@@ -63,7 +63,7 @@ Public Class FrmUretimEmriOperasyonEkle
 
             komut.Parameters.Clear()
             komut.CommandText = "SELECT TOP 1 * FROM " & Islemler.SirketName & "..TURTROTA WHERE URTROTAKOD=@OperasyonKodu"
-            komut.Parameters.AddWithValue("@OperasyonKodu", txtOperasyonKodu.Text.ToString.Trim)
+            komut.Parameters.AddWithValue("@OperasyonKodu", txtOperasyonKodu.Text.Trim)
             Dim URTROTA As New DataTable
             Dim dr As SqlDataAdapter = New SqlDataAdapter(komut)
             dr.Fill(URTROTA)
@@ -71,7 +71,7 @@ Public Class FrmUretimEmriOperasyonEkle
             Dim URTROTASON As New DataTable
             komut.Parameters.Clear()
             komut.CommandText = "SELECT TOP 1 * FROM " & Islemler.SirketName & "..TURTROTA WHERE URTROTAKOD=@OperasyonKodu"
-            komut.Parameters.AddWithValue("@OperasyonKodu", txtSonrakiOperasyonKodu.Text.ToString.Trim)
+            komut.Parameters.AddWithValue("@OperasyonKodu", txtSonrakiOperasyonKodu.Text.Trim)
             Dim dr1 As SqlDataAdapter = New SqlDataAdapter(komut)
             dr1.Fill(URTROTASON)
 
@@ -140,7 +140,7 @@ Public Class FrmUretimEmriOperasyonEkle
                 URTEMRISOPRSONOPERASYON = ""
             End If
 
-            Dim URTEMRISOPRACIKLAMA As String = txtAciklama.Text.ToString.Trim
+            Dim URTEMRISOPRACIKLAMA As String = txtAciklama.Text.Trim
             ' This runs before the insert and may renumber the existing rows first, so the new row
             ' gets a number that fits between them.
             Dim URTEMRISOPRSIRANO As Integer = YeniOperasyonSiraNoGetir(komut, URTEMRISOPR.Rows(0), URTEMRISOPRSONOPERASYON)
