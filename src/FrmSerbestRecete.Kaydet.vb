@@ -179,8 +179,8 @@ AND STKHARREFNO<>@RefNo"
 
                 Dim strStokFiyatFis As String = txtStkFiyTip.Text.Trim()
 
-                Dim iStokGirId As Integer = If(txtStkGirId.Text.ToString() = "", 0, txtStkGirId.Text.Trim())
-                Dim iStokCikId As Integer = If(txtStkCikId.Text.ToString() = "", 0, txtStkCikId.Text.Trim())
+                Dim iStokGirId As Integer = If(txtStkGirId.Text = "", 0, txtStkGirId.Text.Trim())
+                Dim iStokCikId As Integer = If(txtStkCikId.Text = "", 0, txtStkCikId.Text.Trim())
 
                 Dim SRF As New ObredexCommon.Obredex.Convert
                 Dim CS As New ObredexCommon.Obredex.Data.Eta.Manage.ManageStok(cmd, ObredexCommon.Islemler.MasterName, ObredexCommon.Islemler.KulKod)
