@@ -430,12 +430,12 @@ Partial Public Class FrmRecete
     Sub yantopla(e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs)
         Try
             Dim istasyon As String = GridViewOpr.GetRowCellValue(e.RowHandle, "URTRECISTASYON").ToString.Trim
-            Dim kurmaliyet As Decimal = CDec(0)
-            Dim opmaliyet As Decimal = CDec(0)
-            Dim oprsure As Decimal = CDec(0)
-            Dim setupsure As Decimal = CDec(0)
-            Dim fasonmaliyet As Decimal = CDec(0)
-            Dim toplammaliyet As Decimal = CDec(0)
+            Dim kurmaliyet As Decimal = 0
+            Dim opmaliyet As Decimal = 0
+            Dim oprsure As Decimal = 0
+            Dim setupsure As Decimal = 0
+            Dim fasonmaliyet As Decimal = 0
+            Dim toplammaliyet As Decimal = 0
 
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
