@@ -27,13 +27,12 @@ Partial Public Class FrmRecete
                 ExcelDataSource1.Fill()
                 GridControl5.DataSource = ""
                 GridControl5.DataSource = ExcelDataSource1
-                Dim Dt As DataTable = Me.DtRecDet
                 ' Each data row of the sheet becomes one new row in DtRecDet. Rows are appended to
                 ' the rows already there, so importing the same file twice adds its components
                 ' twice.
                 For i As Integer = 0 To GridView5.DataRowCount - 1
 
-                    Dim dr As DataRow = Dt.NewRow
+                    Dim dr As DataRow = DtRecDet.NewRow
                     Dim PartNumarasi As String = ""
                     Dim Cinsi As String = ""
                     Dim Miktar As Decimal = 0.0
@@ -198,12 +197,12 @@ Partial Public Class FrmRecete
                     If ozurtrecopr <> "" Then
                         dr("URTRECOPR") = ozurtrecopr
                     End If
-                    Dt.Rows.Add(dr)
+                    DtRecDet.Rows.Add(dr)
 
                 Next
                 ' After this call the imported rows count as Unchanged, so a DataAdapter update
                 ' would not see them as inserts.
-                Dt.AcceptChanges()
+                DtRecDet.AcceptChanges()
             End If
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
