@@ -59,8 +59,7 @@ Namespace ObredexCommon.Obredex.Data.TTech.Manage
                                     SELECT 
                                         (ISNULL(SUM(SB.GIRIS), 0) - ISNULL(SUM(SB.CIKIS), 0)) 
                                     FROM STOK_BAKIYE SB;"
-                Dim MevcutBakiye As Decimal = komut.ExecuteScalar()
-                Return MevcutBakiye
+                Return komut.ExecuteScalar()
             Catch ex As Exception
                 Throw
             End Try
