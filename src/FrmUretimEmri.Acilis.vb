@@ -178,9 +178,8 @@ ORDER BY URTFTNO"
     ''' Works on its own copy of the connection, so the shared Baglan is not opened or closed here.
     ''' </summary>
     Sub OperasyonList()
-        Dim Baglan1 As SqlConnection = Nothing
         Try
-            Baglan1 = New SqlConnection(Baglan.ConnectionString)
+            Using Baglan1 As New SqlConnection(Baglan.ConnectionString)
             If Baglan1.State = ConnectionState.Open Then Baglan1.Close()
             Baglan1.Open()
 
@@ -209,11 +208,9 @@ URTROTAKISAKOD FROM " & Islemler.SirketName & "..TURTROTA WITH(NOLOCK) ORDER BY 
             secOperasyon.DisplayMember = "URTROTAACIKLAMA"
 
             If Baglan1.State = ConnectionState.Open Then Baglan1.Close()
-
+            End Using
         Catch ex As Exception
             Msg.Hata(ex)
-        Finally
-            If Baglan1 IsNot Nothing Then Baglan1.Dispose()
         End Try
     End Sub
 
