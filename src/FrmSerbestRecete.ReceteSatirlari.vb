@@ -147,7 +147,8 @@ Partial Public Class FrmSerbestRecete
 
 
         Catch ex As Exception
-
+            ' A failed conversion while YanBekle is set must not leave later code edits unlooked-up.
+            YanBekle = False
         End Try
     End Sub
 
@@ -356,12 +357,12 @@ FROM TURTRECDETAY WITH(NOLOCK) WHERE URTRECKOD=@STKKOD AND URTRECKEY=0 and URTRE
 ORDER BY URTRECREVKOD DESC "
                         Rd = cmd.ExecuteReader
                         If Rd.Read Then
-                            treelistSerbestRecete.SetFocusedRowCellValue("URTRECSTKCINS", Rd.Item("URTRECACIKLAMA").ToString)
-                            treelistSerbestRecete.SetFocusedRowCellValue("URTRECSTKBRM", Rd.Item("URTRECMAMBRM").ToString)
+                            treelistSerbestRecete.SetFocusedRowCellValue("URTSRECHARSTKCINS", Rd.Item("URTRECACIKLAMA").ToString)
+                            treelistSerbestRecete.SetFocusedRowCellValue("URTSRECHARSTKBRM", Rd.Item("URTRECMAMBRM").ToString)
                             treelistSerbestRecete.SetFocusedRowCellValue("URTRECOPR", Rd.Item("OPR"))
 
 
-                            treelistSerbestRecete.SetFocusedRowCellValue("URTRECSATIRTIP", 2)
+                            treelistSerbestRecete.SetFocusedRowCellValue("URTSRECHARSATIRTIP", 2)
                             Rd.Close()
                         Else
                             Rd.Close()

@@ -249,6 +249,9 @@ Public Class SerbestReceteTestleri
                      Dim Kok = frm.treelistSerbestRecete.Nodes.Single
                      Assert.Equal(K(2), Kok("URTSRECHARSTKKOD"))
                      Assert.Equal(3, frm.treelistSerbestRecete.GetNodeList.Count)
+                     frm.treelistSerbestRecete.FocusedNode = Kok
+                     frm.treelistSerbestRecete.SetFocusedRowCellValue(frm.colUrunKodu, K(1))
+                     Assert.Equal("Tabla", Kok("URTSRECHARSTKCINS"))
                      frm.Close()
                  End Sub)
     End Sub
