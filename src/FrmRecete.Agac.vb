@@ -356,14 +356,15 @@ from " + Islemler.SirketName + "..TURTROTAGRUP WITH(NOLOCK) WHERE URTGRUPKOD=@gr
 
     Private Sub RepositoryItemButtonEdit1_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles RepositoryItemButtonEdit1.ButtonClick
         Try
-            ' Only URTRECOPR is rebuilt from the remaining rows in grid order; the other lists on
-            ' the tree row keep their stored entries.
+            ' URTRECOPR and, through SaveGridChanges, the station, time and cost lists are rebuilt
+            ' from the remaining rows in grid order.
             GridViewOpr.DeleteRow(GridViewOpr.FocusedRowHandle)
             Dim OprEv As String = ""
             For i As Integer = 0 To GridViewOpr.DataRowCount - 1
                 OprEv = OprEv + If(OprEv.ToString.Trim = "", "", UrtIslemler.OpratorAyrac) + GridViewOpr.GetRowCellValue(i, "URTROTAKOD").ToString.Trim
             Next
             treelistRecete.SetFocusedRowCellValue("URTRECOPR", OprEv)
+            SaveGridChanges()
         Catch ex As Exception
 
         End Try

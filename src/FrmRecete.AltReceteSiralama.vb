@@ -329,6 +329,7 @@ Partial Public Class FrmRecete
             Next
             treelistRecete.SetFocusedRowCellValue("URTRECOPR", sirano)
             OperasyonSure()
+            SaveGridChanges()
         Catch ex As Exception
 
         End Try

@@ -253,7 +253,7 @@ Public Class ReceteTanimTestleri
     Public Sub Operasyon_GrupEklenirSiraDegisirSilinirTanimEkranlariAcilir()
         Dim S = Stoklar("MAM", "HAM")
         Dim Kod = ReceteKur(S(0), S(1))
-        Dim A = Benzersiz("OPA"), B = Benzersiz("OPB"), Grup = Benzersiz("GRP")
+        Dim A = Benzersiz("OPA"), B = Benzersiz("OPB"), Grup = Benzersiz("GRP"), I1 = IstasyonEkle(), I2 = IstasyonEkle()
         Sorgu("INSERT INTO {db}..TURTROTA (URTROTAKOD, URTROTAACIKLAMA) VALUES (@p0, 'Kesim'), (@p1, 'Boya')", A, B)
         Sorgu("INSERT INTO {db}..TURTROTAGRUP (URTGRUPKOD, URTGRUPADI, URTGRUPROTAKOD) VALUES (@p0, 'Hat', @p1), (@p0, 'Hat', @p2)", Grup, A, B)
         Dim frm = Ac(Of FrmRecete)("Reçete Tanımları")
@@ -284,6 +284,12 @@ Public Class ReceteTanimTestleri
                      frm.GridViewOpr.SelectRow(1)
                      frm.btnYukari.PerformClick()
                      Assert.Equal(B & ";" & A, Ham("URTRECOPR"))
+                     frm.GridViewOpr.SetRowCellValue(0, "URTRECISTASYON", I1)
+                     frm.GridViewOpr.SetRowCellValue(1, "URTRECISTASYON", I2)
+                     frm.GridViewOpr.ClearSelection()
+                     frm.GridViewOpr.FocusedRowHandle = 0
+                     frm.btnSatirSil.PerformClick()
+                     Assert.Equal(I2, Ham("URTRECISTASYON"))
                      frm.SimpleButton4.PerformClick()
                      frm.SimpleButton5.PerformClick()
                      frm.Bekle = False
