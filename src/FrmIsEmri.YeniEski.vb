@@ -220,7 +220,7 @@ Partial Public Class FrmIsEmri
                 Yeni.Item("URTISHARISTASYON") = Fis.URTISHARISTASYON
                 Yeni.Item("URTISHARACIKLAMA") = Fis.URTISHARACIKLAMA
                 Yeni.Item("URTISHARURTEMRID") = Fis.URTISHARURTEMRID
-                Yeni.Item("URTISHARURTEMRHARID") = Fis.URTISHARURTEMRID
+                Yeni.Item("URTISHARURTEMRHARID") = Fis.URTISHARURTEMRHARID
                 Yeni.Item("URTISHAROPRID") = Fis.URTISHAROPRID
                 Yeni.Item("URTISHARDEPOKOD") = ParamList.Depo.KAnaDepoKodu
 

@@ -161,6 +161,7 @@ ORDER BY MM.URTEMRTERMINTAR ASC"
                             .URTISHAROPERASYON = row.Item("URTOPRKOD").ToString,
                             .URTISHARSONRAKIOPR = row.Item("URTOPRSONRAKIKOD").ToString,
                             .URTISHARMIKTAR = ISMikTar, .URTISHARURTEMRID = row.Item("URTOPREMRID").ToString,
+                            .URTISHARURTEMRHARID = row.Item("URTOPREMRHARID").ToString,
                             .URTISHAROPRID = row.Item("URTOPRID").ToString,
                             .URTISHARRECKOD = row.Item("URTOPRRECKOD").ToString,
                             .URTISHARUSTRECKOD = row.Item("URTOPRUSTRECKOD").ToString.Trim,

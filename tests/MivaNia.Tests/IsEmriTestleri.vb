@@ -60,6 +60,7 @@ Public Class IsEmriTestleri
                      Dim v = frm.GridView1
                      Assert.Equal("İş Emri", frm.Text)
                      Assert.Equal(2, v.DataRowCount)
+                     Assert.Equal(0, CInt(v.GetRowCellValue(0, "URTISHARURTEMRHARID")))
                      Assert.Equal(6D, CDec(v.GetRowCellValue(Satir(v, "URTISHAROPERASYON", Opr), "URTISHARMIKTAR")))
                      Assert.False(frm.BarButtonItem4.Enabled)
                      frm.txtMakine.Text = Makine

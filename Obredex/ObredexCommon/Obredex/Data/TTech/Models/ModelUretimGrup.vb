@@ -27,6 +27,7 @@ Namespace ObredexCommon.Obredex.Data.TTech.Models
             Public Property URTISHARFISID As Integer
             Public Property URTISHAROPRID As Integer
             Public Property URTISHARURTEMRID As Integer
+            Public Property URTISHARURTEMRHARID As Integer
             Public Property URTISHARPARENT As Integer
             Public Property URTISHARRECKEY As Integer
             Public Property URTISHARTAR As Date = Date.Today
