@@ -147,7 +147,7 @@ Partial Public Class FrmSerbestRecete
 
 
         Catch ex As Exception
-            ' A failed conversion while YanBekle is set must not leave later code edits unlooked-up.
+            ' An error while YanBekle is set must not stop the lookup of later code edits.
             YanBekle = False
         End Try
     End Sub
